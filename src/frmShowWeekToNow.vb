@@ -136,8 +136,8 @@ Public Class frmShowWeekToNow
             If rsOut.State <> ObjectStateEnum.adStateClosed Then rsOut.Close()
             strSql = "SELECT * FROM EmployeeLogInOut WHERE CLng(UserCounter) ="
             strSql = strSql & Chr(34) & CStr(CLng(txtUser.Text)) & Chr(34)
-            strSql = strSql & " AND Year(DateIn) = Year(Now)"
-            strSql = strSql & " AND Month(DateIn) = Month(Now)"
+            strSql = strSql & " AND Year(DateIn) = Year(Now())"
+            strSql = strSql & " AND Month(DateIn) = Month(Now())"
             strSql = strSql & " ORDER BY DateIn, TimeIn"
             rsOut.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
 
@@ -154,7 +154,7 @@ Public Class frmShowWeekToNow
             If rsOut.State <> ObjectStateEnum.adStateClosed Then rsOut.Close()
             strSql = "SELECT * FROM EmployeeLogInOut WHERE CLng(UserCounter) ="
             strSql = strSql & Chr(34) & CStr(CLng(txtUser.Text)) & Chr(34)
-            strSql = strSql & " AND Year(DateIn) = Year(Now)"
+            strSql = strSql & " AND Year(DateIn) = Year(Now())"
             ' Only the year is filtered here; ShowList1 picks out the current week itself.
             strSql = strSql & " ORDER BY DateIn, TimeIn"
             rsOut.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)

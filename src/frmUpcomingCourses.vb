@@ -229,7 +229,7 @@ Public Class frmUpcomingCourses
         ' Starts from the row the Select function left current, which is the first one.
         With rsCoursesUpcoming 'recordset is already sorted by CourseDate
             Do While .EOF = False
-                List1.Items.Add(Format(.Fields("CourseDate").Value, m_strDateFormat))
+                List1.Items.Add(Strings.Format(.Fields("CourseDate").Value, m_strDateFormat))
                 List1_1.Items.Add(CLng(.Fields("LineCounter").Value))
                 List2.Items.Add(.Fields("CourseName").Value)
                 .MoveNext()
@@ -243,7 +243,7 @@ Public Class frmUpcomingCourses
             ' assignment is skipped, and the box keeps the value ClearFields gave it.
             cboGroup1.Text = .Fields("CoursesGroupName").Value
             lstGroup1.Text = CLng(.Fields("CoursesGroupID").Value)
-            txtCourse.Text = Format(.Fields("CourseDate").Value, m_strDateFormat)
+            txtCourse.Text = Strings.Format(.Fields("CourseDate").Value, m_strDateFormat)
             txtName.Text = .Fields("CourseName").Value
             txtDescription.Text = .Fields("CourseDescription").Value & ""
             txtSupplier.Text = .Fields("CourseCompany").Value & ""
@@ -252,7 +252,7 @@ Public Class frmUpcomingCourses
             cboDimension.Text = .Fields("CourseDurationDim").Value & ""
             txtCost.Text = .Fields("CourseCost").Value
             cboCurrency.Text = .Fields("CourseCostDim").Value & ""
-            If IsDate(.Fields("CourseLastDate").Value) Then txtSignUp.Text = Format(.Fields("CourseLastDate").Value, m_strDateFormat)
+            If IsDate(.Fields("CourseLastDate").Value) Then txtSignUp.Text = Strings.Format(.Fields("CourseLastDate").Value, m_strDateFormat)
             txtPhone.Text = .Fields("CoursePhone").Value & ""
             txtFax.Text = .Fields("CourseFax").Value & ""
             txtEmail.Text = .Fields("CourseEmail").Value & ""
@@ -613,19 +613,19 @@ Public Class frmUpcomingCourses
             .AddNew()
             .Fields("CoursesGroupID").Value = CLng(lstGroup0.SelectedItem)
             .Fields("CoursesGroupName").Value = cboGroup0.Text
-            .Fields("CourseDate").Value = Format(Now, m_strDateFormat)
+            .Fields("CourseDate").Value = Strings.Format(Now, m_strDateFormat)
             .Fields("CourseName").Value = "?????"
             .Update()
             ' Update assigns LineCounter in the database. MoveLast brings the new row into view so
             ' its ID can be added to List1_1.
             .MoveLast()
-            List1.Items.Add(Format(Now, m_strDateFormat))
+            List1.Items.Add(Strings.Format(Now, m_strDateFormat))
             List1_1.Items.Add(CLng(.Fields("LineCounter").Value))
             List2.Items.Add("?????")
         End With
         cboGroup1.Text = cboGroup0.Text
         lstGroup1.Text = lstGroup0.Text
-        txtCourse.Text = Format(Now, m_strDateFormat)
+        txtCourse.Text = Strings.Format(Now, m_strDateFormat)
         txtName.Text = "?????"
         txtCourse.Focus()
     End Sub
@@ -713,14 +713,14 @@ Public Class frmUpcomingCourses
         With rsCoursesUpcoming
             .MoveFirst()
             Do While .EOF = False
-                oTable2.Cell(intLine, 1).Range.Text = Format(.Fields("CourseDate").Value, m_strDateFormat)
+                oTable2.Cell(intLine, 1).Range.Text = Strings.Format(.Fields("CourseDate").Value, m_strDateFormat)
                 oTable2.Cell(intLine, 2).Range.Text = .Fields("CourseName").Value
                 oTable2.Cell(intLine, 3).Range.Text = .Fields("CourseCompany").Value & ""
                 oTable2.Cell(intLine, 4).Range.Text = (.Fields("CourseDuration").Value & " " & .Fields("CourseDurationDim").Value) & ""
-                If IsDate(.Fields("CourseLastDate").Value) Then oTable2.Cell(intLine, 5).Range.Text = Format(.Fields("CourseLastDate").Value, m_strDateFormat)
+                If IsDate(.Fields("CourseLastDate").Value) Then oTable2.Cell(intLine, 5).Range.Text = Strings.Format(.Fields("CourseLastDate").Value, m_strDateFormat)
                 ' Whole numbers with thousands grouping. For example, 12500 prints as "12,500"
                 ' with en-US separators.
-                oTable2.Cell(intLine, 6).Range.Text = (Format(.Fields("CourseCost").Value, "###,##0") & " " & .Fields("CourseCostDim").Value) & ""
+                oTable2.Cell(intLine, 6).Range.Text = (Strings.Format(.Fields("CourseCost").Value, "###,##0") & " " & .Fields("CourseCostDim").Value) & ""
 
                 If SelectPrintParticipants() Then
                     strParticipants = ""
@@ -906,12 +906,12 @@ Public Class frmUpcomingCourses
 
         With rsCoursesUpcoming
             Do While .EOF = False
-                cPrint.pPrint(Format(.Fields("CourseDate").Value, m_strDateFormat), 30, True)
+                cPrint.pPrint(Strings.Format(.Fields("CourseDate").Value, m_strDateFormat), 30, True)
                 cPrint.pPrint(.Fields("CourseName").Value, 110, True)
                 cPrint.pPrint(.Fields("CourseCompany").Value & "", 354, True)
                 cPrint.pRightJust((.Fields("CourseDuration").Value & " " & .Fields("CourseDurationDim").Value) & "", 570, True)
-                If IsDate(.Fields("CourseLastDate").Value) Then cPrint.pPrint(Format(.Fields("CourseLastDate").Value, m_strDateFormat), 602, True)
-                cPrint.pRightJust((Format(.Fields("CourseCost").Value, "###,##0") & " " & .Fields("CourseCostDim").Value) & "", 826, True)
+                If IsDate(.Fields("CourseLastDate").Value) Then cPrint.pPrint(Strings.Format(.Fields("CourseLastDate").Value, m_strDateFormat), 602, True)
+                cPrint.pRightJust((Strings.Format(.Fields("CourseCost").Value, "###,##0") & " " & .Fields("CourseCostDim").Value) & "", 826, True)
                 If SelectPrintParticipants() Then 'Participants list in the last column
                     With rsCoursesUpcomingParticipants
                         .MoveFirst()
@@ -1045,7 +1045,7 @@ Public Class frmUpcomingCourses
     Private Sub dateCourse_CloseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dateCourse.CloseUp
         ' The date is kept as text in m_strDateFormat. SaveCourse writes it only when IsDate
         ' accepts it.
-        txtCourse.Text = Format(dateCourse.Value, m_strDateFormat)
+        txtCourse.Text = Strings.Format(dateCourse.Value, m_strDateFormat)
         txtCourse.Visible = True
         dateCourse.Visible = False
     End Sub

@@ -119,7 +119,7 @@ Module modEmployee
         If Month(fBirthDate) = Month(fDifferenceMonth) Then
             ' A 29 Feb birthday counts as not yet reached on 28 Feb of a common year, so the age
             ' goes up on 1 Mar.
-            fStatus = Day(fBirthDate) > Day(fDifferenceMonth)
+            fStatus = DateAndTime.Day(fBirthDate) > DateAndTime.Day(fDifferenceMonth)
         ElseIf Month(fBirthDate) > Month(fDifferenceMonth) Then
             fStatus = True
         End If
@@ -227,7 +227,7 @@ Module modEmployee
                         rs2.AddNew()
                         rs2.Fields("Language").Value = Trim(strNew)
                         'Copy value from English
-                        For mRowCount = 2 To (rs1.Fields.Count - 1)
+                        For mRowCount = 1 To (rs1.Fields.Count - 1)
                             rs2.Fields(mRowCount).Value = rs1.Fields(mRowCount).Value
                         Next
                         'Update all records

@@ -6,7 +6,7 @@ root=$(cd "$(dirname "$0")/.." && pwd)
 bash "$root/scripts/install.sh"
 bash "$root/scripts/services.sh"
 dotnet build "$root/src/MasterEmp.vbproj" -v q -nologo
-export PATH="$root/stubs/bin:$PATH" MONO_IOMAP=all LANG=en_GB.UTF-8 LC_ALL=en_GB.UTF-8
+export PATH="$root/stubs/bin:$PATH" MONO_IOMAP=all LANG=en_GB.UTF-8
 if [ -z "$DISPLAY" ]; then
     (Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &)
     export DISPLAY=:99

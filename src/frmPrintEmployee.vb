@@ -10,8 +10,8 @@ Partial Public Class frmPrintEmployee
     Friend WithEvents lstDepartment As System.Windows.Forms.ListBox
 
     Private strSql As String
-    Private cPrint As cPrintClass
-    Private WithEvents mPD As System.Drawing.Printing.PrintDocument
+    Private cPrint As New cPrintClass
+    Private WithEvents mPD As New System.Drawing.Printing.PrintDocument
     Private abBytes() As Byte
     Private memStream As System.IO.MemoryStream
     Private curPicture As Bitmap

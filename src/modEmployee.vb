@@ -21,6 +21,127 @@ Module modEmployee
     Public Const IDYES = 6
     Public Const IDNO = 7
 #End Region
+#Region "Language Identifiers"
+    ' Windows language identifiers for frmRegister.GetLanguage. LANG_* are the primary language
+    ' IDs; SUBLANG_* are the full identifiers of those locales (sublanguage * &H400 + primary
+    ' language), so they compare with the value GetUserDefaultLangID returns.
+    Public Const LANG_NEUTRAL As Integer = &H0
+    Public Const LANG_INVARIANT As Integer = &H7F
+    Public Const LANG_ARABIC As Integer = &H1
+    Public Const LANG_BULGARIAN As Integer = &H2
+    Public Const LANG_CATALAN As Integer = &H3
+    Public Const LANG_CHINESE As Integer = &H4
+    Public Const LANG_CZECH As Integer = &H5
+    Public Const LANG_DANISH As Integer = &H6
+    Public Const LANG_GERMAN As Integer = &H7
+    Public Const LANG_GREEK As Integer = &H8
+    Public Const LANG_ENGLISH As Integer = &H9
+    Public Const LANG_SPANISH As Integer = &HA
+    Public Const LANG_FINNISH As Integer = &HB
+    Public Const LANG_FRENCH As Integer = &HC
+    Public Const LANG_HEBREW As Integer = &HD
+    Public Const LANG_HUNGARIAN As Integer = &HE
+    Public Const LANG_ICELANDIC As Integer = &HF
+    Public Const LANG_ITALIAN As Integer = &H10
+    Public Const LANG_JAPANESE As Integer = &H11
+    Public Const LANG_KOREAN As Integer = &H12
+    Public Const LANG_DUTCH As Integer = &H13
+    Public Const LANG_NORWEGIAN As Integer = &H14
+    Public Const LANG_POLISH As Integer = &H15
+    Public Const LANG_PORTUGUESE As Integer = &H16
+    Public Const LANG_ROMANIAN As Integer = &H18
+    Public Const LANG_RUSSIAN As Integer = &H19
+    Public Const LANG_CROATIAN As Integer = &H1A
+    Public Const LANG_SERBIAN As Integer = &H1A
+    Public Const LANG_SLOVAK As Integer = &H1B
+    Public Const LANG_ALBANIAN As Integer = &H1C
+    Public Const LANG_SWEDISH As Integer = &H1D
+    Public Const LANG_THAI As Integer = &H1E
+    Public Const LANG_TURKISH As Integer = &H1F
+    Public Const LANG_INDONESIAN As Integer = &H21
+    Public Const LANG_UKRAINIAN As Integer = &H22
+    Public Const LANG_BELARUSIAN As Integer = &H23
+    Public Const LANG_SLOVENIAN As Integer = &H24
+    Public Const LANG_ESTONIAN As Integer = &H25
+    Public Const LANG_LATVIAN As Integer = &H26
+    Public Const LANG_LITHUANIAN As Integer = &H27
+    Public Const LANG_FARSI As Integer = &H29
+    Public Const LANG_VIETNAMESE As Integer = &H2A
+    Public Const LANG_BASQUE As Integer = &H2D
+    Public Const LANG_AFRIKAANS As Integer = &H36
+    Public Const LANG_FAEROESE As Integer = &H38
+    Public Const SUBLANG_ARABIC_SAUDI_ARABIA As Integer = &H401
+    Public Const SUBLANG_ARABIC_IRAQ As Integer = &H801
+    Public Const SUBLANG_ARABIC_EGYPT As Integer = &HC01
+    Public Const SUBLANG_ARABIC_LIBYA As Integer = &H1001
+    Public Const SUBLANG_ARABIC_ALGERIA As Integer = &H1401
+    Public Const SUBLANG_ARABIC_MOROCCO As Integer = &H1801
+    Public Const SUBLANG_ARABIC_TUNISIA As Integer = &H1C01
+    Public Const SUBLANG_ARABIC_OMAN As Integer = &H2001
+    Public Const SUBLANG_ARABIC_YEMEN As Integer = &H2401
+    Public Const SUBLANG_ARABIC_SYRIA As Integer = &H2801
+    Public Const SUBLANG_ARABIC_JORDAN As Integer = &H2C01
+    Public Const SUBLANG_ARABIC_LEBANON As Integer = &H3001
+    Public Const SUBLANG_ARABIC_KUWAIT As Integer = &H3401
+    Public Const SUBLANG_ARABIC_UAE As Integer = &H3801
+    Public Const SUBLANG_ARABIC_BAHRAIN As Integer = &H3C01
+    Public Const SUBLANG_ARABIC_QATAR As Integer = &H4001
+    Public Const SUBLANG_CHINESE_TRADITIONAL As Integer = &H404
+    Public Const SUBLANG_CHINESE_SIMPLIFIED As Integer = &H804
+    Public Const SUBLANG_CHINESE_HONGKONG As Integer = &HC04
+    Public Const SUBLANG_CHINESE_SINGAPORE As Integer = &H1004
+    Public Const SUBLANG_CHINESE_MACAU As Integer = &H1404
+    Public Const SUBLANG_GERMAN_SWISS As Integer = &H807
+    Public Const SUBLANG_GERMAN_AUSTRIAN As Integer = &HC07
+    Public Const SUBLANG_GERMAN_LUXEMBOURG As Integer = &H1007
+    Public Const SUBLANG_GERMAN_LIECHTENSTEIN As Integer = &H1407
+    Public Const SUBLANG_ENGLISH_USA As Integer = &H409
+    Public Const SUBLANG_ENGLISH_UK As Integer = &H809
+    Public Const SUBLANG_ENGLISH_AUS As Integer = &HC09
+    Public Const SUBLANG_ENGLISH_CAN As Integer = &H1009
+    Public Const SUBLANG_ENGLISH_NZ As Integer = &H1409
+    Public Const SUBLANG_ENGLISH_EIRE As Integer = &H1809
+    Public Const SUBLANG_ENGLISH_SOUTH_AFRICA As Integer = &H1C09
+    Public Const SUBLANG_ENGLISH_JAMAICA As Integer = &H2009
+    Public Const SUBLANG_ENGLISH_CARIBBEAN As Integer = &H2409
+    Public Const SUBLANG_ENGLISH_BELIZE As Integer = &H2809
+    Public Const SUBLANG_ENGLISH_TRINIDAD As Integer = &H2C09
+    Public Const SUBLANG_ENGLISH_ZIMBABWE As Integer = &H3009
+    Public Const SUBLANG_ENGLISH_PHILIPPINES As Integer = &H3409
+    Public Const SUBLANG_ENGLISH_INDIA As Integer = &H4009
+    Public Const SUBLANG_SPANISH_MEXICAN As Integer = &H80A
+    Public Const SUBLANG_SPANISH_MODERN As Integer = &HC0A
+    Public Const SUBLANG_SPANISH_GUATEMALA As Integer = &H100A
+    Public Const SUBLANG_SPANISH_COSTA_RICA As Integer = &H140A
+    Public Const SUBLANG_SPANISH_PANAMA As Integer = &H180A
+    Public Const SUBLANG_SPANISH_DOMINICAN_REPUBLIC As Integer = &H1C0A
+    Public Const SUBLANG_SPANISH_VENEZUELA As Integer = &H200A
+    Public Const SUBLANG_SPANISH_COLOMBIA As Integer = &H240A
+    Public Const SUBLANG_SPANISH_PERU As Integer = &H280A
+    Public Const SUBLANG_SPANISH_ARGENTINA As Integer = &H2C0A
+    Public Const SUBLANG_SPANISH_ECUADOR As Integer = &H300A
+    Public Const SUBLANG_SPANISH_CHILE As Integer = &H340A
+    Public Const SUBLANG_SPANISH_URUGUAY As Integer = &H380A
+    Public Const SUBLANG_SPANISH_PARAGUAY As Integer = &H3C0A
+    Public Const SUBLANG_SPANISH_BOLIVIA As Integer = &H400A
+    Public Const SUBLANG_SPANISH_EL_SALVADOR As Integer = &H440A
+    Public Const SUBLANG_SPANISH_HONDURAS As Integer = &H480A
+    Public Const SUBLANG_SPANISH_NICARAGUA As Integer = &H4C0A
+    Public Const SUBLANG_SPANISH_PUERTO_RICO As Integer = &H500A
+    Public Const SUBLANG_SPANISH_US As Integer = &H540A
+    Public Const SUBLANG_FRENCH_BELGIAN As Integer = &H80C
+    Public Const SUBLANG_FRENCH_CANADIAN As Integer = &HC0C
+    Public Const SUBLANG_FRENCH_SWISS As Integer = &H100C
+    Public Const SUBLANG_FRENCH_LUXEMBOURG As Integer = &H140C
+    Public Const SUBLANG_FRENCH_MONACO As Integer = &H180C
+    Public Const SUBLANG_ITALIAN_SWISS As Integer = &H810
+    Public Const SUBLANG_KOREAN_JOHAB As Integer = &H812
+    Public Const SUBLANG_DUTCH_BELGIAN As Integer = &H813
+    Public Const SUBLANG_NORWEGIAN_BOKMAL As Integer = &H414
+    Public Const SUBLANG_NORWEGIAN_NYNORSK As Integer = &H814
+    Public Const SUBLANG_PORTUGUESE_BRAZILIAN As Integer = &H416
+    Public Const SUBLANG_SWEDISH_FINLAND As Integer = &H81D
+#End Region
 #Region "Variables & Object Declaration"
     Public m_strDateFormat, m_strTimeFormat, m_Path, m_FileExt As String
 #End Region
@@ -407,6 +528,48 @@ Here:
         End Select
 
     End Function
+
+    '********************************************************
+    'Purpose: SHA-1 / MD5 digests for Hash
+    '
+    'Inputs:  strHashThis = Text to hash
+    '
+    'Returns: The digest as hex text. A = the text's UTF-8 bytes,
+    '         B = its UTF-16 bytes; 1 = upper-case hex, 2 = lower-case hex.
+    '********************************************************
+    Public Function SHA1AA1Hash(ByVal strHashThis As String) As String
+        Return HexDigest(System.Security.Cryptography.SHA1.Create(), System.Text.Encoding.UTF8.GetBytes(strHashThis), True)
+    End Function
+
+    Public Function SHA1AA2Hash(ByVal strHashThis As String) As String
+        Return HexDigest(System.Security.Cryptography.SHA1.Create(), System.Text.Encoding.UTF8.GetBytes(strHashThis), False)
+    End Function
+
+    Public Function MD5AA1Hash(ByVal strHashThis As String) As String
+        Return HexDigest(System.Security.Cryptography.MD5.Create(), System.Text.Encoding.UTF8.GetBytes(strHashThis), True)
+    End Function
+
+    Public Function MD5AA2Hash(ByVal strHashThis As String) As String
+        Return HexDigest(System.Security.Cryptography.MD5.Create(), System.Text.Encoding.UTF8.GetBytes(strHashThis), False)
+    End Function
+
+    Public Function MD5AB1Hash(ByVal strHashThis As String) As String
+        Return HexDigest(System.Security.Cryptography.MD5.Create(), System.Text.Encoding.Unicode.GetBytes(strHashThis), True)
+    End Function
+
+    Public Function MD5AB2Hash(ByVal strHashThis As String) As String
+        Return HexDigest(System.Security.Cryptography.MD5.Create(), System.Text.Encoding.Unicode.GetBytes(strHashThis), False)
+    End Function
+
+    Private Function HexDigest(ByVal oHash As System.Security.Cryptography.HashAlgorithm, ByVal bytData() As Byte, ByVal boolUpper As Boolean) As String
+        Dim strHex As String = ""
+        For Each bytOne As Byte In oHash.ComputeHash(bytData)
+            strHex = strHex & bytOne.ToString(If(boolUpper, "X2", "x2"))
+        Next
+        oHash.Dispose()
+        Return strHex
+    End Function
+
     '********************************************************
     'Purpose: To Get Hard disk serial No
     '

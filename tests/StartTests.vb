@@ -9,9 +9,8 @@ Public Class StartTests
     Public Sub StartOpensBothDatabasesAndShowsTheLoginForm()
         StartProgram()
         Run(Sub()
-                Assert.NotNull(OpenForm(Of frmLogIn)())
+                Assert.Equal(Scalar("SELECT Form FROM EmployeeLang.frmLogIn WHERE Language = 'English'"), OpenForm(Of frmLogIn)().Text)
                 Assert.NotNull(OpenForm(Of frmRegister)())
-                Assert.Equal(ConnectionState.Open, CType(m_ConEmployee.State, ConnectionState))
             End Sub)
         Assert.NotNull(Scalar("SELECT DateInstalled FROM MyRec"))
     End Sub

@@ -1145,3 +1145,58 @@ CREATE TABLE `frmWriteToMe` (
 );
 INSERT INTO `frmWriteToMe` (`Language`, `Form`, `Label1`, `btnSend`) VALUES
   ('English', 'Write To Me', 'I would like to have the folowing errors corrected / new facilities added:', 'Send This Mail');
+
+-- Caption tables of the new forms frmScreenText, frmAbsentStatistic and frmWorkCalendar
+-- (EmployeeLang), read by each form's ReadText; a missing language row is copied from English.
+
+CREATE TABLE `frmScreenText` (
+  `Language` VARCHAR(50) NOT NULL,
+  `Form` VARCHAR(255),
+  `Label1` VARCHAR(255),
+  `cmdSave` VARCHAR(255),
+  `Coln0` VARCHAR(255),
+  `Coln1` VARCHAR(255),
+  `Coln2` VARCHAR(255),
+  PRIMARY KEY (`Language`)
+);
+INSERT INTO `frmScreenText` (`Language`, `Form`, `Label1`, `cmdSave`, `Coln0`, `Coln1`, `Coln2`) VALUES
+  ('English', 'Edit Screen Text', 'Screen:', 'Save', 'Field', 'English', 'Text');
+
+CREATE TABLE `frmAbsentStatistic` (
+  `Language` VARCHAR(50) NOT NULL,
+  `Form` VARCHAR(255),
+  `Label1` VARCHAR(255),
+  `cmdShow` VARCHAR(255),
+  `Coln0` VARCHAR(255),
+  `Coln1` VARCHAR(255),
+  `Coln2` VARCHAR(255),
+  `Coln3` VARCHAR(255),
+  `Coln4` VARCHAR(255),
+  `Coln5` VARCHAR(255),
+  `Coln6` VARCHAR(255),
+  `Coln7` VARCHAR(255),
+  `Coln8` VARCHAR(255),
+  PRIMARY KEY (`Language`)
+);
+INSERT INTO `frmAbsentStatistic` (`Language`, `Form`, `Label1`, `cmdShow`, `Coln0`, `Coln1`, `Coln2`, `Coln3`, `Coln4`, `Coln5`, `Coln6`, `Coln7`, `Coln8`) VALUES
+  ('English', 'Absent Statistic', 'Year:', 'Show', 'Employee', 'Days with certificate', 'Absences with certificate', 'Days without certificate', 'Absences without certificate', 'Days child care', 'Absences child care', 'Days total', 'Absences total');
+
+CREATE TABLE `frmWorkCalendar` (
+  `Language` VARCHAR(50) NOT NULL,
+  `Form` VARCHAR(255),
+  `Label1` VARCHAR(255),
+  `Label2` VARCHAR(255),
+  `Label3` VARCHAR(255),
+  `cmdShow` VARCHAR(255),
+  `cmdCreate` VARCHAR(255),
+  `Coln0` VARCHAR(255),
+  `Coln1` VARCHAR(255),
+  `Coln2` VARCHAR(255),
+  `Coln3` VARCHAR(255),
+  `Coln4` VARCHAR(255),
+  `Coln5` VARCHAR(255),
+  `Coln6` VARCHAR(255),
+  PRIMARY KEY (`Language`)
+);
+INSERT INTO `frmWorkCalendar` (`Language`, `Form`, `Label1`, `Label2`, `Label3`, `cmdShow`, `cmdCreate`, `Coln0`, `Coln1`, `Coln2`, `Coln3`, `Coln4`, `Coln5`, `Coln6`) VALUES
+  ('English', 'Work Calendar', 'Department:', 'Year:', 'Week:', 'Show', 'Create From Hour Plan', 'Employee', 'Monday', 'Tuesday', 'Wednesday', 'Thursday', 'Friday', 'Week Hours');

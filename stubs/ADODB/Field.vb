@@ -22,6 +22,12 @@ Public Class Field
         End Set
     End Property
 
+    Public ReadOnly Property Name As String
+        Get
+            Return m_col.ColumnName
+        End Get
+    End Property
+
     Public Sub AppendChunk(ByVal Data As Object)
         Value = Data
     End Sub

@@ -374,6 +374,7 @@ Public Class frmAbsent
 
             List2.Items.Clear()
             List2_1.Items.Clear()
+            Frame1.Text = List1.SelectedItem
 
             If SelectAbsence() = True Then
 
@@ -484,6 +485,9 @@ Public Class frmAbsent
                     End If
                 End If
             Next
+            ' The last day added is the current row, so the date shown must be its date for
+            ' SaveAbsent.
+            txtDate.Text = List2.SelectedItem
 
             Label8.Enabled = False
             txtAbsentTo.Enabled = False

@@ -355,14 +355,6 @@ Public Class frmUpcomingCourses
             rsCoursesUpcomingParticipants.Open(strSql, , adOpenStatic, adLockPessimistic)
             rsCoursesUpcomingParticipants.MoveFirst()
 
-            With rsCoursesUpcomingParticipants 'add Participant of every Course in a different Line of the Table
-                Do While .EOF = False
-                    List3.Items.Add(.Fields("CoursesUpcomingParticipants").Value)
-                    List3_1.Items.Add(CLng(.Fields("LineCounter").Value))
-                    .MoveNext()
-                Loop
-            End With
-
             Return True
         Catch
             Err.Clear()
@@ -376,6 +368,8 @@ Public Class frmUpcomingCourses
             strSql = "SELECT * FROM CoursesUpcomingParticipants WHERE CLng(CoursesUpcomingID) ="
             strSql = strSql & Chr(34) & CLng(List1_1.SelectedItem) & Chr(34)
             rsCoursesUpcomingParticipants.Open(strSql, , adOpenStatic, adLockPessimistic)
+            List3.Items.Clear()
+            List3_1.Items.Clear()
             rsCoursesUpcomingParticipants.MoveFirst()
 
             'We need to store A,B,C instead of just ABC, because the join of the tables FirstName and SurName causes
@@ -421,11 +415,9 @@ Public Class frmUpcomingCourses
             strSql = "SELECT * FROM CoursesUpcomingFiles WHERE CLng(CoursesUpcomingID) ="
             strSql = strSql & Chr(34) & CLng(List1_1.SelectedItem) & Chr(34)
             rsCoursesUpcomingFiles.Open(strSql, , adOpenStatic, adLockPessimistic)
-            rsCoursesUpcomingFiles.MoveFirst()
-            ' Cleared only after MoveFirst succeeds. A course with no documents leaves the lists
-            ' as they were.
             List4.Items.Clear()
             List4_1.Items.Clear()
+            rsCoursesUpcomingFiles.MoveFirst()
             With rsCoursesUpcomingFiles
                 Do While .EOF = False
                     List4.Items.Add(.Fields("CoursesUpcomingFileName").Value)
@@ -520,11 +512,21 @@ Public Class frmUpcomingCourses
                     m_myStm.Open()
                     m_myStm.LoadFromFile(.FileName)
                     ' Writes into the current row of rsCoursesUpcomingFiles, which is the document
-                    ' SelectDocument loaded.
+                    ' SelectDocument loaded; with none chosen in List4, a new document of the course.
                     With rsCoursesUpcomingFiles
+                        If List4.SelectedIndex = -1 Then
+                            If Len(txtDocumentName.Text) = 0 Then txtDocumentName.Text = System.IO.Path.GetFileName(CMD1.FileName)
+                            .AddNew()
+                            .Fields("CoursesUpcomingID").Value = CLng(List1_1.SelectedItem)
+                            .Fields("CoursesUpcomingFileName").Value = txtDocumentName.Text
+                        End If
                         .Fields("CoursesUpcomingFile").Value = m_myStm.Read()
                         .Fields("CoursesUpcomingFileDocType").Value = strFileName
                         .Update()
+                        If List4.SelectedIndex = -1 Then
+                            List4.Items.Add(txtDocumentName.Text)
+                            List4_1.Items.Add(CLng(.Fields("LineCounter").Value))
+                        End If
                     End With
                     cmdShow.Enabled = True
                 End If
@@ -549,7 +551,7 @@ Public Class frmUpcomingCourses
             rsCoursesUpcomingFiles.Fields("CoursesUpcomingFileDocType").Value = strDocType
             rsCoursesUpcomingFiles.Update()
         End If
-        strFullFilename = m_Path & "TempFile." & strDocType
+        strFullFilename = m_Path & "\TempFile." & strDocType
         m_myStm = New ADODB.Stream   'open ADO stream
         m_myStm.Type = ADODB.StreamTypeEnum.adTypeBinary
         m_myStm.Open()
@@ -586,10 +588,13 @@ Public Class frmUpcomingCourses
         SaveCourse()
         ClearFields()
         SaveDocumentRec()
+        ClearDocFields()
         ' Copied before SelectCourse, which reads the LineCounter from List1_1.
         List1_1.SelectedIndex = List1.SelectedIndex
         List2.SelectedIndex = List1.SelectedIndex
         If SelectCourse() = True Then ShowCourse()
+        SelectDocuments()
+        SelectParticipants()
     End Sub
     Private Sub cmdMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMail.Click
         If Len(txtEmail.Text) = 0 Then Exit Sub
@@ -609,6 +614,7 @@ Public Class frmUpcomingCourses
 
     End Sub
     Private Sub cmdNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNew.Click
+        SaveCourse()
         With rsCoursesUpcoming
             .AddNew()
             .Fields("CoursesGroupID").Value = CLng(lstGroup0.SelectedItem)
@@ -686,6 +692,7 @@ Public Class frmUpcomingCourses
             txtDocumentName.Text = .Fields("CoursesUpcomingFileName").Value
             txtDocumentDescrip.Text = .Fields("CoursesUpcomingFileDescription").Value & ""
         End With
+        cmdShow.Enabled = True
     End Sub
     Private Sub SaveDocumentRec() 'Save
         ' Nothing is written when the name box is empty, which also covers the state right after
@@ -930,15 +937,16 @@ Public Class frmUpcomingCourses
                 If cPrint.pEndOfPage(0) Then
                     cPrint.pFooter("")
                     cPrint.pNewPage()
+                    .MoveNext()
                     Exit Do
                 End If
                 .MoveNext()
             Loop
-            .MoveFirst()
 
             If cPrint.HasMorePages = False Then
                 cPrint.pFooter("")
                 cPrint.pEndDoc()
+                .MoveFirst()
             End If
         End With
     End Sub
@@ -986,7 +994,7 @@ Public Class frmUpcomingCourses
 
         End With
         List3.Items.Add(cboEmployee.Text)
-        List3_1.Items.Add(CLng(lstEmployee.Text))
+        List3_1.Items.Add(CLng(rsCoursesUpcomingParticipants.Fields("LineCounter").Value))
 
     End Sub
     Private Sub cboEmployee_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboEmployee.SelectedIndexChanged
@@ -1011,6 +1019,7 @@ Public Class frmUpcomingCourses
             rsCoursesUpcomingFiles.Delete()
             List4.Items.RemoveAt(intIndex)
             List4_1.Items.RemoveAt(intIndex)
+            ClearDocFields()
         End If
 
     End Sub
@@ -1026,6 +1035,8 @@ Public Class frmUpcomingCourses
         InhaltAktuell = MsgBox(msg, Mszeile, Titelzeile)
         If InhaltAktuell = 6 Then 'YesNo = Yes
             Dim intIndex As Integer = List3.SelectedIndex
+            rsCoursesUpcomingParticipants.MoveFirst()
+            rsCoursesUpcomingParticipants.Find("LineCounter = " & List3_1.SelectedItem)
             rsCoursesUpcomingParticipants.Delete()
             List3.Items.RemoveAt(intIndex)
             List3_1.Items.RemoveAt(intIndex)

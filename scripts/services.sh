@@ -6,7 +6,7 @@
 set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
 var=${MASTEREMP_VAR:-/var/tmp/masteremp}
-mkdir -p "$var/mail" "$var/pdf" && chmod 1777 "$var/pdf"
+mkdir -p "$var/mail/new" "$var/mail/cur" "$var/mail/tmp" "$var/pdf" && chmod 1777 "$var/pdf"
 
 cat > /etc/mysql/mariadb.conf.d/90-masteremp.cnf <<'CNF'
 [mysqld]

@@ -61,9 +61,9 @@ Public Class MDIEmployee
                             intMonth = CInt(strMonth)
                             If intMonth2 = intMonth Then
                                 If intDay = intDay2 Then
-                                    ' frmBirthdays is the default instance, so every match writes
-                                    ' into the same form; after the loop it holds the last
-                                    ' matching employee.
+                                    ' A card of its own for each match (the default instance would
+                                    ' show only the last one).
+                                    Dim frmBirthdays As New frmBirthdays
                                     frmBirthdays.txtEmployeeID.Text = CLng(.Fields("UserCounter").Value)
                                     frmBirthdays.Text = .Fields("FirstName").Value & " " & .Fields("SurName").Value
                                     frmBirthdays.Show()

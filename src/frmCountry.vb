@@ -91,6 +91,8 @@ Public Class frmCountry
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         ' Deletes the current row of rsCountry, which is the country last loaded by SelectCountry.
         rsCountry.Delete(AffectEnum.adAffectCurrent)
+        ClearFields()
+        LoadList1()
         LoadList2()
     End Sub
 

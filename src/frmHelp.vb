@@ -34,7 +34,6 @@ Public Class frmHelp
             Loop
 
 Findlanguage:
-            .MoveFirst()
         End With
         rs1 = Nothing
     End Sub

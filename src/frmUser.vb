@@ -274,7 +274,7 @@ Public Class frmUser
 
         Try
             If rsCountry.State <> 0 Then rsCountry.Close()
-            strSql = "SELECT * FROM Department ORDER BY DepartmentText"
+            strSql = "SELECT * FROM Country ORDER BY Country"
             rsCountry.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             rsCountry.MoveFirst()
             cboCountry.Items.Clear()

@@ -1,4 +1,5 @@
-' The start, the log-in and the log-out, through the program's own main window and login form.
+' The start, the trial and the licence check, the log-in and the log-out, through the program's own
+' main window, register form and login form.
 <Collection("program")>
 Public Class StartTests
     Public Sub New()
@@ -6,13 +7,68 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub StartOpensBothDatabasesAndShowsTheLoginForm()
+    Public Sub FirstStartStoresTheInstallDateAndShowsTheTrial()
         StartProgram()
         Run(Sub()
                 Assert.Equal(Scalar("SELECT Form FROM EmployeeLang.frmLogIn WHERE Language = 'English'"), OpenForm(Of frmLogIn)().Text)
-                Assert.NotNull(OpenForm(Of frmRegister)())
+                Dim register = OpenForm(Of frmRegister)()
+                Assert.Equal("0", register.txtProgramUsed.Text)
+                Assert.Equal(Left(Hash(GetHDSerial("C:\") & "MasterEmp_Net"), 16), register.txtSoftwareCode.Text)
+                Assert.Equal(16, register.txtSoftwareCode.Text.Length)
+                Assert.True(register.cmdTrial.Enabled)
+                register.cmdTrial.PerformClick()
+                Pump()
+                Assert.Null(OpenForm(Of frmRegister)())
+                Assert.NotNull(OpenForm(Of MDIEmployee)())
+                Assert.NotNull(OpenForm(Of frmLogIn)())
             End Sub)
-        Assert.NotNull(Scalar("SELECT DateInstalled FROM MyRec"))
+        Assert.Equal(Today, CDate(Scalar("SELECT DateInstalled FROM MyRec")).Date)
+        Assert.Contains(Messages, Function(m) m.StartsWith("You can change to another screen language by:"))
+    End Sub
+
+    ' Installed 21 days ago the trial goes on; 22 days ago it has ended: the supplier is told by mail
+    ' and "Continue trial" is off. (Closing the register form then ends the program, not done here.)
+    <Theory>
+    <InlineData(21, True)>
+    <InlineData(22, False)>
+    Public Sub TrialEndsAfter21Days(days As Integer, goesOn As Boolean)
+        Scalar("UPDATE MyRec SET DateInstalled = NOW() - INTERVAL ? DAY", days)
+        Dim before = SinkMail.Files()
+        Try
+            StartProgram()
+            Run(Sub()
+                    Dim register = OpenForm(Of frmRegister)()
+                    Assert.Equal(CStr(days), register.txtProgramUsed.Text)
+                    Assert.Equal(goesOn, register.cmdTrial.Enabled)
+                    Assert.Equal(Not goesOn, m_ProgramInvalid)
+                End Sub)
+            Assert.DoesNotContain(Messages, Function(m) m.StartsWith("You can change to another screen language by:"))
+            Dim sent = SinkMail.Since(before)
+            If goesOn Then
+                Assert.Empty(sent)
+            Else
+                Dim m = Assert.Single(sent)
+                Assert.Contains("To: supplier@localhost", m)
+                Assert.Contains("have used the MasterEmp_Net program for more than 21 days!", m)
+            End If
+        Finally
+            SinkMail.KeepProgram()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StoredKeyThatDoesNotMatchDisablesTheMainWindow()
+        Scalar("UPDATE MyRec SET DateInstalled = NOW(), RegistrationKey = 'NOT-A-VALID-KEY'")
+        Try
+            StartProgram()
+            Run(Sub()
+                    Assert.False(OpenForm(Of MDIEmployee)().Enabled)
+                    Assert.False(OpenForm(Of frmRegister)().cmdTrial.Enabled)
+                End Sub)
+            Assert.Contains(Messages, Function(m) m.StartsWith("It look like you for some reason have got a wrong registration key in the database."))
+        Finally
+            SinkMail.KeepProgram()
+        End Try
     End Sub
 
     <Fact>
@@ -23,17 +79,43 @@ Public Class StartTests
                 Assert.EndsWith(" - Ada Admin", OpenForm(Of MDIEmployee)().Text)
                 Assert.Equal(1, m_intSecurity)
             End Sub)
-        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM EmployeeLogIn WHERE UserName = 'Ada Admin'"))
-        Run(Sub() OpenForm(Of MDIEmployee)().Close())
+        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM EmployeeLogIn WHERE UserName = 'Ada Admin' AND UserCounter = 1 AND DateIn = CURDATE()"))
+        Run(Sub() OpenForm(Of MDIEmployee)().ExitToolStripMenuItem.PerformClick())
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM EmployeeLogIn"))
-        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM EmployeeLogInOut WHERE UserName = 'Ada Admin' AND TimeOut IS NOT NULL"))
+        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM EmployeeLogInOut WHERE UserName = 'Ada Admin' AND UserCounter = 1 AND TimeOut IS NOT NULL"))
     End Sub
 
     <Fact>
     Public Sub WrongPasswordIsRefused()
         LogIn(password:="wrong")
-        Run(Sub() Assert.NotNull(OpenForm(Of frmLogIn)()))
+        Run(Sub()
+                Dim f = OpenForm(Of frmLogIn)()
+                Assert.NotNull(f)
+                Assert.Equal("", f.txtUserID.Text)
+            End Sub)
         Assert.Contains("invalid User Name or Password!", Messages)
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM EmployeeLogIn"))
     End Sub
 End Class
+
+' The SMTP sink's Maildir, and setting back what the trial-ended path leaves behind.
+Public Module SinkMail
+    Public ReadOnly Folder As String = "/var/tmp/masteremp/mail/new"
+
+    Public Function Files() As String()
+        Return If(IO.Directory.Exists(Folder), IO.Directory.GetFiles(Folder), New String() {})
+    End Function
+
+    ''' <summary>The messages stored since the given listing was taken.</summary>
+    Public Function Since(before As String()) As List(Of String)
+        Return Files().Except(before).Select(Function(f) IO.File.ReadAllText(f)).ToList()
+    End Function
+
+    ''' <summary>Clears the trial-ended state, so that closing the register form does not end the test runner.</summary>
+    Public Sub KeepProgram()
+        Run(Sub()
+                m_ProgramInvalid = False
+                m_TrialEnd = False
+            End Sub)
+    End Sub
+End Module

@@ -152,6 +152,8 @@ Public Class frmCountry
         ' Errors are ignored so that a recordset that never opened does not stop the others from
         ' closing.
         On Error Resume Next
+        ' Saves the last edit.
+        UpdateCountry()
         rsCountry.Close()
         rsLanguage.Close()
         rsMyRec.Close()

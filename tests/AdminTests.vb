@@ -238,7 +238,10 @@ Public Class AdminTests
                 Assert.Equal({"Norge", "United Kingdom"}, f.List2.Items.Cast(Of Object)().Select(Function(i) CStr(i)))
                 f.List2.SelectedItem = "United Kingdom"
                 Assert.Equal("GBX", f.Text2.Text)
+                f.Text5.Text = "UK"
+                f.Close()
             End Sub)
+        Assert.Equal("UK", Scalar("SELECT CountryFix FROM Country WHERE Country = 'United Kingdom'"))
         Assert.Equal("GBX", Scalar("SELECT Currency FROM Country WHERE Country = 'United Kingdom'"))
         Assert.Equal(1.5, Scalar("SELECT ExchangeRate FROM Country WHERE Country = 'United Kingdom'"))
         Assert.Equal("NOK", Scalar("SELECT Currency FROM Country WHERE Country = 'Norge'"))

@@ -1,6 +1,5 @@
 ' Stand-in for ADO (COM) doing the work on MariaDB: the Jet connection string's Data Source file
 ' name (EmployeeData, EmployeeLang) names the database; the server comes from MASTEREMP_MYSQL.
-Imports MySqlConnector
 
 Public Class Connection
     Public Property ConnectionString As String

@@ -1,8 +1,6 @@
 ' Stand-in for ADO (COM) doing the work on MariaDB: a Recordset is a static cursor over a
 ' DataTable filled at Open; AddNew, Update and Delete write through MySqlDataAdapter and
 ' MySqlCommandBuilder.
-Imports System.Globalization
-Imports MySqlConnector
 
 Public Class Recordset
     Private Const NoRecord As String = "Either BOF or EOF is True, or the current record has been deleted. Requested operation requires a current record."

@@ -1,6 +1,5 @@
 ' Stand-in for ADO (COM): an ADODB.Stream kept in memory, for files and pictures stored in
 ' MariaDB.
-Imports System.IO
 
 Public Class Stream
     Private m_data As MemoryStream

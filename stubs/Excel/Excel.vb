@@ -1,6 +1,4 @@
 ' Stand-in for Microsoft Excel's interop assembly (Microsoft.Office.Interop.Excel): only the members MasterEmp calls. It keeps the cell values written and, once Excel is visible, writes the sheet to a text file.
-Imports System.IO
-Imports System.Runtime.InteropServices
 
 Namespace Microsoft.Office.Interop.Excel
 

@@ -1,7 +1,4 @@
 ' Stand-in for System.Management (WMI, which Mono lacks): only Win32_LogicalDisk's VolumeSerialNumber, as modEmployee.GetHDSerial reads it, taken from this machine's identifier.
-Imports System.IO
-Imports System.Security.Cryptography
-Imports System.Text
 
 Namespace System.Management
 

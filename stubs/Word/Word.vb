@@ -1,7 +1,4 @@
 ' Stand-in for Microsoft Word's interop assembly (Microsoft.Office.Interop.Word): only the members MasterEmp calls. It keeps the text and table cells written and, once Word is visible, writes them to a text file.
-Imports System.IO
-Imports System.Runtime.InteropServices
-Imports System.Text
 
 Namespace Microsoft.Office.Interop.Word
 

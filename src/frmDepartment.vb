@@ -13,6 +13,9 @@ Public Class frmDepartment
     Private rsDepartment As Recordset
     Private rsDepartmentStructure As Recordset
     Private rsEmployee As Recordset
+    Private rsPrint As Recordset
+    Private cPrint As New cPrintClass
+    Private WithEvents mPD As New System.Drawing.Printing.PrintDocument
 
     Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnHelp.Click
         With frmHelp
@@ -31,8 +34,9 @@ Public Class frmDepartment
         ReadText()
         If SelectDepartments() = True Then
             LoadList1()
-            ' boolFirst is still True here, so the SelectedIndexChanged raised by this line
-            ' returns early and nothing is saved or shown.
+            ' boolFirst is cleared first, so the SelectedIndexChanged raised by this line shows the
+            ' first department.
+            boolFirst = False
             List1.SelectedIndex = 0
         End If
 
@@ -130,7 +134,7 @@ Public Class frmDepartment
             .Fields("DepartmentNumber").Value = Me.txtNumber.Text
             .Fields("DepartmentText").Value = Me.txtName.Text
             .Fields("DepartmentResponsible").Value = Me.cboHead.Text
-            .Fields("DepartmentResponsibleID").Value = Me.txtHeadID.Text
+            .Fields("DepartmentResponsibleID").Value = Val(Me.txtHeadID.Text)
             .Update()
         End With
     End Sub
@@ -217,17 +221,20 @@ Public Class frmDepartment
         txtNumber.Focus()
     End Sub
     Private Sub txtName_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtName.LostFocus
-        If boolNewRecord = True Then
+        ' Focus set back to an empty number passes through here first; nothing is added then.
+        If boolNewRecord = True And Len(txtNumber.Text) <> 0 Then
             With rsDepartment
                 .AddNew()
                 .Fields("DepartmentNumber").Value = CLng(txtNumber.Text)
                 .Fields("DepartmentText").Value = txtName.Text
                 .Update()
                 .MoveLast()
+                List1_1.Items.Add(CLng(.Fields("LineCounter").Value))
+                cboDepartment.Items.Add(txtNumber.Text & " - " & txtName.Text)
+                lstDepartment.Items.Add(CLng(.Fields("LineCounter").Value))
             End With
 
             List1.Items.Add(txtName.Text)
-            List1_1.Items.Add(CLng(txtNumber.Text))
 
             boolNewRecord = False
         End If
@@ -260,7 +267,10 @@ Public Class frmDepartment
         response = MsgBox(msg, msgStyle, myTitle)
         If response = 6 Then
             rsDepartment.Delete()
-            If SelectDepartments() = True Then ShowDepartment()
+            ClearFields()
+            SelectDepartments()
+            LoadList1()
+            List1.SelectedIndex = 0
         End If
     End Sub
     Private Sub List1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles List1.SelectedIndexChanged
@@ -395,5 +405,41 @@ Public Class frmDepartment
     End Sub
     Private Sub cmdTree_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdTree.Click
         frmDepartmentTree.Show()
+    End Sub
+    ''' <summary>
+    ''' Shows the department list (number, name, manager) in a print preview, from which it can be
+    ''' printed.
+    ''' </summary>
+    Private Sub cmdPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdPrint.Click
+        UpdateDepartment()
+        Dim dlg As New System.Windows.Forms.PrintPreviewDialog
+        dlg.Document = mPD
+        dlg.ShowDialog()
+    End Sub
+    Private Sub mPD_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles mPD.BeginPrint
+        cPrint.pStartDoc()
+        rsPrint = New ADODB.Recordset
+        rsPrint.Open("SELECT * FROM Department ORDER BY DepartmentNumber", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
+    End Sub
+    Private Sub mPD_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles mPD.PrintPage
+        cPrint.PrintPage = e
+        cPrint.FontBold = True
+        cPrint.pPrint(Me.Text)
+        cPrint.FontBold = False
+        Do While Not rsPrint.EOF
+            cPrint.pPrint(rsPrint.Fields("DepartmentNumber").Value, 30, True)
+            cPrint.pPrint(rsPrint.Fields("DepartmentText").Value, 130, True)
+            cPrint.pPrint(rsPrint.Fields("DepartmentResponsible").Value, 430)
+            rsPrint.MoveNext()
+            ' A full page ends here; the next PrintPage goes on from the next department.
+            If cPrint.pEndOfPage() And Not rsPrint.EOF Then
+                cPrint.pFooter()
+                cPrint.pNewPage()
+                Exit Sub
+            End If
+        Loop
+        cPrint.pFooter()
+        cPrint.pEndDoc()
+        rsPrint.Close()
     End Sub
 End Class

@@ -99,6 +99,11 @@ Public Class frmCarrier
         End Try
     End Sub
 
+    Private Sub frmCarrier_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Saves the last edit.
+        SaveCarrier()
+    End Sub
+
     Private Sub List1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List1.SelectedIndexChanged
         ' The edits must be saved before SelectCarrier reopens rsCarrier, or they would be lost.
         Call SaveCarrier()

@@ -10,9 +10,8 @@ Public Class frmBank
     End Sub
 
     ''' <summary>
-    ''' Set True in Load and cleared at the end of the first Activated. While True, SaveBank and
-    ''' List1 selection changes do nothing, so filling the list during startup neither saves nor
-    ''' reloads a record.
+    ''' Set True in Load and cleared in the first Activated before the list is filled. While True,
+    ''' SaveBank and List1 selection changes do nothing.
     ''' </summary>
     Private boolFirst As Boolean 'flag to eliminate the activate event
     Dim strSql As String
@@ -44,11 +43,11 @@ Public Class frmBank
         If boolFirst = False Then Exit Sub
         LoadCountry()
         ReadText()
+        boolFirst = False
         If SelectBank() Then
             LoadList1()
             List1.SelectedIndex = 0
         End If
-        boolFirst = False
     End Sub
 
     Private Sub frmBank_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -326,6 +325,8 @@ Public Class frmBank
         If m_disMsg = 6 Then
             ' Deletes the row SelectBankRecord left current, then reloads the full list.
             rsBank.Delete(AffectEnum.adAffectCurrent)
+            ' Cleared so that SaveBank does not write the deleted bank again.
+            ClearFields()
             List1.Items.Clear()
             List1_1.Items.Clear()
             If SelectBank() Then
@@ -355,7 +356,7 @@ Public Class frmBank
         If Len(txtEmail.Text) = 0 Then Exit Sub
         Dim m_Process As New Process
         Try
-            m_Process.StartInfo.FileName = txtEmail.Text
+            m_Process.StartInfo.FileName = "mailto:" & txtEmail.Text
             m_Process.Start()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
@@ -368,7 +369,7 @@ Public Class frmBank
         If Len(txtContactEmail.Text) = 0 Then Exit Sub
         Dim m_Process As New Process
         Try
-            m_Process.StartInfo.FileName = txtContactEmail.Text
+            m_Process.StartInfo.FileName = "mailto:" & txtContactEmail.Text
             m_Process.Start()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")

@@ -45,7 +45,7 @@ Public Class frmCompanyHolidays
 
             strSql = "SELECT * FROM CompanyHoliday WHERE Year(DateHoliday) ="
             ' CInt fails on non-numeric text, and MoveFirst fails when the year has no rows, so
-            ' both return False and the lists keep their previous entries.
+            ' both return False and the lists, cleared by the caller, stay empty.
             strSql = strSql & """" & CInt(txtYear.Text) & """"
             strSql = strSql & " ORDER BY DateHoliday"
             rsHoliday.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
@@ -97,7 +97,7 @@ Public Class frmCompanyHolidays
         If boolFirst Then Exit Sub
         On Error Resume Next
         rsTmp = rsHoliday
-        rsTmp.Fields("DateHoliday").Value = Format(txtHolidayFrom.Text, m_strDateFormat)
+        rsTmp.Fields("DateHoliday").Value = Format(CDate(txtHolidayFrom.Text), m_strDateFormat)
         rsTmp.Fields("HolidayReason").Value = txtReason.Text
         rsTmp.Fields("HoursHoliday").Value = txtHours.Text
         rsTmp.Update()
@@ -146,6 +146,11 @@ Public Class frmCompanyHolidays
 
     End Sub
 
+    Private Sub frmCompanyHolidays_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Saves the last edit.
+        SaveHoliday()
+    End Sub
+
     Private Sub List1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles List1.SelectedIndexChanged
         ' Saving must come before SelectHoliday reopens rsHoliday, or the edits would be lost with
         ' the old row.
@@ -164,6 +169,9 @@ Public Class frmCompanyHolidays
 
         On Error Resume Next
 
+        ' The holiday shown is saved first, so its fields do not go into the new one.
+        SaveHoliday()
+        ClearFields()
         If rsHoliday.State = ADODB.ObjectStateEnum.adStateClosed Then
             strSql = "SELECT * FROM CompanyHoliday"
             rsHoliday.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
@@ -220,6 +228,8 @@ Public Class frmCompanyHolidays
     End Sub
 
     Private Sub txtYear_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtYear.TextChanged
+        List1.Items.Clear()
+        List1_1.Items.Clear()
         If SelectHolidays() Then
             LoadList1()
         End If

@@ -158,7 +158,7 @@ CREATE TABLE Holiday (
 
 CREATE TABLE CompanyHoliday (
     LineCounter INT AUTO_INCREMENT PRIMARY KEY,
-    DateHoliday DATETIME, HolidayReason VARCHAR(255), HoursHoliday DOUBLE DEFAULT 0
+    DateHoliday DATETIME, HolidayReason VARCHAR(255), HoursHoliday DOUBLE NOT NULL DEFAULT 0
 );
 
 CREATE TABLE ToDo (

@@ -167,7 +167,7 @@ Public Class frmEmailGroup
         If Not boolGridDirty Then Exit Sub
 
         With rsEMailGroupParticipants
-            .MoveFirst()
+            If Not (.BOF And .EOF) Then .MoveFirst()
 
             'DeleteAll
             Do While Not .EOF
@@ -175,12 +175,12 @@ Public Class frmEmailGroup
                 .MoveNext()
             Loop
 
-            'Add new
-            For I = 0 To Grid1.RowCount - 1
+            'Add new (the last grid row is the empty new-row placeholder)
+            For I = 0 To Grid1.RowCount - 2
                 .AddNew()
 
                 .Fields("GroupID").Value = CLng(List1_1.SelectedItem)
-                .Fields("GroupName").Value = CStr(List1.SelectedItem)
+                .Fields("GroupName").Value = CStr(Grid1.Rows(I).Cells(0).Value)
                 .Fields("UserCounter").Value = Me.Grid1.Rows(I).Cells(1).Value
                 .Fields("GroupParticipantFirstName").Value = CStr(Grid1.Rows(I).Cells(2).Value)
                 .Fields("GroupParticipantSurName").Value = CStr(Grid1.Rows(I).Cells(3).Value)
@@ -407,6 +407,8 @@ Public Class frmEmailGroup
                 .MoveLast()
                 List2.Items.Add(txtGroupName2.Text)
                 List2_1.Items.Add(CLng(.Fields("GroupID").Value))
+                List1.Items.Add(txtGroupName2.Text)
+                List1_1.Items.Add(CLng(.Fields("GroupID").Value))
                 ' Selecting the new entry raises List2_SelectedIndexChanged, which reopens
                 ' rsEMailGroup on this group alone.
                 List2.SelectedIndex = List2.Items.Count - 1
@@ -438,6 +440,10 @@ Public Class frmEmailGroup
 
             If SelectGroups() Then
                 LoadList2()
+                ' Tab 1 is listed anew; its grid is saved and emptied first.
+                If boolGridDirty Then SaveRecordset()
+                Grid1.Rows.Clear()
+                LoadList1()
                 List2.SelectedIndex = 0
             End If
         End If

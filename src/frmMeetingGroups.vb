@@ -200,11 +200,12 @@ Public Class frmMeetingGroups
                 .MoveNext()
 
             Loop
-            For intLoop = 0 To Me.Grid1.RowCount - 1
+            ' The last grid row is the empty new-row placeholder.
+            For intLoop = 0 To Me.Grid1.RowCount - 2
 
                 .AddNew()
                 .Fields("GroupID").Value = CLng(Me.List1_1.SelectedItem)
-                .Fields("GroupName").Value = CStr(Me.List1.SelectedItem)
+                .Fields("GroupName").Value = CStr(Me.Grid1.Rows(intLoop).Cells(0).Value)
                 .Fields("UserCounter").Value = Me.Grid1.Rows(intLoop).Cells(1).Value
                 .Fields("FirstName").Value = CStr(Me.Grid1.Rows(intLoop).Cells(2).Value)
                 .Fields("SurName").Value = CStr(Me.Grid1.Rows(intLoop).Cells(3).Value)
@@ -361,7 +362,7 @@ Public Class frmMeetingGroups
             Me.Grid1.Rows(intRow).Cells(1).Value = .Fields("UserCounter").Value
             Me.Grid1.Rows(intRow).Cells(2).Value = .Fields("FirstName").Value
             Me.Grid1.Rows(intRow).Cells(3).Value = .Fields("SurName").Value
-            Me.Grid1.Rows(intRow).Cells(4).Value = .Fields("InternalPhoneNo").Value
+            Me.Grid1.Rows(intRow).Cells(4).Value = .Fields("InternalPhoneNo").Value & ""
             Me.Grid1.Rows(intRow).Cells(5).Value = .Fields("EMail").Value
         End With
         Me.boolGridDirty = True
@@ -416,6 +417,8 @@ Public Class frmMeetingGroups
                 Me.List2.Items.Add(Me.txtGroupName2.Text)
                 ' GroupID is read back after Update, so it comes from the database.
                 Me.List2_1.Items.Add(CLng(.Fields("GroupID").Value))
+                Me.List1.Items.Add(Me.txtGroupName2.Text)
+                Me.List1_1.Items.Add(CLng(.Fields("GroupID").Value))
                 ' This fires List2_SelectedIndexChanged, which reloads rsMeetingGroup to this
                 ' group.
                 Me.List2.SelectedIndex = Me.List2.Items.Count - 1
@@ -438,6 +441,10 @@ Public Class frmMeetingGroups
             List2_1.Items.Clear()
             If SelectGroups() Then
                 LoadList2()
+                ' Tab 1 is listed anew; its grid is saved and emptied first.
+                If boolGridDirty Then SaveRecordset()
+                Me.Grid1.Rows.Clear()
+                LoadList1()
                 List2.SelectedIndex = 0
             End If
         End If

@@ -713,6 +713,7 @@ Public Class frmUpcomingCourses
 #Region " Print Courses "
     Private Sub WriteCourse()
         Dim strParticipants As String
+        On Error Resume Next
         WriteHeading()
         ' Word table rows are 1-based. oTable2 has one row per record of rsCoursesUpcoming, so the
         ' count here must match.

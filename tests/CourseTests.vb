@@ -21,6 +21,40 @@ Public Class CourseTests
         GetType(DateTimePicker).GetMethod("OnCloseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(picker, {EventArgs.Empty})
     End Sub
 
+    ' Runs act on the next shown form whose type name contains name (the print, file and preview
+    ' dialogs are modal, so this runs from a timer while they wait).
+    Private Shared Sub OnDialog(name As String, act As Action(Of Form))
+        Dim t As New Timer With {.Interval = 100}
+        Dim seen As Integer
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name.Contains(name))
+                               If d Is Nothing Then Return
+                               seen += 1
+                               If seen < 3 Then Return
+                               t.Stop()
+                               act(d)
+                           End Sub
+        t.Start()
+    End Sub
+
+    ' What the desktop opener stand-in was asked to open since the given line count.
+    Private Shared Function Opened(Optional since As Integer = 0) As String()
+        Dim file = "/var/tmp/masteremp/opened.txt"
+        If Not IO.File.Exists(file) Then Return {}
+        Return IO.File.ReadAllLines(file).Skip(since).ToArray()
+    End Function
+
+    ' The text of the Word or Excel stand-in's newest output file in a fresh output folder.
+    Private Shared Function NewOfficeFolder() As String
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "w9-office-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("MASTEREMP_OFFICE_OUT", folder)
+        Return folder
+    End Function
+
+    Private Shared Function OfficeText(folder As String) As String
+        Return IO.File.ReadAllText(IO.Directory.GetFiles(folder).OrderBy(Function(f) f).Last())
+    End Function
+
     Private Shared Function AddEmployee(first As String, sur As String, Optional user As String = Nothing, Optional security As Integer = 1) As Integer
         Scalar("INSERT INTO Employee (UserID, IDThisSystem, FirstName, SurName, Department, DepartmentName, PositionInCompany, SecurityLevel, EvaluationTypeNo) VALUES (?, ?, ?, ?, 1, 'Administration', 'Clerk', ?, 1)", user, user, first, sur, security)
         Return CInt(Scalar("SELECT MAX(UserCounter) FROM Employee"))
@@ -119,5 +153,165 @@ Public Class CourseTests
                 Assert.Null(OpenForm(Of frmAbsentStatistic)())
             End Sub)
         Assert.Equal(2, Messages.Where(Function(m) m = "Sorry, your security is not heigh enough to see this menu item!").Count())
+    End Sub
+
+    ' A course with the fields a user fills in; the first New of a fresh group.
+    Private Shared Sub NewCourse(f As frmUpcomingCourses, name As String, supplier As String)
+        f.cmdNew.PerformClick()
+        f.txtName.Text = name
+        f.txtSupplier.Text = supplier
+        f.txtDuration.Text = "2"
+        f.cboDimension.Text = "Days"
+        f.txtCost.Text = "12500"
+        f.cboCurrency.Text = "GBP"
+    End Sub
+
+    ' Types the path into the open file dialog's File name box and presses Open.
+    Private Shared Sub ChooseFile(path As String)
+        OnDialog("DialogForm", Sub(d)
+                                   d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                                   d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpcomingCoursesAreKeptWithDocumentsParticipantsAndPrinted()
+        AddEmployee("Bob", "Baker")
+        Dim doc = IO.Path.Combine(IO.Path.GetTempPath(), "w9-agenda.txt")
+        IO.File.WriteAllText(doc, "Agenda: bandages")
+        Dim office = NewOfficeFolder()
+        LogIn()
+        Run(Sub()
+                OpenForm(Of MDIEmployee)().ToolStripButton4.PerformClick()
+                Dim f = Active(Of frmUpcomingCourses)()
+                f.cboGroup0.SelectedIndex = 0
+                NewCourse(f, "First aid", "Red Cross")
+                f.txtEmail.Text = "courses@redcross.example"
+                NewCourse(f, "Fire safety", "Fire Brigade")
+                f.List1.SelectedIndex = 0
+                Assert.Equal("Red Cross", f.txtSupplier.Text)
+                f.txtLocation.Text = "Hall B"
+                f.TabControl1.SelectedTab = f.TabPage3
+                f.cboEmployee.SelectedIndex = f.cboEmployee.Items.IndexOf("Bob Baker")
+                f.cmdAddEmployee.PerformClick()
+                f.cboEmployee.SelectedIndex = f.cboEmployee.Items.IndexOf("Ada Admin")
+                f.cmdAddEmployee.PerformClick()
+                f.List3.SelectedIndex = 0
+                Answers.Enqueue(DialogResult.Yes)
+                f.cmdDelteParticipants.PerformClick()
+                f.TabControl1.SelectedTab = f.TabPage2
+                f.txtDocumentName.Text = "Agenda"
+                ChooseFile(doc)
+                f.cmdOpen.PerformClick()
+                f.List1.SelectedIndex = 1
+                Assert.Equal(0, f.List3.Items.Count + f.List4.Items.Count)
+                f.List1.SelectedIndex = 0
+                Assert.Equal({"Ada Admin"}, f.List3.Items.Cast(Of String)())
+                Assert.Equal({"Agenda"}, f.List4.Items.Cast(Of String)())
+                f.List4.SelectedIndex = 0
+                f.cmdShow.PerformClick()
+                Assert.Equal("Agenda: bandages", IO.File.ReadAllText(IO.Path.Combine(m_Path, "TempFile.txt")))
+                f.TabControl1.SelectedTab = f.TabPage1
+                f.cmdPrint.PerformClick()
+                f.chk2.Checked = True
+                f.cmdStartPrint.PerformClick()
+                f.List1.SelectedIndex = 1
+                Answers.Enqueue(DialogResult.Yes)
+                f.cmdDelete.PerformClick()
+                Assert.Equal(1, f.List1.Items.Count)
+            End Sub)
+        Assert.Equal("Red Cross|Hall B|2|Days|12500|GBP|courses@redcross.example", Scalar("SELECT CONCAT_WS('|', CourseCompany, CourseWhere, CourseDuration, CourseDurationDim, CourseCost, CourseCostDim, CourseEmail) FROM CoursesUpcoming"))
+        Assert.Equal("Ada Admin", Scalar("SELECT GROUP_CONCAT(CoursesUpcomingParticipants) FROM CoursesUpcomingParticipants"))
+        Assert.Equal("Agenda txt 16", Scalar("SELECT CONCAT_WS(' ', CoursesUpcomingFileName, CoursesUpcomingFileDocType, LENGTH(CoursesUpcomingFile)) FROM CoursesUpcomingFiles"))
+        Dim word = OfficeText(office)
+        Assert.Contains("Upcoming Courses", word)
+        Assert.Matches("First aid\tRed Cross\t2 Days\t\t12,500 GBP\tAda Admin", word)
+        Assert.Matches("Fire safety\tFire Brigade\t2 Days\t\t12,500 GBP\t\n", word)
+    End Sub
+
+    ' Answers the print dialog with its accept button; then draws the document of the print preview
+    ' twice more, as its Print button and a second preview do, and closes it. Returns the page
+    ' counts of those two runs.
+    Private Shared Function PreviewPages(start As Action) As Integer()
+        Dim pages As New List(Of Integer)
+        Run(Sub()
+                OnDialog("DialogForm", Sub(d) d.AcceptButton.PerformClick())
+                OnDialog("PrintPreviewDialog", Sub(d)
+                                                   Dim doc = DirectCast(d, PrintPreviewDialog).Document
+                                                   For i = 1 To 2
+                                                       Dim preview As New Drawing.Printing.PreviewPrintController
+                                                       doc.PrintController = preview
+                                                       doc.Print()
+                                                       pages.Add(preview.GetPreviewPageInfo().Length)
+                                                   Next
+                                                   d.Close()
+                                               End Sub)
+                start()
+            End Sub)
+        Return pages.ToArray()
+    End Function
+
+    <Fact>
+    Public Sub CoursePrintPreviewGoesOnOverAPageBreak()
+        For i = 1 To 60
+            Scalar("INSERT INTO CoursesUpcoming (CoursesGroupID, CoursesGroupName, CourseDate, CourseName, CourseCompany) VALUES (1, 'General', ?, ?, 'Supplier')", #1/1/2027#.AddDays(i), "Course " & i.ToString("00"))
+        Next
+        LogIn()
+        Run(Sub()
+                OpenForm(Of MDIEmployee)().ToolStripButton4.PerformClick()
+                Dim f = Active(Of frmUpcomingCourses)()
+                f.cboGroup0.SelectedIndex = 0
+                f.cmdPrint.PerformClick()
+            End Sub)
+        Assert.Equal({2, 2}, PreviewPages(Sub() OpenForm(Of frmUpcomingCourses)().cmdStartPrint.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub CourseDeleteAnsweredNoKeepsItAndAnEmptyGroupPrintsAnEmptyTable()
+        Dim office = NewOfficeFolder()
+        Scalar("INSERT INTO CoursesGroups (CourseGroupID, CourseGroupName, Language) VALUES (2, 'Safety', 'English')")
+        LogIn()
+        Run(Sub()
+                OpenForm(Of MDIEmployee)().ToolStripButton4.PerformClick()
+                Dim f = Active(Of frmUpcomingCourses)()
+                f.cboGroup0.SelectedIndex = 0
+                f.cmdNew.PerformClick()
+                f.List1.SelectedIndex = 0
+                Answers.Enqueue(DialogResult.No)
+                f.cmdDelete.PerformClick()
+                Assert.Equal(1, f.List1.Items.Count)
+                f.cboGroup0.SelectedIndex = 1
+                f.cmdPrint.PerformClick()
+                f.radBut2.Checked = True
+                f.chk2.Checked = True
+                f.cmdStartPrint.PerformClick()
+            End Sub)
+        Assert.Contains("Do you really want to delete this comming Course ?", Messages)
+        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM CoursesUpcoming"))
+        Assert.EndsWith("Course Participants" & vbLf, OfficeText(office))
+    End Sub
+
+    <Fact(Skip:="Debian's Mono 6.8 finds xdg-open but never runs it for a shell start (Process.Start says ""Cannot find the specified file""; mono/mono#19836)")>
+    Public Sub SupplierMailWebPageAndDocumentGoToTheDesktopOpener()
+        Dim doc = IO.Path.Combine(IO.Path.GetTempPath(), "w9-agenda.txt")
+        IO.File.WriteAllText(doc, "Agenda: bandages")
+        Dim before = Opened().Length
+        LogIn()
+        Run(Sub()
+                OpenForm(Of MDIEmployee)().ToolStripButton4.PerformClick()
+                Dim f = Active(Of frmUpcomingCourses)()
+                f.cboGroup0.SelectedIndex = 0
+                NewCourse(f, "First aid", "Red Cross")
+                f.txtEmail.Text = "courses@redcross.example"
+                f.txtInternet.Text = "http://www.redcross.example/"
+                f.cmdMail.PerformClick()
+                f.cmdInternet.PerformClick()
+                f.TabControl1.SelectedTab = f.TabPage2
+                ChooseFile(doc)
+                f.cmdOpen.PerformClick()
+                f.cmdShow.PerformClick()
+                Pump(1000)
+            End Sub)
+        Assert.Equal({"mailto:courses@redcross.example", "http://www.redcross.example/", IO.Path.Combine(m_Path, "TempFile.txt")}, Opened(before))
     End Sub
 End Class

@@ -23,6 +23,7 @@ Public Class frmCourseEvaluation
     Dim Range As Word.Range, Doc As Word.Document
     Dim abBytes() As Byte, memStream As MemoryStream, curPicture As Bitmap
     Dim cPrint As New cPrintClass
+    Dim intPage As Integer, ePage As PrintPageEventArgs
     Private WithEvents mPD As New PrintDocument
     Dim xlApp As Excel.Application, xlBook As Excel.Workbook
     Dim rsEmployee As ADODB.Recordset, rsMyRec As ADODB.Recordset
@@ -36,7 +37,7 @@ Public Class frmCourseEvaluation
     ''' </summary>
     Private Sub PrintLine()
         On Error Resume Next
-        cPrint.pPrint(rsEmployee.Fields("FirstName").Value & " " & rsEmployee.Fields("SurName").Value, 0.3!, True)
+        cPrint.pPrint(rsEmployee.Fields("FirstName").Value & " " & rsEmployee.Fields("SurName").Value, 30, True)
         cPrint.pRightJust(lngEmp1, 250, True)
         cPrint.pRightJust(lngEmp2, 400, True)
         cPrint.pRightJust(lngEmp3, 560, True)
@@ -52,8 +53,9 @@ Public Class frmCourseEvaluation
     End Sub
 
     ''' <summary>
-    ''' The preview opens only after the user confirms the print dialog, and the page is forced to
-    ''' portrait. The preview raises BeginPrint and PrintPage, which run PrintCompany.
+    ''' The preview opens only after the user confirms the print dialog, and the page is turned to
+    ''' landscape for the columns up to x = 1000. The preview raises BeginPrint and PrintPage, which
+    ''' run PrintCompany.
     ''' </summary>
     Private Sub PrintPreview()
         ' With Print Preview
@@ -70,7 +72,7 @@ Public Class frmCourseEvaluation
             bDL = (.ShowDialog = DialogResult.OK)
         End With
         If bDL Then
-            mPD.DefaultPageSettings.Landscape = False
+            mPD.DefaultPageSettings.Landscape = True
             Dim y As New PrintPreviewDialog
             With y
                 .WindowState = FormWindowState.Maximized
@@ -159,7 +161,7 @@ Public Class frmCourseEvaluation
             If RadioButton3.Checked Then
                 If Year(rsJobHistory.Fields("PeriodFrom").Value) <= CInt(txtFromYear.Text) Then
                     If boolLeft Then
-                        If intLeft >= (Year(CDate(txtFromYear.Text))) Then lngEmp5 = lngEmp5 + CInt(rsJobHistory.Fields("JoblEvaluationKey").Value)
+                        If intLeft >= CInt(txtFromYear.Text) Then lngEmp5 = lngEmp5 + CInt(rsJobHistory.Fields("JoblEvaluationKey").Value)
                     Else
                         If intCommenced <= CInt(txtFromYear.Text) Then lngEmp5 = lngEmp5 + CInt(rsJobHistory.Fields("JoblEvaluationKey").Value)
                     End If
@@ -352,6 +354,8 @@ Public Class frmCourseEvaluation
     ''' </summary>
     Private Sub PrintHeading()
         On Error Resume Next
+        ' A new page: only the one this PrintPage event prints is drawn on the paper.
+        If cPrint.PageNumber = intPage Then cPrint.PrintPage = ePage Else cPrint.PrintPage = New PrintPageEventArgs(Graphics.FromImage(New Bitmap(1, 1)), ePage.MarginBounds, ePage.PageBounds, ePage.PageSettings)
         If RadioButton3.Checked Then
             strDateFrom = txtFromYear.Text
             strDateTo = txtToYear.Text
@@ -367,7 +371,7 @@ Public Class frmCourseEvaluation
         cPrint.pPrint(rsMyRec.Fields("Zip").Value & " " & rsMyRec.Fields("Town").Value, 30, False)
         cPrint.pPrint("", -1, False)
         If RadioButton1.Checked Then
-            cPrint.pPrint(rsLanguage.Fields("HeadLine1").Value & " - " & RadioButton1.Text, 0.3!, False)
+            cPrint.pPrint(rsLanguage.Fields("HeadLine1").Value & " - " & RadioButton1.Text, 30, False)
         Else
             cPrint.pPrint(rsLanguage.Fields("HeadLine1").Value & " - " & RadioButton2.Text & ": " & cboDepartment.Text, 30, False)
         End If
@@ -407,6 +411,8 @@ Public Class frmCourseEvaluation
                 If Not CBool(.Fields("PartTimeWork").Value) Then
                     boolFound = False
                     boolLeft = False
+                    lngEmp1 = 0 : lngEmp2 = 0 : lngEmp3 = 0
+                    lngEmp4 = 0 : lngEmp5 = 0 : lngEmp6 = 0
                     intLeft = Year(Now)
                     If IsDate(.Fields("DateCommenced").Value) Then
                         intCommenced = Year(.Fields("DateCommenced").Value)
@@ -415,7 +421,7 @@ Public Class frmCourseEvaluation
                     End If
                     If .Fields("LeftCompany").Value Then
                         boolLeft = True
-                        intLeft = Year(.Fields("DateLeftCompany").Value)
+                        If IsDate(.Fields("DateLeftCompany").Value) Then intLeft = Year(.Fields("DateLeftCompany").Value) Else intLeft = 0
                         Debug.Print(rsEmployee.Fields("FirstName").Value & " " & rsEmployee.Fields("SurName").Value & ":  " & .Fields("DateLeftCompany").Value & "=  " & intLeft)
                     End If
 
@@ -528,10 +534,10 @@ Public Class frmCourseEvaluation
             Do While .EOF = False
                 boolLeft = False
                 intLeft = Year(Now)
-                intCommenced = Year(.Fields("DateCommenced").Value)
+                If IsDate(.Fields("DateCommenced").Value) Then intCommenced = Year(.Fields("DateCommenced").Value) Else intCommenced = 0
                 If .Fields("LeftCompany").Value Then
                     boolLeft = True
-                    intLeft = Year(.Fields("DateLeftCompany").Value)
+                    If IsDate(.Fields("DateLeftCompany").Value) Then intLeft = Year(.Fields("DateLeftCompany").Value) Else intLeft = 0
                 End If
                 If CLng(.Fields("Department").Value) = lngDepartment Then
 
@@ -652,9 +658,6 @@ Public Class frmCourseEvaluation
 
         cPrint.pFooter("")
         cPrint.pEndDoc()
-        ' The document is ended and cPrint released. A field declared As New is not recreated, so
-        ' any later use of cPrint in this form instance finds Nothing.
-        cPrint = Nothing
 
     End Sub
 
@@ -931,7 +934,7 @@ Public Class frmCourseEvaluation
             rsEmployee.MoveLast()
             rsEmployee.MoveFirst()
             Range = Doc.Paragraphs.Add.Range
-            oTable2 = Range.Tables.Add(m_wdApp.Selection.Range, CInt(rsEmployee.RecordCount + lngRec + 8), 7)
+            oTable2 = Range.Tables.Add(m_wdApp.Selection.Range, CInt(rsEmployee.RecordCount + lngRec + 10), 7)
             With oTable2
                 .Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleNone
                 .Borders.InsideLineStyle = Word.WdLineStyle.wdLineStyleNone
@@ -1123,7 +1126,7 @@ Public Class frmCourseEvaluation
                 Do While .EOF = False
                     boolLeft = False
                     intLeft = Year(Now)
-                    intCommenced = Year(.Fields("DateCommenced").Value)
+                    If IsDate(.Fields("DateCommenced").Value) Then intCommenced = Year(.Fields("DateCommenced").Value) Else intCommenced = 0
                     If .Fields("LeftCompany").Value Then
                         boolLeft = True
                         If IsDate(.Fields("DateLeftCompany").Value) Then
@@ -1281,6 +1284,8 @@ Public Class frmCourseEvaluation
                 If Not CBool(.Fields("PartTimeWork").Value) Then
                     boolFound = False
                     boolLeft = False
+                    lngEmp1 = 0 : lngEmp2 = 0 : lngEmp3 = 0
+                    lngEmp4 = 0 : lngEmp5 = 0 : lngEmp6 = 0
                     intLeft = Year(Now)
                     If IsDate(.Fields("DateCommenced").Value) Then
                         intCommenced = Year(.Fields("DateCommenced").Value)
@@ -1381,10 +1386,10 @@ Public Class frmCourseEvaluation
             Do While .EOF = False
                 boolLeft = False
                 intLeft = Year(Now)
-                intCommenced = Year(.Fields("DateCommenced").Value)
+                If IsDate(.Fields("DateCommenced").Value) Then intCommenced = Year(.Fields("DateCommenced").Value) Else intCommenced = 0
                 If .Fields("LeftCompany").Value Then
                     boolLeft = True
-                    intLeft = Year(.Fields("DateLeftCompany").Value)
+                    If IsDate(.Fields("DateLeftCompany").Value) Then intLeft = Year(.Fields("DateLeftCompany").Value) Else intLeft = 0
                 End If
                 ' Same control break as PrintCompany, relying on the department order set by
                 ' SelectAllDepartment.
@@ -1521,7 +1526,7 @@ Public Class frmCourseEvaluation
         End If
 
         If CheckBox1.Checked Then
-            PrintCompany()
+            PrintPreview()
         ElseIf CheckBox2.Checked Then
             WriteWord()
         ElseIf CheckBox3.Checked Then
@@ -1590,16 +1595,25 @@ Public Class frmCourseEvaluation
     ''' </summary>
     Private Sub mPD_BeginPrint(sender As Object, e As PrintEventArgs) Handles mPD.BeginPrint
         cPrint.pStartDoc()
-
+        intPage = 0
     End Sub
 
     ''' <summary>
-    ''' The whole report is drawn inside this one PrintPage event. cPrint must receive the event
-    ''' args before PrintCompany draws anything.
+    ''' The whole report is drawn at every PrintPage event, from the employees cmdPrint chose, and
+    ''' PrintHeading puts only this event's page on the paper.
     ''' </summary>
     Private Sub mPD_PrintPage(sender As Object, e As PrintPageEventArgs) Handles mPD.PrintPage
-        cPrint.PrintPage = e
+        intPage = intPage + 1
+        ePage = e
+        cPrint.pStartDoc()
+        If RadioButton1.Checked Then SelectAllEmployee() Else SelectDeparmentEmployee()
         Call PrintCompany()
+        e.HasMorePages = cPrint.PageNumber > intPage
+    End Sub
+
+    Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton4.CheckedChanged
+        ' The two time blocks lie over the year boxes.
+        Frame5.Visible = RadioButton4.Checked
     End Sub
 
     Private Sub cboDepartment_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboDepartment.SelectedIndexChanged

@@ -314,4 +314,93 @@ Public Class CourseTests
             End Sub)
         Assert.Equal({"mailto:courses@redcross.example", "http://www.redcross.example/", IO.Path.Combine(m_Path, "TempFile.txt")}, Opened(before))
     End Sub
+
+    ' Staff with course, school and job scores: Ada (department 1, no commence date) and Bob (none)
+    ' in 1, Carl and Lee (left in 2023) in 2 "Sales", Pat part-time (left out).
+    Private Shared Sub AddScores()
+        Scalar("INSERT INTO Department (LineCounter, DepartmentNumber, DepartmentText) VALUES (2, 2, 'Sales')")
+        Scalar("INSERT INTO Employee (UserCounter, FirstName, SurName, Department, DateCommenced, LeftCompany, DateLeftCompany, PartTimeWork) VALUES " &
+               "(2, 'Bob', 'Baker', 1, '2015-01-01', 0, NULL, 0), (3, 'Carl', 'Cole', 2, '2016-01-01', 0, NULL, 0), " &
+               "(4, 'Lee', 'Leaver', 2, '2010-01-01', 1, '2023-06-30', 0), (5, 'Pat', 'Part', 1, '2010-01-01', 0, NULL, 1)")
+        Scalar("INSERT INTO Courses (UserCounter, CourseDate, CourseEvaluationKey) VALUES (1, '2022-05-01', 3), (1, '2024-03-01', 5), (3, '2024-02-01', 1), (5, '2023-01-01', 9)")
+        Scalar("INSERT INTO Education (UserCounter, SchoolDateFrom, SchoolEvaluationKey) VALUES (1, '2020-09-01', 4)")
+        Scalar("INSERT INTO JobHistory (UserCounter, PeriodFrom, JoblEvaluationKey) VALUES (3, '2023-04-01', 2), (4, '2019-01-01', 5)")
+    End Sub
+
+    Private Shared Function OpenCompetence(fromYear As String, toYear As String) As frmCourseEvaluation
+        OpenForm(Of MDIEmployee)().CompetenceEvaluationToolStripMenuItem.PerformClick()
+        Dim f = Active(Of frmCourseEvaluation)()
+        f.txtFromYear.Text = fromYear
+        f.txtToYear.Text = toYear
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub CompetenceFiguresGoToExcelPerEmployeeAndToWordForADepartment()
+        AddScores()
+        Dim office = NewOfficeFolder()
+        Dim excel, word As String
+        LogIn()
+        Run(Sub()
+                Dim f = OpenCompetence("2023", "2024")
+                f.RadioButton1.Checked = True
+                f.CheckBox2.Checked = False
+                f.CheckBox3.Checked = True
+                f.cmdPrint.PerformClick()
+                Assert.Null(OpenForm(Of frmCourseEvaluation)())
+            End Sub)
+        excel = OfficeText(office)
+        Run(Sub()
+                Dim f = OpenCompetence("2023", "2024")
+                f.cboDepartment.SelectedIndex = f.cboDepartment.Items.IndexOf("Sales")
+                f.cmdPrint.PerformClick()
+            End Sub)
+        word = OfficeText(office)
+        Assert.Equal(String.Join(vbLf, {"Course Evaluation - Whole Company", "",
+                                        "Employee" & vbTab & "Courses 2023" & vbTab & "Courses 2024" & vbTab & "Education 2023" & vbTab & "Education 2024" & vbTab & "Job History 2023" & vbTab & "Job History 2024", "",
+                                        "Ada Admin|3|8|4|4|0|0", "Bob Baker|0|0|0|0|0|0", "Carl Cole|0|1|0|0|2|2", "Lee Leaver|0|0|0|0|5|0", "",
+                                        "Sum|3|9|4|4|7|2", "", "Sum 2023:|14", "Sum 2024:|15", "", "Departments", "",
+                                        "1|3|8|4|4|0|0", "2|0|1|0|0|7|2", "", "Sum 2023:|14", "Sum 2024:|15", ""}).Replace("|", vbTab), excel)
+        Assert.Contains("Course Evaluation - One Department: Sales", word)
+        Assert.Contains(String.Join(vbLf, {"Carl Cole|0|1|0|0|2|2", "Lee Leaver|0|0|0|0|5|0", "||||||", "Sum:|0|1|0|0|7|2", "||||||", "Sum 2023:|7|||||", "Sum 2024:|3|||||"}).Replace("|", vbTab), word)
+    End Sub
+
+    <Fact>
+    Public Sub CompetencePrintPreviewShowsEveryPageAndPrintsAgain()
+        AddScores()
+        For i = 1 To 50
+            Scalar("INSERT INTO Employee (FirstName, SurName, Department) VALUES ('Temp', ?, 1)", "No " & i)
+        Next
+        LogIn()
+        Run(Sub()
+                Dim f = OpenCompetence("2023", "2024")
+                f.RadioButton1.Checked = True
+                f.CheckBox1.Checked = True
+            End Sub)
+        Assert.Equal({2, 2}, PreviewPages(Sub() OpenForm(Of frmCourseEvaluation)().cmdPrint.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub CompetenceOverTwoDateBlocksToWordKeepsTheDepartmentTotals()
+        AddScores()
+        Dim office = NewOfficeFolder()
+        LogIn()
+        Run(Sub()
+                Dim f = OpenCompetence("", "")
+                f.RadioButton1.Checked = True
+                f.RadioButton4.Checked = True
+                Assert.True(f.Frame5.Visible)
+                f.DateFrom1.Value = #1/1/2022#
+                f.DateFrom2.Value = #12/31/2023#
+                f.DateTo1.Value = #1/1/2024#
+                f.DateTo2.Value = #12/31/2024#
+                f.cmdPrint.PerformClick()
+            End Sub)
+        Dim word = OfficeText(office)
+        Assert.Contains("Courses 01/01/2022 - 31/12/2023|Courses 01/01/2024 - 31/12/2024".Replace("|", vbTab), word)
+        Assert.EndsWith(String.Join(vbLf, {"Ada Admin|3|5|0|0|0|0", "Bob Baker|0|0|0|0|0|0", "Carl Cole|0|1|0|0|2|0", "Lee Leaver|0|0|0|0|0|0", "||||||",
+                                           "Sum:|3|6|0|0|2|0", "||||||", "Sum 01/01/2022 - 31/12/2023:|5|||||", "Sum 01/01/2024 - 31/12/2024:|6|||||", "||||||",
+                                           "Departments||||||", "1|3|5|0|0|0|0", "2|0|1|0|0|2|0", "||||||",
+                                           "Sum 01/01/2022 - 31/12/2023:|5|||||", "Sum 01/01/2024 - 31/12/2024:|6|||||", ""}).Replace("|", vbTab), word)
+    End Sub
 End Class

@@ -9,9 +9,9 @@ Partial Public Class frmPrintEmployee
     Private Sub mPD_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles mPD.PrintPage
         ' Set before dispatch so the chosen report draws on this page's event arguments.
         cPrint.PrintPage = e
-        ' Any value not listed, including 0 and 6, prints nothing on this page.
+        ' Any value not listed, including 0, prints nothing on this page.
         Select Case intPrintNo
-            Case 1
+            Case 1, 6
                 PrintSelectedEmployee()
             Case 2
                 PrintBenefits()

@@ -19,8 +19,8 @@ Partial Public Class frmPrintEmployee
 		If rsCarrier.State Then rsCarrier.Close()
 		
 		'Build SQL statement to get Carrier info.
-		'CarrierNumber is numeric.
-		strSql = "SELECT * FROM Carrier WHERE CLng(CarrierNumber) ="
+		'LineCounter is numeric.
+		strSql = "SELECT * FROM Carrier WHERE CLng(LineCounter) ="
 		' Location holds the carrier number; Null or non-numeric values make CLng fail, returning
 		' False.
 		strSql = strSql & """" & CStr(CLng(rsEmployee.Fields("Location").Value)) & """"

@@ -229,10 +229,10 @@ Partial Public Class frmPrintEmployee
             .pLine(30, .PageWidth - 30, 1, True)
             .FontBold = False
             .pPrint("", -1, False)
-            boolOut = False
-
+            ' boolOut set by the last page means this employee's history goes on from the next row.
             While rsEmployee.EOF = False
-                If SelectJobHistory() = True Then
+                If boolOut OrElse SelectJobHistory() = True Then
+                    boolOut = False
                     While rsJobHistory.EOF = False
                         ' inner the table is read if any else next
                         .pPrint(rsJobHistory.Fields("UserName").Value, 30, True)
@@ -260,8 +260,7 @@ Partial Public Class frmPrintEmployee
                     End While
                 End If
                 If boolOut Then
-                    ' The flag is cleared before leaving, so the next call starts with it false.
-                    boolOut = False
+                    ' The flag stays set, so the next call goes on with this employee's rows.
                     Exit While
                 End If
                 rsEmployee.MoveNext()

@@ -91,11 +91,11 @@ Partial Public Class frmPrintEmployee
             .pPrint("", -1, False)
 
             ' boolOut carries a page break out of the inner loop so the employee loop stops as
-            ' well. It is reset before leaving, so the next call starts clear.
-            boolOut = False
-
+            ' well. It stays set for the next call, whose page goes on with this employee's next
+            ' row instead of selecting the schools again.
             Do While rsEmployee.EOF = False
-                If SelectSchool() = True Then
+                If boolOut OrElse SelectSchool() = True Then
+                    boolOut = False
                     Do While rsSchool.EOF = False
                         ' Adding "" turns a Null field into an empty string before printing.
                         .pPrint(rsSchool.Fields("UserName").Value & "", 30, True)
@@ -113,18 +113,17 @@ Partial Public Class frmPrintEmployee
                     Loop
                 End If
                 If boolOut = True Then
-                    boolOut = False
                     Exit Do
                 End If
                 rsEmployee.MoveNext()
             Loop
 
 
-            ' When more pages follow, the routine returns with rsEmployee one record further on
-            ' and resumes from there on the next call. The footer, pEndDoc and the rewind are left
+            ' When more pages follow, the routine returns with rsSchool one row further on and
+            ' resumes from there on the next call. The footer, pEndDoc and the rewind are left
             ' for the final call.
             If .HasMorePages = True Then
-                rsEmployee.MoveNext()
+                rsSchool.MoveNext()
                 Exit Sub
             End If
             .pFooter("")
@@ -167,9 +166,10 @@ Partial Public Class frmPrintEmployee
             .FontBold = False
             .pPrint("", -1, False)
 
-            boolOut = False
+            ' boolOut set by the last page means this employee's courses go on from the next row.
             Do While rsEmployee.EOF = False
-                If SelectTraining() = True Then
+                If boolOut OrElse SelectTraining() = True Then
+                    boolOut = False
                     Do While rsCourses.EOF = False
                         .pPrint(rsCourses.Fields("UserName").Value, 30, True)
                         .pPrint(VB.Format(rsCourses.Fields("CourseDate").Value, m_strDateFormat), 250, True)
@@ -190,16 +190,12 @@ Partial Public Class frmPrintEmployee
                     Loop
                 End If
                 If boolOut = True Then
-                    boolOut = False
                     Exit Do
                 End If
                 rsEmployee.MoveNext()
             Loop
 
             If .HasMorePages = True Then
-                rsEmployee.MoveNext()
-                ' This route also advances rsCourses before returning, unlike the other two
-                ' reports.
                 rsCourses.MoveNext()
                 Exit Sub
             End If
@@ -213,11 +209,10 @@ Partial Public Class frmPrintEmployee
 
     End Sub
 
-    ''' <summary>
-    ''' There is no On Error handler here. A failing field read or print call raises to the caller,
-    ''' unlike in the schooling and course reports.
-    ''' </summary>
     Private Sub PrintBenefits()
+        ' As in the schooling and course reports, a failing line (such as Format of an empty
+        ' date) is skipped and the rest of the page still prints.
+        On Error Resume Next
         With cPrint
             If IsDBNull(rsMyREc.Fields("Picture").Value) = False Then
                 abBytes = rsMyREc.Fields("Picture").Value
@@ -246,9 +241,10 @@ Partial Public Class frmPrintEmployee
             .FontBold = False
             .pPrint("", -1, False)
 
-            boolOut = False
+            ' boolOut set by the last page means this employee's benefits go on from the next row.
             Do While rsEmployee.EOF = False
-                If SelectBenefits() = True Then
+                If boolOut OrElse SelectBenefits() = True Then
+                    boolOut = False
                     Do While rsBenefit.EOF = False
                         .pPrint(rsBenefit.Fields("UserName").Value & "", 30, True)
                         .pPrint(rsBenefit.Fields("Benefit").Value, 250, True)
@@ -268,14 +264,13 @@ Partial Public Class frmPrintEmployee
                     Loop
                 End If
                 If boolOut = True Then
-                    boolOut = False
                     Exit Do
                 End If
                 rsEmployee.MoveNext()
             Loop
 
             If .HasMorePages = True Then
-                rsEmployee.MoveNext()
+                rsBenefit.MoveNext()
                 Exit Sub
             End If
             .pFooter("")

@@ -320,6 +320,7 @@ Partial Public Class frmPrintEmployee
             RadioButton9.Enabled = False
             RadioButton10.Enabled = False
             CheckBox5.Enabled = True
+            intPrintNo = 1
         End If
     End Sub
     Private Sub RadioButton2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RadioButton2.CheckedChanged
@@ -338,8 +339,9 @@ Partial Public Class frmPrintEmployee
             RadioButton9.Enabled = True
             RadioButton10.Enabled = True
             CheckBox5.Enabled = True
-            ' intPrintNo holds 8 after this, whichever report type is still checked, until a
-            ' report-type button is picked again.
+            ' The report type goes back to the phone list, so intPrintNo = 8 matches the checked
+            ' report-type button.
+            RadioButton10.Checked = True
             intPrintNo = 8
         End If
     End Sub
@@ -357,6 +359,7 @@ Partial Public Class frmPrintEmployee
             RadioButton9.Enabled = True
             RadioButton10.Enabled = True
             CheckBox5.Enabled = True
+            RadioButton10.Checked = True
             intPrintNo = 8
         End If
     End Sub

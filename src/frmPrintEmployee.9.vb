@@ -9,9 +9,12 @@ Partial Public Class frmPrintEmployee
 	''' <summary>
 	''' Prints only the page given by cPrint.PageNumber, from 1 to 7; any other number prints
 	''' nothing. Every page repeats the logo and company address from rsMyREc and then prints one
-	''' section. Pages 1 to 6 end with pFooter and pNewPage, and page 7 ends the document.
+	''' section. Pages 1 to 6 end with pFooter and pNewPage; page 7 starts the next employee at
+	''' page 1 (All data), or ends the document after the last one.
 	''' </summary>
 	Private Sub PrintSelectedEmployee()
+		' A failing line (such as Format of an empty date) is skipped and the page still prints.
+		On Error Resume Next
 
 		Select Case cPrint.PageNumber
 			Case 1 'Page 1
@@ -68,9 +71,11 @@ Partial Public Class frmPrintEmployee
 					' row.
 					.pPrint(rsLanguage2.Fields("Label8").Value, 30, True)
 					' The label prints even when there is no valid date, which leaves the value
-					' blank.
+					' blank on its own line.
 					If IsDate(rsEmployee.Fields("DateOfBirth").Value) Then
 						.pPrint(VB.Format(rsEmployee.Fields("DateOfBirth").Value, m_strDateFormat), 350)
+					Else
+						.pPrint("", 350)
 					End If
 
 					.pPrint(rsLanguage2.Fields("Label9").Value, 30, True)
@@ -244,12 +249,12 @@ Partial Public Class frmPrintEmployee
 							cPrint.pPrint(rsEmployee.Fields("Department").Value, 350)
 						End If
 					End If
-					' Location follows the same rule, with CarrierText appended when SelectCarrier
+					' Location follows the same rule, with CarrierName appended when SelectCarrier
 					' returns True.
 					If Len(rsEmployee.Fields("Location").Value) <> 0 Then
 						.pPrint(rsLanguage2.Fields("Label46").Value, 30, True)
 						If SelectCarrier = True Then
-							.pPrint(rsEmployee.Fields("Location").Value & " " & rsCarrier.Fields("CarrierText").Value, 350)
+							.pPrint(rsEmployee.Fields("Location").Value & " " & rsCarrier.Fields("CarrierName").Value, 350)
 						Else
 							.pPrint(rsEmployee.Fields("Location").Value, 350)
 						End If
@@ -264,9 +269,9 @@ Partial Public Class frmPrintEmployee
 					.pPrint(rsEmployee.Fields("SickDaysWODocu").Value & " " & rsLanguage2.Fields("Label60").Value & " " & rsEmployee.Fields("SickDaysWODocuNo").Value & " " & rsLanguage2.Fields("Label62").Value, 350)
 					.pPrint(rsLanguage2.Fields("Label52").Value, 30, True)
 					.pPrint(rsEmployee.Fields("SickDaysWDocu").Value & " " & rsLanguage2.Fields("Label60").Value & " " & rsEmployee.Fields("SickDaysWDocuNo").Value & " " & rsLanguage2.Fields("Label62").Value, 350)
-					.pPrint(rsLanguage2.Fields("Label47").Value, 30, True)
-					.pPrint(rsEmployee.Fields("InternalPhoneNo").Value & "", 350)
 					.pPrint(rsLanguage2.Fields("Label54").Value, 30, True)
+					.pPrint(rsEmployee.Fields("InternalPhoneNo").Value & "", 350)
+					.pPrint(rsLanguage2.Fields("Label55").Value, 30, True)
 					.pPrint(rsEmployee.Fields("MobilePhoneNo").Value & "", 350)
 					.pPrint(rsLanguage2.Fields("Label56").Value, 30, True)
 					.pPrint(rsEmployee.Fields("EMail").Value & "", 350)
@@ -493,6 +498,13 @@ Partial Public Class frmPrintEmployee
 					If Not .HasMorePages Then
 						.pFooter("")
 						.pEndDoc()
+						rsEmployee.MoveNext()
+						If rsEmployee.EOF Then
+							rsEmployee.MoveFirst()
+						Else
+							.pNewPage()
+							.pStartDoc()
+						End If
 					End If
 
 				End With

@@ -326,16 +326,16 @@ Partial Public Class frmPrintEmployee
         With rsEmployee
             Do While Not .EOF
                 cPrint.pPrint(.Fields("FirstName").Value & " " & .Fields("SurName").Value, 30, True)
-                cPrint.pPrint(rsLanguage2.Fields!Label21.Value & "  " & Format(.Fields("PrivatePhoneNo").Value, ""), 260, True)
-                cPrint.pPrint(Format(.Fields("Kin1Name").Value, ""), 490, True)
-                cPrint.pPrint(Format(.Fields("Kin2Name").Value, ""), 720, False)
+                cPrint.pPrint(rsLanguage2.Fields!Label21.Value & "  " & .Fields("PrivatePhoneNo").Value & "", 260, True)
+                cPrint.pPrint(.Fields("Kin1Name").Value & "", 490, True)
+                cPrint.pPrint(.Fields("Kin2Name").Value & "", 720, False)
 
-                cPrint.pPrint(rsLanguage2.Fields!Label55.Value & "  " & Format(.Fields("MobilePhoneNo").Value, ""), 260, True)
-                cPrint.pPrint(rsLanguage2.Fields!Label31.Value & "  " & Format(.Fields("Kin1HomePhone").Value, ""), 490, True)
-                cPrint.pPrint(rsLanguage2.Fields!Label31.Value & "  " & Format(.Fields("Kin2HomePhone").Value, ""), 720, False)
+                cPrint.pPrint(rsLanguage2.Fields!Label55.Value & "  " & .Fields("MobilePhoneNo").Value & "", 260, True)
+                cPrint.pPrint(rsLanguage2.Fields!Label31.Value & "  " & .Fields("Kin1HomePhone").Value & "", 490, True)
+                cPrint.pPrint(rsLanguage2.Fields!Label31.Value & "  " & .Fields("Kin2HomePhone").Value & "", 720, False)
 
-                cPrint.pPrint(rsLanguage2.Fields!Label32.Value & "  " & Format(.Fields("Kin1WorkPhone").Value, ""), 490, True)
-                cPrint.pPrint(rsLanguage2.Fields!Label32.Value & "  " & Format(.Fields("Kin2WorkPhone").Value, ""), 720, False)
+                cPrint.pPrint(rsLanguage2.Fields!Label32.Value & "  " & .Fields("Kin1WorkPhone").Value & "", 490, True)
+                cPrint.pPrint(rsLanguage2.Fields!Label32.Value & "  " & .Fields("Kin2WorkPhone").Value & "", 720, False)
                 cPrint.pPrint("", -1, False) ' one empty line
 
                 ' The page end is checked only after an employee's full block.

@@ -14,10 +14,11 @@ Partial Public Class frmPrintEmployee
     ''' Writes the whole profile of the current employee into a new, visible Word document, then
     ''' closes this form. The company header comes from rsMyREc, the data from rsEmployee and the
     ''' detail recordsets, and every label from rsLanguage and rsLanguage2. Rows of the first table
-    ''' are counted from intLine, which is not set before that table, so it must hold 1 on entry for
-    ''' the data to start in row 1 and stay within 50 rows.
+    ''' are counted from intLine, which starts at 1 so the data stays within 50 rows.
     ''' </summary>
     Private Sub WriteSelectedEmployee()
+        ' A failing cell (such as an empty value or date) is skipped and the rest is still written.
+        On Error Resume Next
         m_wdApp = CreateObject("word.application")
 
         With m_wdApp
@@ -109,6 +110,7 @@ Partial Public Class frmPrintEmployee
             ' new row type without raising this count would ask for a cell beyond row 50.
             oTable1.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
             oTable1.Borders.InsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
+            intLine = 1
 
             '=== Personal Data ===
 
@@ -383,10 +385,10 @@ Partial Public Class frmPrintEmployee
 
             '-- Location
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2("Label46").Value
-            ' The carrier number from rsCarrier is appended to the location only when
+            ' The carrier name from rsCarrier is appended to the location only when
             ' SelectCarrier returns True.
             If SelectCarrier() Then
-                oTable1.Cell(intLine, 2).Range.Text = rsEmployee("Location").Value & " " & Format(rsCarrier("CarrierNumber").Value, "")
+                oTable1.Cell(intLine, 2).Range.Text = rsEmployee("Location").Value & " " & Format(rsCarrier("CarrierName").Value, "")
             Else
                 oTable1.Cell(intLine, 2).Range.Text = rsEmployee("Location").Value & ""
             End If
@@ -523,10 +525,10 @@ Partial Public Class frmPrintEmployee
                 rsSchool.MoveFirst()
                 Do While Not rsSchool.EOF
                     intLine = intLine + 1
-                    oTable5.Cell(intLine, 1).Range.Text = Format(rsSchool("DateFrom").Value, m_strDateFormat)
-                    oTable5.Cell(intLine, 2).Range.Text = Format(rsSchool("DateTo").Value, m_strDateFormat)
-                    oTable5.Cell(intLine, 3).Range.Text = rsSchool("SchoolText").Value & ""
-                    oTable5.Cell(intLine, 4).Range.Text = rsSchool("Note").Value & ""
+                    oTable5.Cell(intLine, 1).Range.Text = Format(rsSchool("SchoolDateFrom").Value, m_strDateFormat)
+                    oTable5.Cell(intLine, 2).Range.Text = Format(rsSchool("SchoolDateTo").Value, m_strDateFormat)
+                    oTable5.Cell(intLine, 3).Range.Text = rsSchool("SchoolName").Value & ""
+                    oTable5.Cell(intLine, 4).Range.Text = rsSchool("SchoolNote").Value & ""
                     rsSchool.MoveNext()
                 Loop
 

@@ -25,6 +25,7 @@ Partial Public Class frmPrintEmployee
             oTable1 = Range.Tables.Add(.Selection.Range, 50, 2)
             oTable1.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
             oTable1.Borders.InsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
+            intLine = 1
             ' Font size and bold are set on the selection rather than on individual cell ranges.
             .ActiveWindow.Selection.Font.Size = 8
             ' A zero-length value writes nothing, but the row is still advanced below so later
@@ -34,11 +35,11 @@ Partial Public Class frmPrintEmployee
                 oTable1.Cell(intLine, 2).Range.Text = Format(rsEmployee.Fields("DateOfBirth").Value, m_strDateFormat)
             End If
             intLine = intLine + 1
-            oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label9)").Value
+            oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label9").Value
             ' Appending "" makes the value a string before it is assigned to the cell.
             oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("MaritalStatus").Value & ""
             intLine = intLine + 1
-            oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label10)").Value
+            oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label10").Value
             oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("Dependants").Value & ""
             intLine = intLine + 1
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label12").Value
@@ -151,17 +152,17 @@ Partial Public Class frmPrintEmployee
             ' Only a value that IsDate accepts is printed. Otherwise the row stays blank but is
             ' still consumed.
             If IsDate(rsEmployee.Fields("DateCommenced").Value) Then
-                oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label41)").Value
+                oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label41").Value
                 oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("DateCommenced").Value
             End If
             intLine = intLine + 1
-            oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label42)").Value
+            oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label42").Value
             oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("HowRecruited").Value & ""
             intLine = intLine + 1
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label43").Value
             oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("RecruitmentCost").Value
             intLine = intLine + 1
-            oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label44)").Value
+            oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label44").Value
             oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("EmploymentType").Value & ""
             intLine = intLine + 1
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label45").Value
@@ -174,10 +175,10 @@ Partial Public Class frmPrintEmployee
             End If
             intLine = intLine + 1
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label46").Value
-            ' Same pattern as the department row, with CarrierNumber from rsCarrier appended after
+            ' Same pattern as the department row, with CarrierName from rsCarrier appended after
             ' Location.
             If SelectCarrier() Then
-                oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("Location").Value & " " & Format(rsCarrier.Fields("CarrierNumber").Value, "")
+                oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("Location").Value & " " & Format(rsCarrier.Fields("CarrierName").Value, "")
             Else
                 oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("Location").Value & ""
             End If
@@ -189,12 +190,12 @@ Partial Public Class frmPrintEmployee
             oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("SecurityLevel").Value
             intLine = intLine + 1
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label51").Value
-            oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("SeackDaysWODocu").Value
+            oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("SickDaysWODocu").Value
             intLine = intLine + 1
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label52").Value
-            ' Builds one cell from four parts joined by spaces. For example, SeackDaysWDocu = 3
-            ' and SeackDaysWDocuNo = 2 give "3 <Label1(50)> 2 <Label1(52)>".
-            oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("SeackDaysWDocu").Value & " " & rsLanguage2.Fields("Label1(50)").Value & " " & rsEmployee.Fields("SeackDaysWDocuNo").Value & " " & rsLanguage2.Fields("Label1(52)").Value
+            ' Builds one cell from four parts joined by spaces. For example, SickDaysWDocu = 3
+            ' and SickDaysWDocuNo = 2 give "3 <Label60> 2 <Label62>".
+            oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("SickDaysWDocu").Value & " " & rsLanguage2.Fields("Label60").Value & " " & rsEmployee.Fields("SickDaysWDocuNo").Value & " " & rsLanguage2.Fields("Label62").Value
             intLine = intLine + 1
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label54").Value
             oTable1.Cell(intLine, 2).Range.Text = rsEmployee.Fields("InternalPhoneNo").Value & ""

@@ -287,7 +287,8 @@ Partial Public Class frmPrintEmployee
         With m_wdApp
             .Application.Visible = True
 
-            Dim newDoc As Microsoft.Office.Interop.Word.Document = .Documents.Add
+            ' Doc is the document the section routines add their tables to.
+            Doc = .Documents.Add
             .ActiveWindow.ActivePane.View.Type = Microsoft.Office.Interop.Word.WdViewType.wdPrintView
             .ActiveWindow.ActivePane.View.SeekView = Microsoft.Office.Interop.Word.WdSeekView.wdSeekCurrentPageHeader
             If Not IsDBNull(rsMyREc.Fields("Picture").Value) Then

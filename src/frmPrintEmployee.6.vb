@@ -43,10 +43,10 @@ Partial Public Class frmPrintEmployee
             rsSchool.MoveFirst()
             Do While rsSchool.EOF = False
                 intLine = intLine + 1
-                oTable5.Cell(intLine, 1).Range.Text = VB.Format(rsSchool.Fields("DateFrom").Value, m_strDateFormat)
-                oTable5.Cell(intLine, 2).Range.Text = VB.Format(rsSchool.Fields("DateTo").Value, m_strDateFormat)
-                oTable5.Cell(intLine, 3).Range.Text = rsSchool.Fields("SchoolText").Value & ""
-                oTable5.Cell(intLine, 4).Range.Text = rsSchool.Fields("Note").Value & ""
+                oTable5.Cell(intLine, 1).Range.Text = VB.Format(rsSchool.Fields("SchoolDateFrom").Value, m_strDateFormat)
+                oTable5.Cell(intLine, 2).Range.Text = VB.Format(rsSchool.Fields("SchoolDateTo").Value, m_strDateFormat)
+                oTable5.Cell(intLine, 3).Range.Text = rsSchool.Fields("SchoolName").Value & ""
+                oTable5.Cell(intLine, 4).Range.Text = rsSchool.Fields("SchoolNote").Value & ""
                 rsSchool.MoveNext()
             Loop
             ' The selection is moved past the end of the table, so text typed afterwards lands

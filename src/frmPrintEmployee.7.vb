@@ -76,6 +76,8 @@ Partial Public Class frmPrintEmployee
     Private Sub WriteBenefitsWord()
 
         On Error Resume Next
+        ' If the employee has no benefits the whole section is left out, heading included.
+        If SelectBenefits() = False Then Exit Sub
         With m_wdApp
 
             .Selection.TypeParagraph()

@@ -177,10 +177,14 @@ Partial Public Class frmPrintEmployee
 
 
                 If CheckBox6.Checked Then
-                    ' Benefits output writes the report heading but no per-employee heading,
-                    ' unlike job history, courses, education and full record.
+                    ' The report heading once, then the heading and rows of each employee, as
+                    ' for job history, courses, education and full record.
                     Call WriteHeadingWord()
-                    Call WriteBenefitsWord()
+                    Do While Not rsEmployee.EOF
+                        Call WriteHeadEmpWord()
+                        Call WriteBenefitsWord()
+                        rsEmployee.MoveNext()
+                    Loop
                 Else
                     Call PrintPreview()
                 End If
@@ -196,8 +200,11 @@ Partial Public Class frmPrintEmployee
 
                     If CheckBox6.Checked Then
                         Call WriteHeadingWord()
-                        Call WriteHeadEmpWord()
-                        Call WriteHistoryWord()
+                        Do While Not rsEmployee.EOF
+                            Call WriteHeadEmpWord()
+                            Call WriteHistoryWord()
+                            rsEmployee.MoveNext()
+                        Loop
                     Else
                         Call PrintPreview()
                     End If
@@ -213,8 +220,11 @@ Partial Public Class frmPrintEmployee
 
                         If CheckBox6.Checked Then
                             Call WriteHeadingWord()
-                            Call WriteHeadEmpWord()
-                            Call WriteCourseWord()
+                            Do While Not rsEmployee.EOF
+                                Call WriteHeadEmpWord()
+                                Call WriteCourseWord()
+                                rsEmployee.MoveNext()
+                            Loop
                         Else
                             Call PrintPreview()
                         End If
@@ -230,8 +240,11 @@ Partial Public Class frmPrintEmployee
 
                             If CheckBox6.Checked = True Then
                                 Call WriteHeadingWord()
-                                Call WriteHeadEmpWord()
-                                Call WriteEducationWord()
+                                Do While Not rsEmployee.EOF
+                                    Call WriteHeadEmpWord()
+                                    Call WriteEducationWord()
+                                    rsEmployee.MoveNext()
+                                Loop
                             Else
                                 Call PrintPreview()
                             End If
@@ -246,8 +259,10 @@ Partial Public Class frmPrintEmployee
                                 End If
                                 If CheckBox6.Checked Then
                                     Call WriteHeadingWord()
-                                    Call WriteHeadEmpWord()
-                                    Call WriteSingleAllWord()
+                                    Do While Not rsEmployee.EOF
+                                        Call WriteSingleAllWord()
+                                        rsEmployee.MoveNext()
+                                    Loop
                                 Else
                                     Call PrintPreview()
                                 End If

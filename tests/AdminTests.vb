@@ -25,11 +25,6 @@ Public Class AdminTests
     End Sub
 
     ''' <summary>Raises Activated as a user's click on the window does (Mono on a bare Xvfb raises none).</summary>
-    Private Shared Sub Activate(f As Form)
-        f.Activate()
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Answers the dialog's next showing with the given file, as a user types it in Mono's file dialog and clicks Open.</summary>
     Private Shared Sub ChooseFile(dialog As FileDialog, file As String)
         Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
@@ -47,25 +42,21 @@ Public Class AdminTests
     <Fact>
     Public Sub WrongLiberationKeyIsRefusedAndTheFailureMailed()
         Dim before = SinkMail.Files()
-        Try
-            StartProgram()
-            Run(Sub()
-                    Dim register = OpenForm(Of frmRegister)()
-                    register.txtLiberationKey.Text = "ABCDEF0123456789"
-                    register.cmdRegister.PerformClick()
-                    Pump()
-                    Assert.NotNull(OpenForm(Of frmRegister)())
-                    Assert.True(m_ProgramInvalid)
-                End Sub)
-            Assert.Contains(CStr(Scalar("SELECT Msg1 FROM EmployeeLang.frmRegister WHERE Language = 'English'")), Messages)
-            Dim m = Assert.Single(SinkMail.Since(before))
-            Assert.Contains("To: supplier@localhost", m)
-            Assert.Contains("Liberation Key used: ABCDEF0123456789", m)
-            Assert.Contains("- failed to register!", m)
-            Assert.Null(Scalar("SELECT RegistrationKey FROM MyRec"))
-        Finally
-            SinkMail.KeepProgram()
-        End Try
+        StartProgram()
+        Run(Sub()
+                Dim register = OpenForm(Of frmRegister)()
+                register.txtLiberationKey.Text = "ABCDEF0123456789"
+                register.cmdRegister.PerformClick()
+                Pump()
+                Assert.NotNull(OpenForm(Of frmRegister)())
+                Assert.True(m_ProgramInvalid)
+            End Sub)
+        Assert.Contains(CStr(Scalar("SELECT Msg1 FROM EmployeeLang.frmRegister WHERE Language = 'English'")), Messages)
+        Dim m = Assert.Single(SinkMail.Since(before))
+        Assert.Contains("To: supplier@localhost", m)
+        Assert.Contains("Liberation Key used: ABCDEF0123456789", m)
+        Assert.Contains("- failed to register!", m)
+        Assert.Null(Scalar("SELECT RegistrationKey FROM MyRec"))
     End Sub
 
     <Fact>

@@ -17,12 +17,6 @@ Public Class RegisterTests
 
     ''' <summary>Brings the form to the front. No window manager runs on the Xvfb display, so
     ''' Activate() raises no Activated event there, and it is raised as a click on the window would.</summary>
-    Private Shared Sub Activate(f As Form)
-        f.Activate()
-        Raise(f, "OnActivated", EventArgs.Empty)
-        Pump()
-    End Sub
-
     ''' <summary>Clicks a menu item and returns the form it opened, activated.</summary>
     Private Shared Function Open(Of T As Form)(item As ToolStripMenuItem) As T
         item.PerformClick()

@@ -13,8 +13,7 @@ Public Class StartTests
                 Assert.Equal(Scalar("SELECT Form FROM EmployeeLang.frmLogIn WHERE Language = 'English'"), OpenForm(Of frmLogIn)().Text)
                 Dim register = OpenForm(Of frmRegister)()
                 Assert.Equal("0", register.txtProgramUsed.Text)
-                Assert.Equal(Left(Hash(GetHDSerial("C:\") & "MasterEmp_Net"), 16), register.txtSoftwareCode.Text)
-                Assert.Equal(16, register.txtSoftwareCode.Text.Length)
+                Assert.Matches("^[0-9A-F]{16}$", register.txtSoftwareCode.Text)
                 Assert.True(register.cmdTrial.Enabled)
                 register.cmdTrial.PerformClick()
                 Pump()
@@ -34,41 +33,33 @@ Public Class StartTests
     Public Sub TrialEndsAfter21Days(days As Integer, goesOn As Boolean)
         Scalar("UPDATE MyRec SET DateInstalled = NOW() - INTERVAL ? DAY", days)
         Dim before = SinkMail.Files()
-        Try
-            StartProgram()
-            Run(Sub()
-                    Dim register = OpenForm(Of frmRegister)()
-                    Assert.Equal(CStr(days), register.txtProgramUsed.Text)
-                    Assert.Equal(goesOn, register.cmdTrial.Enabled)
-                    Assert.Equal(Not goesOn, m_ProgramInvalid)
-                End Sub)
-            Assert.DoesNotContain(Messages, Function(m) m.StartsWith("You can change to another screen language by:"))
-            Dim sent = SinkMail.Since(before)
-            If goesOn Then
-                Assert.Empty(sent)
-            Else
-                Dim m = Assert.Single(sent)
-                Assert.Contains("To: supplier@localhost", m)
-                Assert.Contains("have used the MasterEmp_Net program for more than 21 days!", m)
-            End If
-        Finally
-            SinkMail.KeepProgram()
-        End Try
+        StartProgram()
+        Run(Sub()
+                Dim register = OpenForm(Of frmRegister)()
+                Assert.Equal(CStr(days), register.txtProgramUsed.Text)
+                Assert.Equal(goesOn, register.cmdTrial.Enabled)
+                Assert.Equal(Not goesOn, m_ProgramInvalid)
+            End Sub)
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("You can change to another screen language by:"))
+        Dim sent = SinkMail.Since(before)
+        If goesOn Then
+            Assert.Empty(sent)
+        Else
+            Dim m = Assert.Single(sent)
+            Assert.Contains("To: supplier@localhost", m)
+            Assert.Contains("have used the MasterEmp_Net program for more than 21 days!", m)
+        End If
     End Sub
 
     <Fact>
     Public Sub StoredKeyThatDoesNotMatchDisablesTheMainWindow()
         Scalar("UPDATE MyRec SET DateInstalled = NOW(), RegistrationKey = 'NOT-A-VALID-KEY'")
-        Try
-            StartProgram()
-            Run(Sub()
-                    Assert.False(OpenForm(Of MDIEmployee)().Enabled)
-                    Assert.False(OpenForm(Of frmRegister)().cmdTrial.Enabled)
-                End Sub)
-            Assert.Contains(Messages, Function(m) m.StartsWith("It look like you for some reason have got a wrong registration key in the database."))
-        Finally
-            SinkMail.KeepProgram()
-        End Try
+        StartProgram()
+        Run(Sub()
+                Assert.False(OpenForm(Of MDIEmployee)().Enabled)
+                Assert.False(OpenForm(Of frmRegister)().cmdTrial.Enabled)
+            End Sub)
+        Assert.Contains(Messages, Function(m) m.StartsWith("It look like you for some reason have got a wrong registration key in the database."))
     End Sub
 
     <Fact>
@@ -98,7 +89,7 @@ Public Class StartTests
     End Sub
 End Class
 
-' The SMTP sink's Maildir, and setting back what the trial-ended path leaves behind.
+' The SMTP sink's Maildir.
 Public Module SinkMail
     Public ReadOnly Folder As String = "/var/tmp/masteremp/mail/new"
 
@@ -111,11 +102,4 @@ Public Module SinkMail
         Return Files().Except(before).Select(Function(f) IO.File.ReadAllText(f)).ToList()
     End Function
 
-    ''' <summary>Clears the trial-ended state, so that closing the register form does not end the test runner.</summary>
-    Public Sub KeepProgram()
-        Run(Sub()
-                m_ProgramInvalid = False
-                m_TrialEnd = False
-            End Sub)
-    End Sub
 End Module

@@ -58,6 +58,13 @@ Public Module Ui
         Next
     End Sub
 
+    ''' <summary>Activates a form as a user's click does (bare Xvfb has no window manager to raise Activated).</summary>
+    Public Sub Activate(f As Form)
+        f.Activate()
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
+        Pump()
+    End Sub
+
     ''' <summary>The open form of the given type, or Nothing.</summary>
     Public Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()
@@ -66,7 +73,10 @@ Public Module Ui
     ''' <summary>Closes every form and sets both databases back to their first state.</summary>
     Public Sub Reset()
         Run(Sub()
+                ' Nothing that closes now may end the test runner (frmLogIn and frmRegister call End).
                 m_boolValid = True
+                m_TrialEnd = False
+                m_ProgramInvalid = False
                 For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
                     f.Close()
                     f.Dispose()

@@ -44,14 +44,6 @@ Public Class PrintEmployeeTests
         Scalar("INSERT INTO JobHistory (UserCounter, UserName, PeriodFrom, PeriodTo, Company, Position, Pay) VALUES (?, ?, '2010-01-01', ?, ?, 'Clerk', 2000)", id, name, endDate, "Firm " & tag)
     End Sub
 
-    ' Brings the form to the front as a user's click does (on a bare Xvfb display Mono raises no
-    ' Activated itself).
-    Private Shared Sub Activate(f As Form)
-        f.Activate()
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
-        Pump()
-    End Sub
-
     ' Opens Reports > Print Employee.
     Private Function OpenPrintEmployee() As frmPrintEmployee
         Dim f As frmPrintEmployee = Nothing

@@ -173,8 +173,9 @@ Public Class PrintEmployeeTests
         Finally
             Environment.SetEnvironmentVariable("MASTEREMP_OFFICE_OUT", Nothing)
         End Try
-        Assert.Single(IO.Directory.GetFiles(folder))
-        Return IO.File.ReadAllLines(IO.Directory.GetFiles(folder)(0))
+        Dim lines = IO.File.ReadAllLines(Assert.Single(IO.Directory.GetFiles(folder)))
+        IO.Directory.Delete(folder, True)
+        Return lines
     End Function
 
     <Fact>

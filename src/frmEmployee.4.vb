@@ -15,7 +15,6 @@ Partial Public Class frmEmployee
 			strSql = "SELECT * FROM Employee ORDER By FirstName, SurName"
 			rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 			SelectAll = True
-            MsgBox(strSql)
 		Catch 
 			Err.Clear()
 			SelectAll = False

@@ -16,7 +16,7 @@ Partial Class frmEmployee
 
             '==========================================================
             '== More Info Page
-            Me.txtUserID.Text = .Fields("UserID").Value
+            Me.txtUserID.Text = .Fields("UserID").Value & ""
             ' Appending an empty string turns a DBNull field into "" instead of raising. Lines
             ' without it, like the CLng and CInt conversions, fail on null and are skipped.
             Me.txtIDThisSystem.Text = CStr(.Fields("IDThisSystem").Value) & ""

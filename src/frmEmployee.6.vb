@@ -39,12 +39,11 @@ Partial Public Class frmEmployee
 
             .Fields("MaritalStatus").Value = cboMatStatus.Text
             .Fields("Dependants").Value = txtDependants.Text
-            chkPartTime.Checked = False
+            .Fields("PartTimeWork").Value = chkPartTime.Checked
             .Fields("SocialSecurityNo").Value = txtSSN.Text
             .Fields("Nationality").Value = cboNationality.Text
 
-            rdoSexMale.Checked = False
-            rdoSexFemale.Checked = False
+            .Fields("SexMale").Value = rdoSexMale.Checked
 
             .Fields("Co/Address").Value = txtPrivCoName.Text
             .Fields("Address1").Value = txtPrivAddress1.Text
@@ -267,12 +266,12 @@ Partial Public Class frmEmployee
 
     Private Sub ControlEmployee()
 
-        ' Users at level 3 or above get the restricted view for any record whose blank-named
-        ' field differs from m_lngUser. Every control is set explicitly in each branch because
+        ' Users at level 3 or above get the restricted view for any record whose UserCounter
+        ' differs from m_lngUser. Every control is set explicitly in each branch because
         ' the form is reused across selections. Without that, a restriction from the previous
         ' employee would carry over.
         If m_intSecurity >= 3 Then
-            If (rsEmployee.Fields(" ").Value <> m_lngUser) Then
+            If (rsEmployee.Fields("UserCounter").Value <> m_lngUser) Then
 
                 Me.txtSSN.Visible = False
                 Frame2.Enabled = False
@@ -400,6 +399,7 @@ Partial Public Class frmEmployee
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CheckBox1.CheckedChanged
+        On Error Resume Next
         If CheckBox1.Checked Then
             cboDepartment.Visible = False
             CheckBox2.Checked = False
@@ -417,6 +417,7 @@ Partial Public Class frmEmployee
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CheckBox2.CheckedChanged
+        On Error Resume Next
         If CheckBox2.Checked Then
             cboDepartment.Visible = False
             CheckBox1.Checked = False
@@ -432,6 +433,7 @@ Partial Public Class frmEmployee
     End Sub
 
     Private Sub CheckBox3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CheckBox3.CheckedChanged
+        On Error Resume Next
         If CheckBox3.Checked Then
             cboDepartment.Visible = False
             CheckBox1.Checked = False
@@ -447,6 +449,7 @@ Partial Public Class frmEmployee
     End Sub
 
     Private Sub cboDepartment_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboDepartment.SelectedIndexChanged
+        On Error Resume Next
         ' lstDepartment is kept at the same index as cboDepartment so SelectAllDepartment can
         ' use the matching entry.
         lstDepartment.SelectedIndex = cboDepartment.SelectedIndex

@@ -34,6 +34,16 @@ Partial Public Class frmEmployee
 
     End Sub
 
+    Private Sub cmdNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNew.Click
+        UpdateEmployee()
+        ClearFields()
+        rsEmployee.AddNew()
+        rsEmployee.Update()
+        List1.Items.Add(" ")
+        List1_1.Items.Add(CLng(rsEmployee.Fields("UserCounter").Value))
+        List1.SelectedIndex = List1.Items.Count - 1
+    End Sub
+
     Private Sub cmdDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDelete.Click
         ' Errors are skipped here too, so the list reload still runs if Delete fails.
         On Error Resume Next

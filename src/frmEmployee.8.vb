@@ -70,10 +70,8 @@ Partial Public Class frmEmployee
 	
 	Private Sub dateLeft_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dateLeft.ValueChanged
 		
-		' The picker's date goes into the text box first and is then reformatted with
-		' m_strDateFormat.
-		txtDateLeft.Text = dateLeft.Value
-		txtDateLeft.Text = Format(txtDateLeft.Text, m_strDateFormat)
+		' The picker's date goes into the text box in m_strDateFormat.
+		txtDateLeft.Text = Format(dateLeft.Value, m_strDateFormat)
 		' The box swaps back only when ValueChanged fires, so the picker is visible only while a
 		' date is being chosen.
 		dateLeft.Visible = False
@@ -89,8 +87,7 @@ Partial Public Class frmEmployee
 	End Sub
 	
 	Private Sub dateStarted_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dateStarted.ValueChanged
-		txtStarted.Text = dateStarted.Value
-		txtStarted.Text = Format(txtStarted.Text, m_strDateFormat)
+		txtStarted.Text = Format(dateStarted.Value, m_strDateFormat)
 		dateStarted.Visible = False
 		txtStarted.Visible = True
 	End Sub

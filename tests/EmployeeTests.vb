@@ -1,0 +1,248 @@
+' The employee form (toolbar "Employee") and the forms it opens: browse, edit, new, pictures,
+' benefits and the other records, documents, bank, mail, rights and print.
+<Collection("program")>
+Public Class EmployeeTests
+    Private Const Opened As String = "/var/tmp/masteremp/opened.txt"
+
+    Public Sub New()
+        Reset()
+        IO.File.Delete(Opened)
+        Scalar("INSERT INTO Department (LineCounter, DepartmentNumber, DepartmentText) VALUES (2, 20, 'Sales')")
+        Scalar("INSERT INTO Bank (BankID, BankName, BankAddress1, BankTown, BankPhone) VALUES (5, 'First Bank', '9 Money Lane', 'Banktown', '0100'), (6, 'Second Bank', '1 Coin Road', 'Mintby', '0200')")
+        Scalar("INSERT INTO Employee (UserCounter, UserID, IDThisSystem, FirstName, SurName, SocialSecurityNo, Department, PartTimeWork, SexMale, BankID, BankName, SecurityLevel, EMail, PrivateMailNo, Address1, DateCommenced) " &
+               "VALUES (2, 'bob', 'pw-bob', 'Bob', 'Baker', 'SSN-22', 2, 1, 1, 5, 'First Bank', 3, 'bob@work.test', 'bob@home.test', '2 High Street', '2020-04-01')")
+        Scalar("INSERT INTO Employee (UserCounter, UserID, IDThisSystem, FirstName, SurName, Department, LeftCompany, DateLeftCompany, ReasonWhy, SecurityLevel) " &
+               "VALUES (3, 'carl', 'pw-carl', 'Carl', 'Cole', 2, 1, '2023-06-30', 'Moved away', 5)")
+    End Sub
+
+    ''' <summary>Brings a form to the front as a user's click does (on a bare Xvfb Mono raises no Activated itself).</summary>
+    Private Shared Sub Activate(f As Form)
+        f.Activate()
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+        Pump()
+    End Sub
+
+    ''' <summary>A mouse click on a control that has no PerformClick (a text box).</summary>
+    Private Shared Sub ClickOn(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Focus leaving a control, as when the user tabs or clicks elsewhere.</summary>
+    Private Shared Sub Leave(c As Control)
+        GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Answers the next file dialog: types the path into its File name box and presses Open.</summary>
+    Private Shared Sub ChooseFile(path As String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                               If d Is Nothing Then Return
+                               t.Stop()
+                               d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                               d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>A small one-colour PNG file, made here.</summary>
+    Private Shared Function Png(name As String, colour As Drawing.Color) As String
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), name)
+        Using b As New Drawing.Bitmap(8, 6)
+            Using g = Drawing.Graphics.FromImage(b)
+                g.Clear(colour)
+            End Using
+            b.Save(path, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Return path
+    End Function
+
+    ''' <summary>Logs in and opens the employee form from the main window's "Employee" toolbar button.</summary>
+    Private Shared Function OpenEmployees(Optional user As String = "admin", Optional password As String = "admin") As frmEmployee
+        LogIn(user, password)
+        Dim f As frmEmployee = Nothing
+        Run(Sub()
+                OpenForm(Of MDIEmployee)().ToolStripButton1.PerformClick()
+                Pump()
+                f = OpenForm(Of frmEmployee)()
+                Activate(f)
+            End Sub)
+        Return f
+    End Function
+
+    ''' <summary>Clicks an employee's name in the list.</summary>
+    Private Shared Sub Pick(f As frmEmployee, name As String)
+        f.List1.SelectedIndex = f.List1.Items.IndexOf(name)
+        Pump()
+    End Sub
+
+    ''' <summary>Shows a tab of the employee form and clicks one of its buttons.</summary>
+    Private Shared Sub Press(f As frmEmployee, tab As TabPage, button As Button)
+        f.TabControl1.SelectedTab = tab
+        Pump(50)
+        button.PerformClick()
+        Pump()
+    End Sub
+
+    Private Shared Function Names(list As ListBox) As String()
+        Return list.Items.Cast(Of Object)().Select(Function(x) CStr(x)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub BrowseListsStaffByFilterAndSelectingFillsEveryTab()
+        Scalar("UPDATE Employee SET EmployeePicture = ?, SignaturePic = ? WHERE UserCounter = 2",
+               IO.File.ReadAllBytes(Png("face.png", Drawing.Color.Red)), IO.File.ReadAllBytes(Png("sign.png", Drawing.Color.Blue)))
+        Scalar("INSERT INTO Benefits (UserCounter, UserName, Benefit, StartDate, EndDate, Number, AnualValue, ValueCurrency, Notes) VALUES (2, 'Bob Baker', 'Company phone', '2021-01-01', '2021-12-31', 1, 300, 'GBP', 'Work phone')")
+        Scalar("INSERT INTO Grievance (UserCounter, UserName, GrievanceDate, Details, ActionDescription, FollowUpNote, CheckPeriodBefore, PersonName, PersonInChargeMail) VALUES (2, 'Bob Baker', '2022-05-02', 'Noisy office', '', '', '', '', '')")
+        Scalar("INSERT INTO JobHistory (UserCounter, UserName, PeriodFrom, PeriodTo, Company, Position, Pay) VALUES (2, 'Bob Baker', '2015-01-01', '2019-12-31', 'Old Works', 'Clerk', 18000)")
+        Scalar("INSERT INTO Courses (UserCounter, UserName, CourseDate, CourseText, Internal) VALUES (2, 'Bob Baker', '2021-03-04', 'First aid', 1)")
+        Scalar("INSERT INTO Education (UserCounter, UserName, SchoolDateFrom, SchoolDateTo, SchoolName) VALUES (2, 'Bob Baker', '2008-09-01', '2011-06-30', 'Town College')")
+        Scalar("INSERT INTO MedicalInfo (UserCounter, UserName, Allergies) VALUES (2, 'Bob Baker', 'Pollen')")
+        Dim f = OpenEmployees()
+        Run(Sub()
+                Assert.Equal({"Ada Admin", "Bob Baker"}, Names(f.List1))
+                Assert.Equal("Ada", f.txtFirstName.Text)
+                Assert.Null(f.picEmployee.Image)
+                Pick(f, "Bob Baker")
+                Assert.Equal({"bob", "pw-bob", "Bob", "Baker", "SSN-22", "01/04/2020", "bob@work.test", "bob@home.test", "2 High Street"},
+                             {f.txtUserID.Text, f.txtIDThisSystem.Text, f.txtFirstName.Text, f.txtLastName.Text, f.txtSSN.Text, f.txtStarted.Text, f.txtWEmail.Text, f.txtPrivEmail.Text, f.txtPrivAddress1.Text})
+                Assert.True(f.chkPartTime.Checked)
+                Assert.True(f.rdoSexMale.Checked)
+                Assert.Equal({"First Bank", "9 Money Lane", "Banktown", "0100"}, {f.cboBankName.Text, f.txtBankAddress1.Text, f.txtBankTown.Text, f.txtBankPhone.Text})
+                Assert.NotNull(f.picEmployee.Image)
+                Assert.NotNull(f.picSignature.Image)
+                Press(f, f.TabPage8, f.cmdLoadBenefits)
+                Press(f, f.TabPage9, f.cmdLoadGrievance)
+                Press(f, f.TabPage10, f.cmdShowJobHistory)
+                Press(f, f.TabPage11, f.cmdShowTraining)
+                Press(f, f.TabPage12, f.cmdShowEducation)
+                Press(f, f.TabPage13, f.cmdShowMedical)
+                Assert.Equal({"Company phone", "Noisy office", "Old Works", "First aid", "Town College", "Pollen"},
+                             {f.GridBenefits.Rows(0).Cells(0).Value, f.GridGrievance.Rows(0).Cells(1).Value, f.GridJobbHistory.Rows(0).Cells(2).Value,
+                              f.GridTraining.Rows(0).Cells(1).Value, f.GridEducation.Rows(0).Cells(2).Value, f.GridMedical.Rows(0).Cells(0).Value})
+
+                f.CheckBox3.Checked = True
+                Pump()
+                Assert.Equal({"Carl Cole"}, Names(f.List1))
+                Assert.Equal({"Carl", "Moved away", "30/06/2023"}, {f.txtFirstName.Text, f.txtReason.Text, f.txtDateLeft.Text})
+                Assert.True(f.chkLeftCompany.Checked)
+                f.CheckBox4.Checked = True
+                f.cboDepartment.SelectedIndex = f.cboDepartment.Items.IndexOf("Sales")
+                Pump()
+                Assert.Equal({"Bob Baker", "Carl Cole"}, Names(f.List1))
+                Assert.Equal("Bob", f.txtFirstName.Text)
+                f.CheckBox1.Checked = True
+                Pump()
+                Assert.Equal({"Ada Admin", "Bob Baker", "Carl Cole"}, Names(f.List1))
+            End Sub)
+        Assert.Empty(Messages.Where(Function(m) m.Contains("SELECT")))
+    End Sub
+
+    <Fact>
+    Public Sub AFilterWithNobodyInItLeavesAnEmptyList()
+        Scalar("UPDATE Employee SET LeftCompany = 0 WHERE UserCounter = 3")
+        Dim f = OpenEmployees()
+        Run(Sub()
+                f.CheckBox3.Checked = True
+                Pump()
+                Assert.Empty(f.List1.Items)
+                f.CheckBox2.Checked = True
+                Pump()
+                Assert.Equal({"Ada Admin", "Bob Baker", "Carl Cole"}, Names(f.List1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditsOnEveryTabAreSavedOnSelectingAnotherAndOnClose()
+        Dim f = OpenEmployees()
+        Run(Sub()
+                Pick(f, "Bob Baker")
+                f.txtFirstName.Text = "Robert"
+                f.txtBirthday.Text = "12/03/1990"
+                f.chkPartTime.Checked = False
+                f.rdoSexFemale.Checked = True
+                f.txtDependants.Text = "2"
+                f.txtPrivAddress1.Text = "5 Low Road"
+                f.txtPrivTown.Text = "Lowtown"
+                f.txtPosition.Text = "Buyer"
+                f.TabControl1.SelectedTab = f.TabPage4
+                ClickOn(f.txtStarted)
+                Assert.True(f.dateStarted.Visible)
+                f.dateStarted.Value = New Date(2021, 5, 17)
+                Assert.Equal("17/05/2021", f.txtStarted.Text)
+                f.txtWageHour.Text = "15.50"
+                f.txtHoursPer.Text = "160"
+                f.txtSickWDays.Text = "4"
+                f.txtSickWNumb.Text = "2"
+                f.txtUnionNo.Text = "U-77"
+                f.cboUnion.SelectedIndex = 0
+                f.chkLeftCompany.Checked = True
+                f.TabControl1.SelectedTab = f.TabPage14
+                ClickOn(f.txtDateLeft)
+                f.dateLeft.Value = New Date(2024, 8, 31)
+                f.txtReason.Text = "Retired"
+                f.txtNotes.Text = "Likes tea"
+                Pick(f, "Ada Admin")
+            End Sub)
+        Assert.Equal("Robert|1990-03-12|0|0|2|5 Low Road|Lowtown|Buyer|2021-05-17|15.5|160|4|2|U-77|Example Union|1|2024-08-31|Retired|Likes tea",
+                     Scalar("SELECT CONCAT_WS('|', FirstName, DATE(DateOfBirth), PartTimeWork, SexMale, Dependants, Address1, Town, PositionInCompany, DATE(DateCommenced), " &
+                            "WagesAnHour, HoursAPeriod, SickDaysWDocu, SickDaysWDocuNo, UnionNumber, UnionName, LeftCompany, DATE(DateLeftCompany), ReasonWhy, Notes) FROM Employee WHERE UserCounter = 2"))
+        Run(Sub()
+                Pick(f, "Bob Baker")
+                Assert.Equal({"Robert", "5 Low Road", "17/05/2021", "15.50", "U-77", "Example Union", "31/08/2024", "Retired"},
+                             {f.txtFirstName.Text, f.txtPrivAddress1.Text, f.txtStarted.Text, f.txtWageHour.Text, f.txtUnionNo.Text, f.cboUnion.Text, f.txtDateLeft.Text, f.txtReason.Text})
+                Assert.False(f.chkPartTime.Checked)
+                Assert.True(f.rdoSexFemale.Checked)
+                f.chkPartTime.Checked = True
+                f.rdoSexMale.Checked = True
+                f.txtMobPhone.Text = "07700 900123"
+                f.Close()
+                Pump()
+            End Sub)
+        Assert.Equal("1|1|07700 900123", Scalar("SELECT CONCAT_WS('|', PartTimeWork, SexMale, MobilePhoneNo) FROM Employee WHERE UserCounter = 2"))
+    End Sub
+
+    <Fact>
+    Public Sub WithoutAPasswordAnEmployeeIsNotSaved()
+        Dim f = OpenEmployees()
+        Run(Sub()
+                Pick(f, "Bob Baker")
+                f.txtIDThisSystem.Text = ""
+                f.txtFirstName.Text = "Robert"
+                Pick(f, "Ada Admin")
+            End Sub)
+        Assert.Equal("Bob|pw-bob", Scalar("SELECT CONCAT_WS('|', FirstName, IDThisSystem) FROM Employee WHERE UserCounter = 2"))
+    End Sub
+
+    <Fact>
+    Public Sub NewAddsAnEmployeeThatIsEditedAndListedLikeAnyOther()
+        Dim f = OpenEmployees()
+        Run(Sub()
+                Pick(f, "Bob Baker")
+                f.txtPosition.Text = "Buyer"
+                f.cmdNew.PerformClick()
+                Pump()
+                Assert.Equal(3, f.List1.Items.Count)
+                Assert.Equal(2, f.List1.SelectedIndex)
+                Assert.Equal("", f.txtFirstName.Text)
+                Assert.Equal("", f.txtUserID.Text)
+                f.txtFirstName.Text = "Dora"
+                f.txtLastName.Text = "Dean"
+                f.txtIDThisSystem.Text = "pw-dora"
+                f.txtWEmail.Text = "dora@work.test"
+                Pick(f, "Bob Baker")
+            End Sub)
+        Assert.Equal("Buyer", Scalar("SELECT PositionInCompany FROM Employee WHERE UserCounter = 2"))
+        Assert.Equal("|Dean|pw-dora|dora@work.test|0", Scalar("SELECT CONCAT_WS('|', IFNULL(UserID, ''), SurName, IDThisSystem, EMail, LeftCompany) FROM Employee WHERE FirstName = 'Dora'"))
+        Run(Sub()
+                f.Close()
+                OpenForm(Of MDIEmployee)().ToolStripButton1.PerformClick()
+                Pump()
+                f = OpenForm(Of frmEmployee)()
+                Activate(f)
+                Assert.Equal({"Ada Admin", "Bob Baker", "Dora Dean"}, Names(f.List1))
+                Pick(f, "Dora Dean")
+                Assert.Equal("dora@work.test", f.txtWEmail.Text)
+            End Sub)
+    End Sub
+End Class

@@ -17,9 +17,7 @@ Public Class frmBenefit
     Private Sub frmBenefit_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         On Error Resume Next
 
-        ' Activated fires on every activation; boolFirst limits loading to the first one. It is
-        ' still True at the SelectedIndex assignment below, so that assignment's handler returns
-        ' early.
+        ' Activated fires on every activation; boolFirst limits loading to the first one.
         If Not boolFirst Then
             Exit Sub
         End If
@@ -27,11 +25,11 @@ Public Class frmBenefit
         Call LoadCurrency()
 
         ReadText()
+        boolFirst = False
         If SelectBenefit() Then
             Call LoadList1()
             List1.SelectedIndex = 0
         End If
-        boolFirst = False
     End Sub
 
     Private Sub LoadCurrency()
@@ -260,6 +258,7 @@ Public Class frmBenefit
         ' list is reloaded.
         If intAns = vbYes Then     ' User chose Yes.
             rsBenefit.Delete()
+            ClearFields()
             List1.Items.Clear()
             List1_1.Items.Clear()
             If SelectBenefit() Then

@@ -40,11 +40,11 @@ Public Class frmEducation
 
             Call ReadText()
 
+            boolFirst = False
             If SelectEducation() Then
                 Call LoadList1()
                 List1.SelectedIndex = 0
             End If
-            boolFirst = False
         End If
 
 
@@ -91,7 +91,7 @@ Public Class frmEducation
 
         With rs
             dateFrom.Value = .Fields("SchoolDateFrom").Value
-            dateTo.Value = .Fields("SchoolDateTo").Value
+            If IsDate(.Fields("SchoolDateTo").Value) Then dateTo.Value = .Fields("SchoolDateTo").Value
             txtSchoolName.Text = .Fields("SchoolName").Value & ""
             txtGrade.Text = .Fields("SchoolGrade").Value & ""
             cboEvaluation.Text = .Fields("SchoolEvaluationKey").Value
@@ -301,6 +301,7 @@ Public Class frmEducation
         If (nret = 6) Then
             ' Delete Record
             rsEducation.Delete()
+            Call ClearFields()
             List1.Items.Clear()
             List1_1.Items.Clear()
             ' If no entries remain this returns False and both lists stay empty.

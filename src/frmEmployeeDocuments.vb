@@ -277,6 +277,7 @@ Public Class frmEmployeeDocuments
                 'set the file fields
                 rsEmpDocuments.Fields("Document").Value = m_myStm.Read()
                 rsEmpDocuments.Fields("DocumentType").Value = strLast3
+                txtDocType.Text = strLast3
 
                 rsEmpDocuments.Update()
 

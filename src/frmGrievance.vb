@@ -453,7 +453,7 @@ Public Class frmGrievance
                 Label12.Text = rs.Fields("Label12").Value
                 Label13.Text = rs.Fields("Label13").Value
 
-                Exit Do
+                Exit Sub
             Else
                 rs.MoveNext()
             End If

@@ -32,12 +32,11 @@ Partial Public Class frmJobHistory
         Call LoadEvaluation()
         ReadText()
 
+        boolFirst = False
         If SelectJobHistory() Then
             LoadList1()
             List1.SelectedIndex = 0
         End If
-
-        boolFirst = False
     End Sub
 
     Private Sub frmJobHistory_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -73,7 +72,7 @@ Partial Public Class frmJobHistory
     Private Sub ShowJobHistory()
         With rsJobHistory
             datePeriodFrom.Value = Format(.Fields("PeriodFrom").Value, m_strDateFormat)
-            datePeriodTo.Value = Format(.Fields("PeriodTo").Value, m_strDateFormat)
+            If IsDate(.Fields("PeriodTo").Value) Then datePeriodTo.Value = Format(.Fields("PeriodTo").Value, m_strDateFormat)
             txtCompany.Text = .Fields("Company").Value & ""
             txtPosition.Text = .Fields("Position").Value & ""
             txtYearlyPay.Text = CLng(.Fields("Pay").Value)
@@ -274,6 +273,7 @@ Partial Public Class frmJobHistory
         intAnswer = MsgBox("Do you really want to delete this Job History ?", 292, "Delete Record")
         If intAnswer = 6 Then
             Call rsJobHistory.Delete()
+            ClearFields()
 
             List1.Items.Clear()
             List1_1.Items.Clear()

@@ -58,21 +58,18 @@ Public Class frmTraining
     Private Sub frmTraining_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         On Error Resume Next
 
-        ' boolFirst is set only by a successful Load. While it is True, the selection handler and
-        ' ClearFields return at once, so setting SelectedIndex below does not save or reload a
-        ' record.
+        ' boolFirst is set only by a successful Load.
         If boolFirst = False Then Exit Sub
         LoadEvaluation()
         LoadPeriode()
         LoadCurrency()
         ReadText()
+        boolFirst = False
         'Applicant User
         If SelectTraining() = True Then
             LoadList1()
             List1.SelectedIndex = 0
         End If
-
-        boolFirst = False
     End Sub
 
     Private Sub frmTraining_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -97,6 +94,7 @@ Public Class frmTraining
         If Len(txtCourseText.Text) = 0 Then Exit Sub
 
         With rsCourses
+            .Fields("CourseDate").Value = dateCource.Value
             .Fields("CourseText").Value = txtCourseText.Text
             .Fields("CourseDuration").Value = txtDuration.Text
             .Fields("CourseDurationDim").Value = cboDurationDim.Text

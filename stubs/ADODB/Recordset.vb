@@ -41,6 +41,7 @@ Public Class Recordset
         adapter.MissingSchemaAction = MissingSchemaAction.AddWithKey
         Dim builder As New MySqlCommandBuilder(adapter)
         builder.ConflictOption = ConflictOption.OverwriteChanges
+        AddHandler adapter.RowUpdating, AddressOf RowUpdating
         AddHandler adapter.RowUpdated, AddressOf RowUpdated
         ' Date text assigned to a date column is read with the user's culture, as Jet did.
         Dim ds As New DataSet With {.EnforceConstraints = False, .Locale = CultureInfo.CurrentCulture}
@@ -64,6 +65,20 @@ Public Class Recordset
         m_pos = 0
         m_dirty = False
         m_deleted = False
+    End Sub
+
+    ' A field left unset after AddNew gets the column's default, as in Access: the insert says
+    ' DEFAULT for it instead of Null.
+    Private Sub RowUpdating(ByVal sender As Object, ByVal e As MySqlRowUpdatingEventArgs)
+        If e.StatementType <> StatementType.Insert OrElse e.Command Is Nothing Then Return
+        Dim cmd As MySqlCommand = e.Command.Clone()
+        For Each p As MySqlParameter In e.Command.Parameters
+            If IsDBNull(e.Row(p.SourceColumn)) Then
+                cmd.CommandText = Text.RegularExpressions.Regex.Replace(cmd.CommandText, "@" & p.ParameterName.TrimStart("@"c) & "(?!\w)", "DEFAULT")
+                cmd.Parameters.RemoveAt(p.ParameterName)
+            End If
+        Next
+        DirectCast(e, Common.RowUpdatingEventArgs).Command = cmd
     End Sub
 
     ' The autonumber is readable right after Update.

@@ -14,21 +14,9 @@ Public Class EmployeeTests
                "VALUES (3, 'carl', 'pw-carl', 'Carl', 'Cole', 2, 1, '2023-06-30', 'Moved away', 5)")
     End Sub
 
-    ''' <summary>Brings a form to the front as a user's click does (on a bare Xvfb Mono raises no Activated itself).</summary>
-    Private Shared Sub Activate(f As Form)
-        f.Activate()
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
-        Pump()
-    End Sub
-
     ''' <summary>A mouse click on a control that has no PerformClick (a text box).</summary>
     Private Shared Sub ClickOn(c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Focus leaving a control, as when the user tabs or clicks elsewhere.</summary>
-    Private Shared Sub Leave(c As Control)
-        GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
 
     ''' <summary>Answers the next file dialog: types the path into its File name box and presses Open.</summary>
@@ -263,7 +251,7 @@ Public Class EmployeeTests
                 b.txtValue.Text = "360"
                 b.cmdNew.PerformClick()
                 b.txtBenefit.Text = "Pension"
-                Leave(b.txtBenefit)
+                b.txtQuantity.Focus()
                 b.dateFrom.Value = New Date(2024, 1, 1)
                 b.txtValue.Text = "1200"
                 b.txtNote.Text = "Employer pays 5%"
@@ -516,7 +504,6 @@ Public Class EmployeeTests
                 d.cmdNew.PerformClick()
                 d.txtDocuName.Text = "Contract"
                 d.txtDocNote.Focus()
-                Leave(d.txtDocuName)
                 Pump()
                 d.txtDocNote.Text = "Signed 2020"
                 ChooseFile(file)

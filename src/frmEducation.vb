@@ -64,7 +64,7 @@ Public Class frmEducation
         If Len(txtSchoolName.Text) = 0 Then
             ' no school entry
         Else
-            ' No saving until the first activation has finished filling the lists.
+            ' No saving before the first activation.
             If boolFirst Then Exit Sub
 
             ' Writes to the current row; after SelectEducationRecord that is the only row.

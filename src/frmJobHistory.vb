@@ -50,7 +50,7 @@ Partial Public Class frmJobHistory
 
     Private Sub SaveJobHistory()
         With rsJobHistory
-            ' While the first activation is still running, nothing is saved.
+            ' Before the first activation nothing is saved.
             If boolFirst Then Exit Sub
             ' A row whose company box is empty is never written, so clearing the company discards
             ' every edit to that row.
@@ -199,8 +199,7 @@ Partial Public Class frmJobHistory
     End Sub
 
     Private Sub List1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles List1.SelectedIndexChanged
-        ' During the first activation, setting SelectedIndex to 0 lands here and returns without
-        ' saving or clearing.
+        ' Before the first activation this returns without saving or clearing.
         If boolFirst Then Exit Sub
 
         SaveJobHistory()

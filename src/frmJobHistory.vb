@@ -32,12 +32,11 @@ Partial Public Class frmJobHistory
         Call LoadEvaluation()
         ReadText()
 
+        boolFirst = False
         If SelectJobHistory() Then
             LoadList1()
             List1.SelectedIndex = 0
         End If
-
-        boolFirst = False
     End Sub
 
     Private Sub frmJobHistory_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -51,7 +50,7 @@ Partial Public Class frmJobHistory
 
     Private Sub SaveJobHistory()
         With rsJobHistory
-            ' While the first activation is still running, nothing is saved.
+            ' Before the first activation nothing is saved.
             If boolFirst Then Exit Sub
             ' A row whose company box is empty is never written, so clearing the company discards
             ' every edit to that row.
@@ -73,7 +72,7 @@ Partial Public Class frmJobHistory
     Private Sub ShowJobHistory()
         With rsJobHistory
             datePeriodFrom.Value = Format(.Fields("PeriodFrom").Value, m_strDateFormat)
-            datePeriodTo.Value = Format(.Fields("PeriodTo").Value, m_strDateFormat)
+            If IsDate(.Fields("PeriodTo").Value) Then datePeriodTo.Value = Format(.Fields("PeriodTo").Value, m_strDateFormat)
             txtCompany.Text = .Fields("Company").Value & ""
             txtPosition.Text = .Fields("Position").Value & ""
             txtYearlyPay.Text = CLng(.Fields("Pay").Value)
@@ -200,8 +199,7 @@ Partial Public Class frmJobHistory
     End Sub
 
     Private Sub List1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles List1.SelectedIndexChanged
-        ' During the first activation, setting SelectedIndex to 0 lands here and returns without
-        ' saving or clearing.
+        ' Before the first activation this returns without saving or clearing.
         If boolFirst Then Exit Sub
 
         SaveJobHistory()
@@ -274,6 +272,7 @@ Partial Public Class frmJobHistory
         intAnswer = MsgBox("Do you really want to delete this Job History ?", 292, "Delete Record")
         If intAnswer = 6 Then
             Call rsJobHistory.Delete()
+            ClearFields()
 
             List1.Items.Clear()
             List1_1.Items.Clear()

@@ -54,6 +54,8 @@ Public Class Recordset
         For Each col As DataColumn In table.Columns
             col.AllowDBNull = True
             col.ReadOnly = False
+            ' A Number or Yes/No field of a new record reads 0 (its default in the schema), as in Access.
+            If Not col.AutoIncrement AndAlso col.DataType.IsPrimitive Then col.DefaultValue = Convert.ChangeType(0, col.DataType)
         Next
 
         m_rows = New List(Of DataRow)

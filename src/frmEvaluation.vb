@@ -118,6 +118,8 @@ Public Class frmEvaluation
                         rsPerformanceEvaluationText.Fields("EvaluationQuestion").Value = .Fields("EvaluationText").Value
                         rsPerformanceEvaluationText.Fields("EvaluationAnswer").Value = " "
                         rsPerformanceEvaluationText.Fields("EvaluationPoints").Value = 0
+                        rsPerformanceEvaluationText.Fields("Language").Value = m_FileExt
+                        rsPerformanceEvaluationText.Update()
                     End If
                     .MoveNext()
 
@@ -160,8 +162,9 @@ Public Class frmEvaluation
         Try
             If rsPerformanceEvaluationText.State <> 0 Then rsPerformanceEvaluationText.Close()
 
-            strSql = "SELECT * FROM PerformanceEvaluationText WHERE CLng(PerformanceLineCounter) ="
+            strSql = "SELECT * FROM PerformanceEvaluationText WHERE CLng(LineCounter) ="
             strSql = strSql & """" & CLng(List2_1.SelectedItem) & """"
+            strSql = strSql & " AND CLng(PerformanceLineCounter) =""" & CLng(rsPerformanceEvaluation.Fields("LineCounter").Value) & """"
 
             strSql = strSql & " ORDER BY EvaluationKey"
 
@@ -201,7 +204,7 @@ Public Class frmEvaluation
         Try
             If rsEvaluationQuestions.State <> 0 Then rsEvaluationQuestions.Close()
 
-            strSql = "SELECT * FROM EvaluationQuestions WHERE CLng(LineCountere) ="
+            strSql = "SELECT * FROM EvaluationQuestions WHERE CLng(LineCounter) ="
             strSql = strSql & """" & CLng(List2_1.SelectedItem) & """"
 
             rsEvaluationQuestions.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
@@ -269,6 +272,7 @@ Public Class frmEvaluation
 
         ' Answer rows that point at this review's LineCounter are removed before the review
         ' itself, so none are left behind.
+        SelectAnswers()
         With rsPerformanceEvaluationText
             .MoveFirst()
             Do While Not .EOF
@@ -283,6 +287,11 @@ Public Class frmEvaluation
         ' Next, a failed delete gives no message.
         rsPerformanceEvaluation.Delete()
 
+        ClearFields()
+        ClearFieldsEvaluation()
+        List2.Items.Clear()
+        List2_1.Items.Clear()
+        SelectEvaluation()
         LoadList1()
 
     End Sub
@@ -390,6 +399,8 @@ Public Class frmEvaluation
     Private Sub cmdNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNew.Click
 
         On Error Resume Next
+        SaveFieldsEvaluation()
+        SelectEvaluation()
         If rsPerformanceEvaluation.State = 0 Then rsPerformanceEvaluation.Open("PerformanceEvaluation", m_ConEmployee, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
 
         boolNew = True
@@ -407,6 +418,9 @@ Public Class frmEvaluation
             .MoveLast()
         End With
         ConnectFieldsEvaluation()
+        MakeEvaluationText()
+        SelectAnswers()
+        LoadList2()
         cboManager.Focus()
 
     End Sub
@@ -551,9 +565,9 @@ Public Class frmEvaluation
             .ActiveWindow.Selection.Font.Size = 8
 
             oTable1.Cell(1, 1).Range.Text = Label1.Text & " " & cboEmployee1.Text
-            oTable1.Cell(1, 2).Range.Text = Label2.Text & " " & txtPosition.Text
-            oTable1.Cell(1, 3).Range.Text = Label3.Text & " " & txtDate.Text
-            oTable1.Cell(1, 4).Range.Text = Label4.Text & " " & cboManager.Text
+            oTable1.Cell(2, 1).Range.Text = Label2.Text & " " & txtPosition.Text
+            oTable1.Cell(3, 1).Range.Text = Label3.Text & " " & txtDate.Text
+            oTable1.Cell(4, 1).Range.Text = Label4.Text & " " & cboManager.Text
 
             ' One step for each of the four table rows created above, so the break lands below the
             ' table. This count must change if the row count does.
@@ -638,18 +652,18 @@ Public Class frmEvaluation
 
             ' Walking to the end and back makes RecordCount cover every row before it sizes the
             ' answer table.
+            SelectAnswers()
             rsPerformanceEvaluationText.MoveLast()
             rsPerformanceEvaluationText.MoveFirst()
 
             Range = oDoc.Paragraphs.Add.Range
-            ' The row count comes from the recordset as it is now, before SelectAnswer reopens it
-            ' below.
+            ' The row count comes from the review's answers, which SelectAnswers reads again below.
             oTable3 = Range.Tables.Add(.Selection.Range, rsPerformanceEvaluationText.RecordCount, 3)
             oTable3.Borders.OutsideLineStyle = 1    ' wdLineStyleSingle = 1
             oTable3.Borders.InsideLineStyle = 1     ' wdLineStyleSingle = 1
 
             intCounter = 0
-            If SelectAnswer() Then
+            If SelectAnswers() Then
                 With rsPerformanceEvaluationText
                     .MoveFirst()
                     Do While Not .EOF
@@ -681,8 +695,8 @@ Public Class frmEvaluation
             oTable4.Borders.OutsideLineStyle = 1    ' wdLineStyleSingle = 1
             oTable4.Borders.InsideLineStyle = 1     ' wdLineStyleSingle = 1
 
-            oTable4.Cell(intCounter, 1).Range.Text = rsLanguage.Fields("EndLine1").Value
-            oTable4.Cell(intCounter, 3).Range.Text = rsLanguage.Fields("EndLine2").Value
+            oTable4.Cell(1, 1).Range.Text = rsLanguage.Fields("EndLine1").Value
+            oTable4.Cell(1, 2).Range.Text = rsLanguage.Fields("EndLine2").Value
 
 
         End With
@@ -691,8 +705,14 @@ Public Class frmEvaluation
         ' Only the reference is released. Word stays open and visible with the document for the
         ' user.
         m_wdApp = Nothing
-        ' SelectAnswer reopened the answer recordset, so the heading list is rebuilt from it.
+        ' SelectAnswers reopened the answer recordset, so the heading list is rebuilt from it.
         LoadList2()
+    End Sub
+
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        SaveFieldsEvaluationAnswer()
+        WriteEvaluation()
+        ClearFieldsEvaluation()
     End Sub
 
     Private Function FindEmployee() As Boolean
@@ -747,7 +767,7 @@ Public Class frmEvaluation
     Private Sub cboManager_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboManager.SelectedIndexChanged
         On Error Resume Next
         lstManager.SelectedIndex = cboManager.SelectedIndex
-        txtManagerID.Text = rsManager.Fields("UserCounter").Value
+        txtManagerID.Text = lstManager.SelectedItem
 
     End Sub
 
@@ -872,6 +892,7 @@ Public Class frmEvaluation
             CalculatePoints()
         Else
             List2.Items.Clear()
+            List2_1.Items.Clear()
             If SelectQuestions() Then
                 With rsEvaluationQuestions
                     .MoveFirst()
@@ -933,15 +954,15 @@ Public Class frmEvaluation
             .Fields("ReviewDate").Value = txtDate.Text
             .Fields("ReviewFollowUpDate").Value = txtReviewDate.Text
             .Fields("ReviewNote").Value = txtReview.Text
-            txtManagerID.Text = .Fields("ReviewOfficerID").Value
-            If .Fields("ReviewFollowUp").Value = True Then
-                CheckBox1.Checked = True
+            .Fields("ReviewOfficerID").Value = txtManagerID.Text
+            If CheckBox1.Checked = True Then
+                .Fields("ReviewFollowUp").Value = True
             Else
-                CheckBox1.Checked = False
+                .Fields("ReviewFollowUp").Value = False
             End If
-            cboEmployee1.Text = .Fields("UserName").Value
-            cboManager.Text = .Fields("ReviewOfficer").Value
-            cboReviewType.Text = .Fields("ReviewType").Value
+            .Fields("UserName").Value = cboEmployee1.Text
+            .Fields("ReviewOfficer").Value = cboManager.Text
+            .Fields("ReviewType").Value = cboReviewType.Text
             .Update()
         End With
     End Sub
@@ -1008,8 +1029,10 @@ Public Class frmEvaluation
                 .Fields("EvaluationKey").Value = rsEvaluationQuestions.Fields("EvaluationNo").Value
                 .Fields("EvaluationHead").Value = rsEvaluationQuestions.Fields("EvaluationHead").Value
                 .Fields("EvaluationQuestion").Value = rsEvaluationQuestions.Fields("EvaluationText").Value
+                .Fields("Language").Value = m_FileExt
                 .Update()
                 .MoveLast()
+                List2_1.Items(List2.SelectedIndex) = CLng(.Fields("LineCounter").Value)
 
                 ShowAnswer()
             End With

@@ -6,12 +6,10 @@ Public Class CourseTests
         Reset()
     End Sub
 
-    ' The open form of that type, activated as a click into it would do: on Xvfb with no window
-    ' manager neither Show nor Activate() raises Activated, where these forms load their lists.
+    ' The open form of that type, activated as the user's click on it does.
     Private Shared Function Active(Of T As Form)() As T
         Dim f = OpenForm(Of T)()
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
-        Pump()
+        Activate(f)
         Return f
     End Function
 
@@ -402,5 +400,59 @@ Public Class CourseTests
                                            "Sum:|3|6|0|0|2|0", "||||||", "Sum 01/01/2022 - 31/12/2023:|5|||||", "Sum 01/01/2024 - 31/12/2024:|6|||||", "||||||",
                                            "Departments||||||", "1|3|5|0|0|0|0", "2|0|1|0|0|2|0", "||||||",
                                            "Sum 01/01/2022 - 31/12/2023:|5|||||", "Sum 01/01/2024 - 31/12/2024:|6|||||", ""}).Replace("|", vbTab), word)
+    End Sub
+
+    ' Two questions of evaluation type 1 in English and one in German.
+    Private Shared Sub AddQuestions()
+        Scalar("INSERT INTO EvaluationQuestions (Language, EvaluationType, EvaluationNo, EvaluationHead, EvaluationText) VALUES " &
+               "('English', 1, 1, 'Teamwork', 'How does the employee work in a team?'), ('English', 1, 2, 'Punctuality', 'Is the employee on time?'), " &
+               "('German', 1, 1, 'Teamarbeit', 'Wie arbeitet der Mitarbeiter im Team?')")
+    End Sub
+
+    Private Shared Function AnswerRows() As String
+        Return CStr(Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', EvaluationKey, EvaluationHead, EvaluationPoints, EvaluationAnswer) ORDER BY EvaluationKey SEPARATOR '; ') FROM PerformanceEvaluationText"))
+    End Function
+
+    <Fact>
+    Public Sub PerformanceEvaluationIsAnsweredSavedPrintedAndDeleted()
+        AddEmployee("Bob", "Baker")
+        AddQuestions()
+        Dim office = NewOfficeFolder()
+        LogIn()
+        Run(Sub()
+                OpenForm(Of MDIEmployee)().ToolStripButton9.PerformClick()
+                Dim f = Active(Of frmEvaluation)()
+                f.cboEmployee0.SelectedIndex = f.cboEmployee0.Items.IndexOf("Bob Baker")
+                f.cmdNew.PerformClick()
+                Assert.Equal({"1 - Teamwork", "2 - Punctuality"}, f.List2.Items.Cast(Of String)())
+                f.List2.SelectedIndex = 0
+                Assert.Equal("How does the employee work in a team?", f.txtEvaluationQuestion.Text)
+                f.txtEvaluationAnswer.Text = "Works well with others"
+                f.cboEvaluation.Text = "4"
+                f.List2.SelectedIndex = 1
+                f.txtEvaluationAnswer.Text = "Always on time"
+                f.cboEvaluation.SelectedIndex = f.cboEvaluation.Items.IndexOf(5)
+                f.cboManager.SelectedIndex = f.cboManager.Items.IndexOf("Ada Admin")
+                f.TabControl1.SelectedTab = f.TabPage2
+                f.txtReview.Text = "A good year"
+                f.CheckBox1.Checked = True
+                f.txtReviewDate.Text = "01/03/2027"
+                f.cmdPrint.PerformClick()
+                f.List1.SelectedIndex = 0
+                Assert.Equal({"9", "10"}, {f.txtPoints.Text, f.txtPointsPos.Text})
+            End Sub)
+        Assert.Equal("Bob Baker|Clerk|1|1|Ada Admin|1|2027-03-01|A good year", Scalar("SELECT CONCAT_WS('|', UserName, UserPosition, ReviewType, ReviewOfficerID, ReviewOfficer, ReviewFollowUp + 0, DATE(ReviewFollowUpDate), ReviewNote) FROM PerformanceEvaluation"))
+        Assert.Equal("1 Teamwork 4 Works well with others; 2 Punctuality 5 Always on time", AnswerRows())
+        Dim word = OfficeText(office)
+        Assert.Contains("Employee Name: Bob Baker" & vbLf & "Position in Company: Clerk", word)
+        Assert.Contains("1 - Teamwork: How does the employee work in a team?" & vbTab & "4" & vbTab & "Works well with others", word)
+        Assert.Contains("2 - Punctuality: Is the employee on time?" & vbTab & "5" & vbTab & "Always on time", word)
+        Assert.Contains("Employee Signature:" & vbTab & "Manager Signature:", word)
+        Run(Sub()
+                Dim f = OpenForm(Of frmEvaluation)()
+                f.cmdDelete.PerformClick()
+                Assert.Equal(0, f.List1.Items.Count)
+            End Sub)
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM PerformanceEvaluation") + Scalar("SELECT COUNT(*) FROM PerformanceEvaluationText"))
     End Sub
 End Class

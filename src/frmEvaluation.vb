@@ -164,7 +164,6 @@ Public Class frmEvaluation
 
             strSql = "SELECT * FROM PerformanceEvaluationText WHERE CLng(LineCounter) ="
             strSql = strSql & """" & CLng(List2_1.SelectedItem) & """"
-            strSql = strSql & " AND CLng(PerformanceLineCounter) =""" & CLng(rsPerformanceEvaluation.Fields("LineCounter").Value) & """"
 
             strSql = strSql & " ORDER BY EvaluationKey"
 
@@ -885,28 +884,15 @@ Public Class frmEvaluation
         FindEvaluation()
         ConnectFieldsEvaluation()
 
-        ' If answer rows exist, they are shown with totals. If not, the question catalogue for the
-        ' review type is listed instead.
+        ' If answer rows exist, they are shown with totals. If not, they are made from the
+        ' questions of the review type and shown.
         If SelectAnswers() Then
             LoadList2()
             CalculatePoints()
         Else
-            List2.Items.Clear()
-            List2_1.Items.Clear()
-            If SelectQuestions() Then
-                With rsEvaluationQuestions
-                    .MoveFirst()
-                    Do While Not .EOF
-
-
-                        List2.Items.Add(.Fields("EvaluationNo").Value & " - " & .Fields("EvaluationHead").Value)
-                        List2_1.Items.Add(CLng(.Fields("LineCounter").Value))
-
-                        .MoveNext()
-
-                    Loop
-                End With
-            End If
+            MakeEvaluationText()
+            SelectAnswers()
+            LoadList2()
         End If
 
     End Sub
@@ -1029,10 +1015,8 @@ Public Class frmEvaluation
                 .Fields("EvaluationKey").Value = rsEvaluationQuestions.Fields("EvaluationNo").Value
                 .Fields("EvaluationHead").Value = rsEvaluationQuestions.Fields("EvaluationHead").Value
                 .Fields("EvaluationQuestion").Value = rsEvaluationQuestions.Fields("EvaluationText").Value
-                .Fields("Language").Value = m_FileExt
                 .Update()
                 .MoveLast()
-                List2_1.Items(List2.SelectedIndex) = CLng(.Fields("LineCounter").Value)
 
                 ShowAnswer()
             End With

@@ -455,4 +455,45 @@ Public Class CourseTests
             End Sub)
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM PerformanceEvaluation") + Scalar("SELECT COUNT(*) FROM PerformanceEvaluationText"))
     End Sub
+
+    <Fact>
+    Public Sub AReviewWithoutAnswersGetsThemFromItsQuestionsWhenOpened()
+        Dim bob = AddEmployee("Bob", "Baker")
+        AddQuestions()
+        Scalar("INSERT INTO PerformanceEvaluation (UserCounter, UserName, UserPosition, ReviewDate, ReviewType) VALUES (?, 'Bob Baker', 'Clerk', '2024-05-01', 1)", bob)
+        Dim office = NewOfficeFolder()
+        LogIn()
+        Run(Sub()
+                OpenForm(Of MDIEmployee)().EvaluationToolStripMenuItem.PerformClick()
+                Dim f = Active(Of frmEvaluation)()
+                f.cboEmployee0.SelectedIndex = f.cboEmployee0.Items.IndexOf("Bob Baker")
+                f.cmdPrint.PerformClick()
+                f.List1.SelectedIndex = 0
+                Assert.Equal({"1 - Teamwork", "2 - Punctuality"}, f.List2.Items.Cast(Of String)())
+                f.List2.SelectedIndex = 1
+                f.txtEvaluationAnswer.Text = "Always on time"
+                f.cboEvaluation.Text = "5"
+                f.List2.SelectedIndex = 0
+                f.List2.SelectedIndex = 1
+                Assert.Equal("Always on time", f.txtEvaluationAnswer.Text)
+            End Sub)
+        Assert.False(IO.Directory.Exists(office))
+        Assert.Equal("1 Teamwork 0  ; 2 Punctuality 5 Always on time", AnswerRows())
+    End Sub
+
+    <Fact>
+    Public Sub LowSecurityUserIsRefusedTheEvaluations()
+        AddEmployee("Carl", "Clerk", "carl", 3)
+        LogIn("carl", "carl")
+        Run(Sub()
+                Dim m = OpenForm(Of MDIEmployee)()
+                m.ToolStripButton9.PerformClick()
+                m.EvaluationToolStripMenuItem.PerformClick()
+                m.CompetenceEvaluationToolStripMenuItem.PerformClick()
+                Pump()
+                Assert.Null(OpenForm(Of frmEvaluation)())
+                Assert.Null(OpenForm(Of frmCourseEvaluation)())
+            End Sub)
+        Assert.Equal(2, Messages.Where(Function(m) m = "Sorry, your security is not heigh enough to see this menu item!").Count())
+    End Sub
 End Class

@@ -201,6 +201,11 @@ Public Class frmEvaluationLanguage
     End Sub
 
     Private Sub cmdNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNew.Click
+        If Len(cboType.Text) = 0 Then
+            cboType.Focus()
+            Exit Sub
+        End If
+        SaveRecordset()
 
         With rsEvaluationQuestions
             .AddNew()
@@ -214,6 +219,7 @@ Public Class frmEvaluationLanguage
             .Update()
             .MoveLast()
         End With
+        FindEvaluationText()
         FindLanguage()
         txtHeading.Focus()
     End Sub
@@ -238,6 +244,8 @@ Public Class frmEvaluationLanguage
             cboType.Focus()
             Exit Sub
         End If
+        SaveRecordset()
+        FindEvaluationText()
         m_wdApp = CreateObject("word.application", "")
         With m_wdApp
             ' Make Word visible.
@@ -570,7 +578,9 @@ Public Class frmEvaluationLanguage
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         On Error Resume Next
         ' Removes the current row; after a list selection the open set holds just that question.
+        ' The type's questions are then read again for the list.
         rsEvaluationQuestions.Delete()
+        FindEvaluationText()
         FindLanguage()
     End Sub
 

@@ -496,4 +496,45 @@ Public Class CourseTests
             End Sub)
         Assert.Equal(2, Messages.Where(Function(m) m = "Sorry, your security is not heigh enough to see this menu item!").Count())
     End Sub
+
+    Private Shared Function Questions() As String
+        Return CStr(Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', Language, EvaluationType, EvaluationNo, EvaluationHead, EvaluationText) ORDER BY EvaluationNo SEPARATOR '; ') FROM EvaluationQuestions"))
+    End Function
+
+    <Fact>
+    Public Sub EvaluationQuestionsAreAddedEditedPrintedAndDeleted()
+        Scalar("INSERT INTO EvaluationQuestions (Language, EvaluationType, EvaluationNo, EvaluationHead) VALUES ('German', 1, 1, 'Teamarbeit')")
+        Dim office = NewOfficeFolder()
+        LogIn()
+        Run(Sub()
+                OpenForm(Of MDIEmployee)().EvaluationQuestionsToolStripMenuItem.PerformClick()
+                Dim f = Active(Of frmEvaluationLanguage)()
+                Assert.Equal("English", f.cboLanguage.Text)
+                f.cmdNew.PerformClick()
+                Assert.Equal("German 1 1 Teamarbeit", Questions())
+                f.cboType.SelectedIndex = 0
+                Assert.Contains("No evaluation questions found for this type and language.", Messages)
+                f.cmdNew.PerformClick()
+                f.List1.SelectedIndex = 0
+                f.txtHeading.Text = "Teamwork"
+                f.txtQuestions.Text = "How does the employee work in a team?"
+                f.cmdNew.PerformClick()
+                Assert.Equal({"0 - ??", "1 - Teamwork"}, f.List1.Items.Cast(Of String)())
+                f.List1.SelectedIndex = 0
+                f.txtHeading.Text = "Punctuality"
+                f.txtSortNo.Value = 2
+                f.txtQuestions.Text = "Is the employee on time?"
+                f.List1.SelectedIndex = 1
+                f.txtHeading.Text = "Team work"
+                f.cmdPrint.PerformClick()
+                f.List1.SelectedIndex = 0
+                f.cmdDelete.PerformClick()
+                Assert.Equal({"1 - Team work"}, f.List1.Items.Cast(Of String)())
+            End Sub)
+        Dim word = OfficeText(office)
+        Assert.Contains("1 - Team work:  How does the employee work in a team?" & vbTab & vbTab, word)
+        Assert.Contains("2 - Punctuality:  Is the employee on time?" & vbTab & vbTab, word)
+        Assert.Contains("Employee Signature:" & vbTab & vbLf & "Manager Signature:" & vbTab, word)
+        Assert.Equal("English 1 1 Team work How does the employee work in a team?; German 1 1 Teamarbeit", Questions())
+    End Sub
 End Class

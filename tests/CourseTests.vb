@@ -2,9 +2,47 @@
 ' main window and forms.
 <Collection("program")>
 Public Class CourseTests
+    Implements IDisposable
+    ' Folders this test made (Word and Excel output, files to load), removed afterwards.
+    Private ReadOnly Folders As New List(Of String)
+
     Public Sub New()
         Reset()
     End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("MASTEREMP_OFFICE_OUT", Nothing)
+        For Each made In Folders.Where(AddressOf IO.Directory.Exists)
+            IO.Directory.Delete(made, True)
+        Next
+    End Sub
+
+    Private Function NewFolder() As String
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "CourseTests-" & Guid.NewGuid().ToString("N"))
+        Folders.Add(folder)
+        Return folder
+    End Function
+
+    ' A fresh folder for the Word and Excel stand-ins' output.
+    Private Function NewOfficeFolder() As String
+        Dim folder = NewFolder()
+        Environment.SetEnvironmentVariable("MASTEREMP_OFFICE_OUT", folder)
+        Return folder
+    End Function
+
+    ' The text of the newest Word or Excel document there.
+    Private Shared Function OfficeText(folder As String) As String
+        Return IO.File.ReadAllText(IO.Directory.GetFiles(folder).OrderBy(Function(f) IO.File.GetLastWriteTimeUtc(f)).Last())
+    End Function
+
+    ' A small text file to load as a course document.
+    Private Function Agenda() As String
+        Dim folder = NewFolder()
+        IO.Directory.CreateDirectory(folder)
+        Dim file = IO.Path.Combine(folder, "agenda.txt")
+        IO.File.WriteAllText(file, "Agenda: bandages")
+        Return file
+    End Function
 
     ' The open form of that type, activated as the user's click on it does.
     Private Shared Function Active(Of T As Form)() As T
@@ -40,17 +78,6 @@ Public Class CourseTests
         Dim file = "/var/tmp/masteremp/opened.txt"
         If Not IO.File.Exists(file) Then Return {}
         Return IO.File.ReadAllLines(file).Skip(since).ToArray()
-    End Function
-
-    ' The text of the Word or Excel stand-in's newest output file in a fresh output folder.
-    Private Shared Function NewOfficeFolder() As String
-        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "w9-office-" & Guid.NewGuid().ToString("N"))
-        Environment.SetEnvironmentVariable("MASTEREMP_OFFICE_OUT", folder)
-        Return folder
-    End Function
-
-    Private Shared Function OfficeText(folder As String) As String
-        Return IO.File.ReadAllText(IO.Directory.GetFiles(folder).OrderBy(Function(f) f).Last())
     End Function
 
     Private Shared Function AddEmployee(first As String, sur As String, Optional user As String = Nothing, Optional security As Integer = 1) As Integer
@@ -175,8 +202,7 @@ Public Class CourseTests
     <Fact>
     Public Sub UpcomingCoursesAreKeptWithDocumentsParticipantsAndPrinted()
         AddEmployee("Bob", "Baker")
-        Dim doc = IO.Path.Combine(IO.Path.GetTempPath(), "w9-agenda.txt")
-        IO.File.WriteAllText(doc, "Agenda: bandages")
+        Dim doc = Agenda()
         Dim office = NewOfficeFolder()
         LogIn()
         Run(Sub()
@@ -209,6 +235,7 @@ Public Class CourseTests
                 f.List4.SelectedIndex = 0
                 f.cmdShow.PerformClick()
                 Assert.Equal("Agenda: bandages", IO.File.ReadAllText(IO.Path.Combine(m_Path, "TempFile.txt")))
+                IO.File.Delete(IO.Path.Combine(m_Path, "TempFile.txt"))
                 f.TabControl1.SelectedTab = f.TabPage1
                 f.cmdPrint.PerformClick()
                 f.chk2.Checked = True
@@ -291,8 +318,7 @@ Public Class CourseTests
 
     <Fact(Skip:="Debian's Mono 6.8 finds xdg-open but never runs it for a shell start (Process.Start says ""Cannot find the specified file""; mono/mono#19836)")>
     Public Sub SupplierMailWebPageAndDocumentGoToTheDesktopOpener()
-        Dim doc = IO.Path.Combine(IO.Path.GetTempPath(), "w9-agenda.txt")
-        IO.File.WriteAllText(doc, "Agenda: bandages")
+        Dim doc = Agenda()
         Dim before = Opened().Length
         LogIn()
         Run(Sub()
@@ -310,7 +336,7 @@ Public Class CourseTests
                 f.cmdShow.PerformClick()
                 Pump(1000)
             End Sub)
-        Assert.Equal({"mailto:courses@redcross.example", "http://www.redcross.example/", IO.Path.Combine(m_Path, "TempFile.txt")}, Opened(before))
+        Assert.Equal({"mailto:courses@redcross.example", "http://www.redcross.example/", m_Path & "\TempFile.txt"}, Opened(before))
     End Sub
 
     ' Staff with course, school and job scores: Ada (department 1, no commence date) and Bob (none)

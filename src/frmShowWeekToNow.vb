@@ -58,19 +58,19 @@ Public Class frmShowWeekToNow
         For I = 0 To GetWorkDays - 2
             RunToDay = DateAdd("d", I, StartDay)
             Select Case RunToDay
-                Case "1/1/" & Year(RunToDay) '            New Years Day
+                Case DateSerial(Year(RunToDay), 1, 1) '            New Years Day
                     ' A Saturday holiday is skipped only when it is StartDay itself; every other
                     ' match counts one day.
                     If Weekday(RunToDay, vbSunday) = 7 And StartDay >= RunToDay Then
                     Else
                         TempOne = TempOne + 1
                     End If
-                Case "12/25/" & Year(RunToDay) '            Christmas Day
+                Case DateSerial(Year(RunToDay), 12, 25) '            Christmas Day
                     If Weekday(RunToDay, vbSunday) = 7 And StartDay >= RunToDay Then
                     Else
                         TempOne = TempOne + 1
                     End If
-                Case "7/4/" & Year(RunToDay) '            Independence Day
+                Case DateSerial(Year(RunToDay), 7, 4) '            Independence Day
                     If Weekday(RunToDay, vbSunday) = 7 And StartDay >= RunToDay Then
                     Else
                         TempOne = TempOne + 1
@@ -78,7 +78,7 @@ Public Class frmShowWeekToNow
                 Case Else
                     Select Case Month(RunToDay)
                         Case 5 '            Memorial Day
-                            SaveDate = "5/31/" & Year(RunToDay)
+                            SaveDate = DateSerial(Year(RunToDay), 5, 31)
                             While Weekday(SaveDate, vbSunday) <> 2  'Work Backwards to a Monday
                                 SaveDate = DateAdd("d", -1, SaveDate)
                             End While
@@ -86,7 +86,7 @@ Public Class frmShowWeekToNow
                                 TempOne = TempOne + 1
                             End If
                         Case 9 '            Labor Day
-                            SaveDate = "9/1/" & Year(RunToDay)
+                            SaveDate = DateSerial(Year(RunToDay), 9, 1)
                             While Weekday(SaveDate, vbSunday) <> 2  'Work Forwards to a Monday
                                 SaveDate = DateAdd("d", 1, SaveDate)
                             End While
@@ -95,7 +95,7 @@ Public Class frmShowWeekToNow
                             End If
                         Case 11 '            thanksgiving
 
-                            SaveDate = "11/1/" & Year(RunToDay)
+                            SaveDate = DateSerial(Year(RunToDay), 11, 1)
                             While Weekday(SaveDate, vbSunday) <> 5  'Work Forwards to Thursday
                                 SaveDate = DateAdd("d", 1, SaveDate)
                             End While
@@ -265,25 +265,25 @@ Public Class frmShowWeekToNow
             Do While .EOF = False
                 If DatePart(DateInterval.WeekOfYear, CDate(.Fields("DateIn").Value), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) = WeekNo Then
                     If Not IsDBNull(rsEmployee.Fields("LunchHours").Value) Or (Not Len(rsEmployee.Fields("LunchHours").Value) = 0) Then
-                        ' Spans are in minutes and LunchHours is subtracted as minutes before
-                        ' dividing by 60. Example: a 510-minute span with LunchHours 30 lists 8.00
-                        ' and adds 480 to sumHours.
-                        tmpHours = DateDiff("n", Format(.Fields("TimeIn").Value, "hh:mm"), Format(.Fields("TimeOut").Value, "hh:mm"))
-                        tmpHours = tmpHours - rsEmployee.Fields("LunchHours").Value
+                        ' Spans are in minutes and LunchHours (hours) is subtracted as minutes
+                        ' before dividing by 60. Example: a 510-minute span with LunchHours 0.5
+                        ' lists 8.00 and adds 480 to sumHours.
+                        tmpHours = DateDiff("n", Format(.Fields("TimeIn").Value, "HH:mm"), Format(.Fields("TimeOut").Value, "HH:mm"))
+                        tmpHours = tmpHours - rsEmployee.Fields("LunchHours").Value * 60
                         sumHours = sumHours + tmpHours
                         tmpHours = tmpHours / 60
                     Else
-                        tmpHours = DateDiff("n", Format(.Fields("TimeIn").Value, "hh:mm"), Format(.Fields("TimeOut").Value, "hh:mm"))
+                        tmpHours = DateDiff("n", Format(.Fields("TimeIn").Value, "HH:mm"), Format(.Fields("TimeOut").Value, "HH:mm"))
                         sumHours = sumHours + tmpHours
                         tmpHours = tmpHours / 60
                     End If
                     ' Each record adds one item to all five lists. The columns stay aligned only
                     ' while every path adds to each of them.
-                    List1_0.Items.Add(Format(.Fields("DateIn").Value, "dd.mm.yyyy"))
-                    List1_1.Items.Add(Format(.Fields("TimeIn").Value, "hh:mm"))
-                    List1_2.Items.Add(Format(.Fields("TimeOut").Value, "hh:mm"))
+                    List1_0.Items.Add(Format(.Fields("DateIn").Value, "dd.MM.yyyy"))
+                    List1_1.Items.Add(Format(.Fields("TimeIn").Value, "HH:mm"))
+                    List1_2.Items.Add(Format(.Fields("TimeOut").Value, "HH:mm"))
                     List1_3.Items.Add(Format(tmpHours, "##0.00"))
-                    List1_4.Items.Add(Format(.Fields("DateNote"), ""))
+                    List1_4.Items.Add(.Fields("DateNote").Value & "")
                 End If
                 .MoveNext()
             Loop
@@ -291,7 +291,7 @@ Public Class frmShowWeekToNow
 
         ' sumHours holds minutes; dividing by 60 gives hours.
         txtHoursToNow.Text = sumHours / 60
-        txtHoursToNow.Text = Format(txtHoursToNow.Text, "##0.00")
+        txtHoursToNow.Text = Format(CDbl(txtHoursToNow.Text), "##0.00")
 
         ' The plan row for this week is preferred, then any WorkPlan row for the user. If both
         ' fail the box keeps its previous text, "0" at first.
@@ -333,32 +333,32 @@ Public Class frmShowWeekToNow
                     ' compareDates tests pass. ShowList1 deducts without this check, so week and
                     ' month figures for the same day can differ.
                     If IsDate(rsEmployee.Fields("LunchTimeStart").Value) Then
-                        If compareDates(Format(.Fields("TimeIn").Value, "hh:mm"), Format(rsEmployee.Fields("LunchTimeStart").Value, "hh:mm")) = 2 And compareDates(Format(.Fields("TimeOut").Value, "hh:mm"), Format(rsEmployee.Fields("LunchTimeStart").Value, "hh:mm")) = 1 Then
-                            tmpHours = DateDiff("n", Format(.Fields("TimeIn").Value, "hh:mm"), Format(.Fields("TimeOut").Value, "hh:mm"))
-                            tmpHours = tmpHours - rsEmployee.Fields("LunchHours").Value
+                        If compareDates(Format(.Fields("TimeIn").Value, "HH:mm"), Format(rsEmployee.Fields("LunchTimeStart").Value, "HH:mm")) = 2 And compareDates(Format(.Fields("TimeOut").Value, "HH:mm"), Format(rsEmployee.Fields("LunchTimeStart").Value, "HH:mm")) = 1 Then
+                            tmpHours = DateDiff("n", Format(.Fields("TimeIn").Value, "HH:mm"), Format(.Fields("TimeOut").Value, "HH:mm"))
+                            tmpHours = tmpHours - rsEmployee.Fields("LunchHours").Value * 60
                             sumHours = sumHours + tmpHours
                             tmpHours = tmpHours / 60
                         Else
-                            tmpHours = DateDiff("n", Format(.Fields("TimeIn").Value, "hh:mm"), Format(.Fields("TimeOut").Value, "hh:mm"))
+                            tmpHours = DateDiff("n", Format(.Fields("TimeIn").Value, "HH:mm"), Format(.Fields("TimeOut").Value, "HH:mm"))
                             sumHours = sumHours + tmpHours
                             tmpHours = tmpHours / 60
                         End If
                     Else
-                        tmpHours = DateDiff("n", Format(.Fields("TimeIn").Value, "hh:mm"), Format(.Fields("TimeOut").Value, "hh:mm"))
+                        tmpHours = DateDiff("n", Format(.Fields("TimeIn").Value, "HH:mm"), Format(.Fields("TimeOut").Value, "HH:mm"))
                         sumHours = sumHours + tmpHours
                         tmpHours = tmpHours / 60
                     End If
-                    List2_0.Items.Add(Format(.Fields("DateIn").Value, "dd.mm.yyyy"))
-                    List2_1.Items.Add(Format(.Fields("TimeIn").Value, "hh:mm"))
-                    List2_2.Items.Add(Format(.Fields("TimeOut").Value, "hh:mm"))
+                    List2_0.Items.Add(Format(.Fields("DateIn").Value, "dd.MM.yyyy"))
+                    List2_1.Items.Add(Format(.Fields("TimeIn").Value, "HH:mm"))
+                    List2_2.Items.Add(Format(.Fields("TimeOut").Value, "HH:mm"))
                     List2_3.Items.Add(Format(tmpHours, "##0.00"))
-                    List2_4.Items.Add(Format(.Fields("DateNote"), ""))
+                    List2_4.Items.Add(.Fields("DateNote").Value & "")
                     .MoveNext()
                 Loop
             End With
         End If
         txtMonthHours.Text = sumHours / 60
-        txtMonthHours.Text = Format(txtMonthHours.Text, "##0.00")
+        txtMonthHours.Text = Format(CDbl(txtMonthHours.Text), "##0.00")
 
         Dim dblSumMonthHour As Double
         Dim workdays As Long

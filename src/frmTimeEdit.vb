@@ -136,11 +136,12 @@ Public Class frmTimeEdit
         UpdateRecordset()
 
         Try
+            Grid1.Rows.Clear()
             If rsLogInOut.State <> 0 Then rsLogInOut.Close()
 
             strSql = "SELECT * FROM EmployeeLogInOut WHERE CLng(UserCounter) ="
             ' Each value passes CLng or CInt first, so only digits enter the SQL; non-numeric
-            ' month or year text throws and the grid keeps its previous rows.
+            ' month or year text throws and the grid stays empty.
             strSql = strSql & Chr(34) & CLng(lstEmployee.SelectedItem) & Chr(34)
             strSql = strSql & " AND Month(DateIn) ="
             strSql = strSql & Chr(34) & CInt(cboMonth.Text) & Chr(34)
@@ -150,8 +151,6 @@ Public Class frmTimeEdit
 
             rsLogInOut.Open(strSql, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsLogInOut.MoveFirst()
-
-            Grid1.Rows.Clear()
 
             ' Starts at -1 so the first added row gets index 0.
             Dim n As Integer = -1

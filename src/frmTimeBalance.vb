@@ -10,6 +10,9 @@ Public Class frmTimeBalance
     Dim strTimeFrom, strTimeTo, strSql As String
     Dim boolFirst, boolFirstWrite As Boolean
     Dim intLine As Integer
+    ' The complete report's employee and running sum, kept from one printed page to the next.
+    Dim lngEmp As Long
+    Dim dblWork As Double
     Dim oTable1 As Word.Table
     Dim oTable2 As Word.Table
     Dim Range As Word.Range
@@ -77,12 +80,14 @@ Public Class frmTimeBalance
         oGrid.Grid2.Rows(intR).Cells(0).Value = rsLanguage("Coln11").Value
         oGrid.Grid2.Rows(intR).Cells(1).Value = rsLanguage("Coln21").Value
 
+        LoadList1()
         rsEmployee.MoveFirst()
         Do While rsEmployee.EOF = False
             If rsEmployee("TimeBalance").Value <> "" Then
                 If rsEmployee("TimeBalance").Value <> 0 Then
-                    oGrid.Grid2.Rows(intR).Cells(2).Value = (rsEmployee("FirstName").Value & " ") & rsEmployee("SurName").Value 'Name
-                    oGrid.Grid2.Rows(intR).Cells(3).Value = Format(rsEmployee("TimeBalance").Value, "0.00") 'Balance
+                    intR = oGrid.Grid2.Rows.Add
+                    oGrid.Grid2.Rows(intR).Cells(0).Value = (rsEmployee("FirstName").Value & " ") & rsEmployee("SurName").Value 'Name
+                    oGrid.Grid2.Rows(intR).Cells(1).Value = Format(rsEmployee("TimeBalance").Value, "0.00") 'Balance
                 End If
             End If
             rsEmployee.MoveNext()
@@ -159,16 +164,14 @@ Public Class frmTimeBalance
         On Error Resume Next
 
         Dim dblHoursWork, dblHoursPay, dblBalance As Double
-        Dim dblWork As Double
-        Dim lngEmp As Long = 0
         Dim intWeekday As Integer
         Dim boolFirst As Boolean = True
 
         Dim oprintDoc As cPrintClass = cPrint
 
         Do While rsEmployeeLogInOut.EOF = False
-            ' lngEmp starts at 0, so the first row always goes to the Else branch, which starts
-            ' the first employee.
+            ' lngEmp starts at 0 on the first page, so the first row always goes to the Else
+            ' branch, which starts the first employee.
             If lngEmp = rsEmployeeLogInOut("UserCounter").Value Then
 
                 If compareDates(rsEmployee("TimeBalanceStart").Value, rsEmployeeLogInOut("DateIn").Value) = 2 Or compareDates(rsEmployee("TimeBalanceStart").Value, rsEmployeeLogInOut("DateIn").Value) = 0 Then
@@ -232,10 +235,11 @@ Public Class frmTimeBalance
 
                 End If
                 ' Checked after every row of the current employee, whether the row passed the date
-                ' test or not.
+                ' test or not. The next page goes on with the next row.
                 If oprintDoc.pEndOfPage(0) Then
                     oprintDoc.pFooter("")
                     oprintDoc.pNewPage()
+                    rsEmployeeLogInOut.MoveNext()
                     Exit Sub
                 End If
 
@@ -319,6 +323,7 @@ Public Class frmTimeBalance
                     If oprintDoc.pEndOfPage(0) Then
                         oprintDoc.pFooter("")
                         oprintDoc.pNewPage()
+                        rsEmployeeLogInOut.MoveNext()
                         Exit Sub
                     End If
                 End If
@@ -391,8 +396,8 @@ Public Class frmTimeBalance
     End Sub
 
     ''' <summary>
-    ''' rsEmployee holds whatever its last query loaded. After a List1 selection, that is only the
-    ''' selected employee.
+    ''' LoadList1 reloads every active employee into rsEmployee, which after a List1 selection
+    ''' holds only the selected one.
     ''' </summary>
     Private Sub PrintSumAllEmp()
         Dim oprintDoc As cPrintClass = cPrint
@@ -408,11 +413,12 @@ Public Class frmTimeBalance
         oprintDoc.pPrint("", -1, False)
 
 
+        LoadList1()
         rsEmployee.MoveFirst()
         Do While rsEmployee.EOF = False
 
             ' The empty-string test comes first, so a blank balance is never compared with 0.
-            If rsEmployee("TimeBalance").Value <> "" Then
+            If rsEmployee("TimeBalance").Value & "" <> "" Then
                 If rsEmployee("TimeBalance").Value <> 0 Then
 
                     oprintDoc.pPrint(rsEmployee("FirstName").Value & " " & rsEmployee("SurName").Value, 30, True)
@@ -646,7 +652,7 @@ Public Class frmTimeBalance
     End Sub
     ''' <summary>
     ''' Must run after rsEmployee points at the selected employee. The year filter comes from that
-    ''' employee's TimeBalanceStart, and rows come back in DateIn order, which the weekday run in
+    ''' employee's TimeBalanceStart, and rows come back in DateIn order, which the day run in
     ''' cmdReCalculate_Click relies on.
     ''' </summary>
     Private Function SelectEmployeeLogInOut() As Boolean
@@ -899,20 +905,21 @@ Public Class frmTimeBalance
                         dblBalance = dblHoursWork - dblHoursPay
                         dblWork = dblWork + dblBalance
 
-                        oTable2.Cell(1, 1).Range.Text = Format(rsEmployeeLogInOut("DateIn").Value, m_strDateFormat)
-                        oTable2.Cell(1, 2).Range.Text = Format(rsEmployeeLogInOut("TimeIn").Value, m_strTimeFormat)
-                        oTable2.Cell(1, 3).Range.Text = Format(rsEmployeeLogInOut("TimeOut").Value, m_strTimeFormat)
-                        oTable2.Cell(1, 4).Range.Text = Format(rsEmployeeLogInOut("DateNote").Value, "")
-                        oTable2.Cell(1, 5).Range.Text = Format(dblHoursWork, "0.00")
-                        oTable2.Cell(1, 6).Range.Text = Format(dblHoursPay, "0.00")
-                        oTable2.Cell(1, 7).Range.Text = Format(dblBalance, "0.00")
+                        intLine = intLine + 1
+                        oTable2.Cell(intLine, 1).Range.Text = Format(rsEmployeeLogInOut("DateIn").Value, m_strDateFormat)
+                        oTable2.Cell(intLine, 2).Range.Text = Format(rsEmployeeLogInOut("TimeIn").Value, m_strTimeFormat)
+                        oTable2.Cell(intLine, 3).Range.Text = Format(rsEmployeeLogInOut("TimeOut").Value, m_strTimeFormat)
+                        oTable2.Cell(intLine, 4).Range.Text = Format(rsEmployeeLogInOut("DateNote").Value, "")
+                        oTable2.Cell(intLine, 5).Range.Text = Format(dblHoursWork, "0.00")
+                        oTable2.Cell(intLine, 6).Range.Text = Format(dblHoursPay, "0.00")
+                        oTable2.Cell(intLine, 7).Range.Text = Format(dblBalance, "0.00")
 
                     End If
                 Else
 
                     If boolFirstWrite = False Then
-                        oTable1.Cell(1, 1).Range.Text = rsLanguage("SumColn").Value
-                        oTable1.Cell(1, 2).Range.Text = Format(dblWork, "0.00")
+                        .Selection.TypeText(rsLanguage("SumColn").Value & " " & Format(dblWork, "0.00"))
+                        .Selection.TypeParagraph()
                     Else
                         boolFirstWrite = False
                     End If
@@ -923,6 +930,12 @@ Public Class frmTimeBalance
                     If SelectEmployee(rsEmployeeLogInOut("UserCounter").Value) = True Then
                         .Selection.TypeText(rsEmployee("FirstName").Value & " " & rsEmployee("SurName").Value)
                         .Selection.TypeParagraph()
+                        Range = oDoc.Paragraphs.Add.Range
+                        ' One table per employee, with as many rows as FindRecords counts for
+                        ' that UserCounter, and the same seven columns as the heading table.
+                        oTable2 = Me.Range.Tables.Add(.Selection.Range, CInt(FindRecords(lngEmp)), 7)
+                        oTable2.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
+                        intLine = 0
 
                         If compareDates(rsEmployee("TimeBalanceStart").Value, rsEmployeeLogInOut("DateIn").Value) = 2 Or compareDates(rsEmployee("TimeBalanceStart").Value, rsEmployeeLogInOut("DateIn").Value) = 0 Then
 
@@ -967,12 +980,7 @@ Public Class frmTimeBalance
                             dblBalance = dblHoursWork - dblHoursPay
                             dblWork = dblWork + dblBalance
 
-                            Range = oDoc.Paragraphs.Add.Range
-                            ' One table per employee, with as many rows as FindRecords counts for
-                            ' that UserCounter, and the same seven columns as the heading table.
-                            oTable2 = Me.Range.Tables.Add(.Selection.Range, CInt(FindRecords(lngEmp)), 7)
-                            oTable2.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
-
+                            intLine = 1
                             oTable2.Cell(1, 1).Range.Text = Format(rsEmployeeLogInOut("DateIn").Value, m_strDateFormat)
                             oTable2.Cell(1, 2).Range.Text = Format(rsEmployeeLogInOut("TimeIn").Value, m_strTimeFormat)
                             oTable2.Cell(1, 3).Range.Text = Format(rsEmployeeLogInOut("TimeOut").Value, m_strTimeFormat)
@@ -986,6 +994,7 @@ Public Class frmTimeBalance
                 'Loop for all /\
                 rsEmployeeLogInOut.MoveNext()
             Loop
+            If boolFirstWrite = False Then .Selection.TypeText(rsLanguage("SumColn").Value & " " & Format(dblWork, "0.00"))
 
         End With
         ' No Quit is called, so Word stays open and visible with the document for the user.
@@ -993,8 +1002,8 @@ Public Class frmTimeBalance
 
     End Sub
     ''' <summary>
-    ''' Same Word layout as WriteCompAllEmp, with a 2×5 table headed by Coln31 to Coln35, the
-    ''' headings used by PrintPrevious.
+    ''' Same Word layout as WriteCompAllEmp, with a 5-column table headed by Coln31 to Coln35, the
+    ''' headings used by PrintPrevious, and a row per archived balance.
     ''' </summary>
     Private Sub WritePrevious()
         On Error Resume Next
@@ -1017,8 +1026,9 @@ Public Class frmTimeBalance
             .Selection.TypeText(Format(rsMyRec("Zip").Value, "") & " " & Format(rsMyRec("Town").Value, ""))
             .ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekMainDocument
 
+            SortTimeBalance()
             Range = oDoc.Paragraphs.Add.Range
-            oTable1 = Me.Range.Tables.Add(.Selection.Range, 2, 5)
+            oTable1 = Me.Range.Tables.Add(.Selection.Range, rsTimeBalance.RecordCount + 1, 5)
             oTable1.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
 
             oTable1.Cell(1, 1).Range.Text = rsLanguage("Coln31").Value
@@ -1027,16 +1037,17 @@ Public Class frmTimeBalance
             oTable1.Cell(1, 4).Range.Text = rsLanguage("Coln34").Value
             oTable1.Cell(1, 5).Range.Text = rsLanguage("Coln35").Value
 
-            SortTimeBalance()
+            intLine = 1
             rsTimeBalance.MoveFirst()
 
             Do While rsTimeBalance.EOF = False
                 If SelectEmployee(rsTimeBalance("UserCounter").Value) = True Then
-                    oTable1.Cell(1, 1).Range.Text = rsEmployee("FirstName").Value & " " & rsEmployee("SurName").Value
-                    oTable1.Cell(1, 1).Range.Text = Format(rsTimeBalance("TimeBalanceFrom").Value, m_strDateFormat)
-                    oTable1.Cell(1, 1).Range.Text = Format(rsTimeBalance("TimeBalanceTo").Value, m_strDateFormat)
-                    oTable1.Cell(1, 1).Range.Text = Format(rsTimeBalance("TimeBalance").Value, "0.00")
-                    oTable1.Cell(1, 1).Range.Text = rsTimeBalance("Note").Value
+                    intLine = intLine + 1
+                    oTable1.Cell(intLine, 1).Range.Text = rsEmployee("FirstName").Value & " " & rsEmployee("SurName").Value
+                    oTable1.Cell(intLine, 2).Range.Text = Format(rsTimeBalance("TimeBalanceFrom").Value, m_strDateFormat)
+                    oTable1.Cell(intLine, 3).Range.Text = Format(rsTimeBalance("TimeBalanceTo").Value, m_strDateFormat)
+                    oTable1.Cell(intLine, 4).Range.Text = Format(rsTimeBalance("TimeBalance").Value, "0.00")
+                    oTable1.Cell(intLine, 5).Range.Text = rsTimeBalance("Note").Value
                 End If
                 rsTimeBalance.MoveNext()
             Loop
@@ -1045,8 +1056,8 @@ Public Class frmTimeBalance
 
     End Sub
     ''' <summary>
-    ''' Same Word layout, with a 2×2 table headed by Coln11 and Coln21, the headings used by
-    ''' PrintSumAllEmp.
+    ''' Same Word layout, with a 2-column table headed by Coln11 and Coln21, the headings used by
+    ''' PrintSumAllEmp, and a row per employee with a balance.
     ''' </summary>
     Private Sub WriteSumAllEmp()
         On Error Resume Next
@@ -1069,21 +1080,24 @@ Public Class frmTimeBalance
             .Selection.TypeText(Format(rsMyRec("Zip").Value, "") & " " & Format(rsMyRec("Town").Value, ""))
             .ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekMainDocument
 
+            LoadList1()
             Range = oDoc.Paragraphs.Add.Range
-            oTable1 = Me.Range.Tables.Add(.Selection.Range, 2, 2)
+            oTable1 = Me.Range.Tables.Add(.Selection.Range, rsEmployee.RecordCount + 1, 2)
             oTable1.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
 
             oTable1.Cell(1, 1).Range.Text = rsLanguage("Coln11").Value
             oTable1.Cell(1, 2).Range.Text = rsLanguage("Coln21").Value
 
+            intLine = 1
             rsEmployee.MoveFirst()
             Do While rsEmployee.EOF = False
 
                 If rsEmployee("TimeBalance").Value <> "" Then
                     If rsEmployee("TimeBalance").Value <> 0 Then
 
-                        oTable1.Cell(1, 1).Range.Text = rsEmployee("FirstName").Value & " " & rsEmployee("SurName").Value
-                        oTable1.Cell(1, 1).Range.Text = Format(rsEmployee("TimeBalance").Value, "0.00")
+                        intLine = intLine + 1
+                        oTable1.Cell(intLine, 1).Range.Text = rsEmployee("FirstName").Value & " " & rsEmployee("SurName").Value
+                        oTable1.Cell(intLine, 2).Range.Text = Format(rsEmployee("TimeBalance").Value, "0.00")
 
                     End If
                 End If
@@ -1110,7 +1124,7 @@ Public Class frmTimeBalance
                 Do While .EOF = False
                     ' Only a non-empty, nonzero balance is archived to TimeBalance. Every employee
                     ' visited still gets a zero balance and the new start date below.
-                    If .Fields("TimeBalance").Value <> "" And .Fields("TimeBalance").Value <> 0 Then
+                    If .Fields("TimeBalance").Value & "" <> "" AndAlso .Fields("TimeBalance").Value <> 0 Then
                         rsTimeBalance.AddNew()
                         rsTimeBalance.Fields("UserCounter").Value = CLng(.Fields("UserCounter").Value)
                         rsTimeBalance.Fields("UserName").Value = (.Fields("FirstName").Value & " ") & .Fields("SurName").Value
@@ -1130,14 +1144,14 @@ Public Class frmTimeBalance
             End With
         Next i
 
-        ' This loop covers only the rows rsEmployeeLogInOut holds from its most recent query. Each
-        ' row is deleted after the copy step, whether or not it was copied.
+        ' The log rows dated before the new start are copied to EmployeeLogInOutAll and deleted;
+        ' later rows stay for the next balance.
+        If rsEmployeeLogInOut.State Then rsEmployeeLogInOut.Close()
+        rsEmployeeLogInOut.Open("SELECT * FROM EmployeeLogInOut", , 3, 2)
         With rsEmployeeLogInOut
             .MoveFirst()
             Do While .EOF = False
-                ' Rows for which compareDates against Now returns 0 are not copied to
-                ' EmployeeLogInOutAll, but they are still deleted below.
-                If compareDates(Now, .Fields("DateIn").Value) <> 0 Then
+                If compareDates(CDate(txtDate.Text), .Fields("DateIn").Value) = 1 Then
                     rsEmployeeLogInOutAll.AddNew()
                     rsEmployeeLogInOutAll.Fields("UserCounter").Value = CLng(.Fields("UserCounter").Value)
                     rsEmployeeLogInOutAll.Fields("DateIn").Value = CDate(.Fields("DateIn").Value)
@@ -1146,9 +1160,9 @@ Public Class frmTimeBalance
                     rsEmployeeLogInOutAll.Fields("UserName").Value = Trim(.Fields("UserName").Value)
                     rsEmployeeLogInOutAll.Fields("DateNote").Value = .Fields("DateNote").Value & ""
                     rsEmployeeLogInOutAll.Update()
+                    ' After Delete the deleted row stays current until MoveNext moves past it.
+                    .Delete(ADODB.AffectEnum.adAffectCurrent)
                 End If
-                ' After Delete the deleted row stays current until MoveNext moves past it.
-                .Delete(ADODB.AffectEnum.adAffectCurrent)
                 .MoveNext()
             Loop
         End With
@@ -1200,9 +1214,9 @@ Public Class frmTimeBalance
                             intWeekDay = Weekday(.Fields("DateIn").Value, vbSunday)
 
                             'Count total days for bonus
-                            If intOldDay <> intWeekDay Then
+                            If intOldDay <> CDate(.Fields("DateIn").Value).ToOADate() Then
                                 intTotalDays = intTotalDays + 1
-                                intOldDay = intWeekDay
+                                intOldDay = CDate(.Fields("DateIn").Value).ToOADate()
 
 
                                 ' With no hour plan row for the employee, the row's worked hours
@@ -1276,13 +1290,16 @@ Public Class frmTimeBalance
                                     ' strTimeFrom and strTimeTo. It must run before the filler row
                                     ' copies those fields into TimeIn and TimeOut.
                                     dblTotalPay = dblTotalPay + SubWeekDay(dtmTimestart, lngUserCount)
+                                    ' The filler row counts as worked from its times, as it will in
+                                    ' the next recalculation.
+                                    dblHoursWork = dblHoursWork + DateDiff("n", strTimeFrom, strTimeTo) / 60
 
                                     'If find holiday Get Hourly
                                     .AddNew()
                                     .Fields("UserCounter").Value = lngUserCount
                                     .Fields("DateIn").Value = dtmTimestart
-                                    .Fields("TimeIn").Value = Format(strTimeFrom, m_strTimeFormat)
-                                    .Fields("TimeOut").Value = Format(strTimeTo, m_strTimeFormat)
+                                    .Fields("TimeIn").Value = strTimeFrom
+                                    .Fields("TimeOut").Value = strTimeTo
                                     .Fields("UserName").Value = strName
                                     .Fields("DateNote").Value = rsLanguage.Fields("strComp").Value
                                     .Update()
@@ -1291,13 +1308,14 @@ Public Class frmTimeBalance
                                         Debug.Print(dtmTimestart & " " & rsLanguage.Fields("strSick").Value)
 
                                         dblTotalPay = dblTotalPay + SubWeekDay(dtmTimestart, lngUserCount)
+                                        dblHoursWork = dblHoursWork + DateDiff("n", strTimeFrom, strTimeTo) / 60
 
                                         'If find holiday Get Hourly
                                         .AddNew()
                                         .Fields("UserCounter").Value = lngUserCount
                                         .Fields("DateIn").Value = dtmTimestart
-                                        .Fields("TimeIn").Value = Format(strTimeFrom, m_strTimeFormat)
-                                        .Fields("TimeOut").Value = Format(strTimeTo, m_strTimeFormat)
+                                        .Fields("TimeIn").Value = strTimeFrom
+                                        .Fields("TimeOut").Value = strTimeTo
                                         .Fields("UserName").Value = strName
                                         .Fields("DateNote").Value = rsLanguage.Fields("strSick").Value
                                         .Update()
@@ -1306,13 +1324,14 @@ Public Class frmTimeBalance
                                             Debug.Print(dtmTimestart & " " & rsLanguage.Fields("strHoliday").Value)
 
                                             dblTotalPay = dblTotalPay + SubWeekDay(dtmTimestart, lngUserCount)
+                                            dblHoursWork = dblHoursWork + DateDiff("n", strTimeFrom, strTimeTo) / 60
 
                                             'If find holiday Get Hourly
                                             .AddNew()
                                             .Fields("UserCounter").Value = lngUserCount
                                             .Fields("DateIn").Value = dtmTimestart
-                                            .Fields("TimeIn").Value = Format(strTimeFrom, m_strTimeFormat)
-                                            .Fields("TimeOut").Value = Format(strTimeTo, m_strTimeFormat)
+                                            .Fields("TimeIn").Value = strTimeFrom
+                                            .Fields("TimeOut").Value = strTimeTo
                                             .Fields("UserName").Value = strName
                                             .Fields("DateNote").Value = rsLanguage.Fields("strHoliday").Value
                                             .Update()
@@ -1320,10 +1339,10 @@ Public Class frmTimeBalance
                                             Debug.Print(dtmTimestart & " " & rsLanguage.Fields("strMissing").Value)
 
                                             ' The day has no log, company holiday, absence or
-                                            ' holiday. Its planned hours are taken from
-                                            ' dblTotalPay, and the inserted row is 00:00 to 00:00,
-                                            ' so it reads as zero hours worked.
-                                            dblTotalPay = dblTotalPay + (SubWeekDay(dtmTimestart, lngUserCount) * -1)
+                                            ' holiday. Its planned hours are added to dblTotalPay,
+                                            ' and the inserted row is 00:00 to 00:00, so it reads
+                                            ' as zero hours worked.
+                                            dblTotalPay = dblTotalPay + SubWeekDay(dtmTimestart, lngUserCount)
 
                                             .AddNew()
                                             .Fields("UserCounter").Value = lngUserCount
@@ -1385,6 +1404,8 @@ ErrHandle:
     Private Sub PrintScreenCompAllEmp()
         Dim oGrid As frmTimeBalanceScreen = frmTimeBalanceScreen
 
+        ' Frame1 lies inside Frame2, which covers the same place.
+        oGrid.Frame2.Visible = True
         oGrid.Frame1.Visible = True
         oGrid.Show()
 
@@ -1550,8 +1571,13 @@ ErrHandle:
         cPrint.PrintPage = e
         If Option1.Checked = True Then
             ' SortLogFile has to run before PrintCompAllEmp, which reads rsEmployeeLogInOut in
-            ' employee order.
-            SortLogFile()
+            ' employee order. It runs on the first page only; later pages go on from the row
+            ' where the previous page stopped.
+            If cPrint.PageNumber = 1 Then
+                SortLogFile()
+                lngEmp = 0
+                dblWork = 0
+            End If
             PrintCompAllEmp()
         Else
             If Option2.Checked = True Then

@@ -131,7 +131,7 @@ Public Class frmTimeBalanceScreen
                     ' nonzero. For example, 8.5 hours less 0.5 lunch gives 8.0, and -3 gives -2.5.
                     Status = SumTime <> 0
                     If Status = True Then
-                        If rsEmployee.Fields("LunchHours").Value <> "" Then
+                        If rsEmployee.Fields("LunchHours").Value & "" <> "" Then
                             If CDbl(rsEmployee.Fields("LunchHours").Value) <> 0 Then
                                 'Negative Wert in positiven umrechnen und nachher auch, damit das Ergebnis negativ zurück kommt es also positive Werte.
                                 Status = SumTime < 0

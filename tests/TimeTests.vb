@@ -148,4 +148,290 @@ Public Class TimeTests
         Assert.Equal("Training day", Scalar("SELECT DateNote FROM EmployeeLogInOut WHERE UserCounter = 2 AND DateIn = '2026-03-03'"))
         Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM EmployeeLogInOut WHERE UserCounter = 3"))
     End Sub
+
+    ' The standard week: Monday to Friday 7.5 hours, 08:00 to 15:30.
+    Private Sub AddHourPlan(user As Integer)
+        Scalar("INSERT INTO HourPlan (UserCounter, UserNameLong, UserDepartmentID, UserDepartment) SELECT UserCounter, CONCAT(FirstName, ' ', SurName), Department, DepartmentName FROM Employee WHERE UserCounter = ?", user)
+        For Each d In {"Monday", "Tuesday", "Wednesday", "Thursday", "Friday"}
+            Scalar("UPDATE HourPlan SET " & d & " = 7.5, " & d & "From = '1899-12-30 08:00', " & d & "To = '1899-12-30 15:30' WHERE UserCounter = ?", user)
+        Next
+    End Sub
+
+    Private Shared Function Plan(d As Date) As Double
+        Return If(d.DayOfWeek = DayOfWeek.Saturday OrElse d.DayOfWeek = DayOfWeek.Sunday, 0, 7.5)
+    End Function
+
+    <Fact>
+    Public Sub BalanceIsRecalculatedFromLogsHolidaysAbsencesAndCompanyHolidays()
+        AddStaff()
+        AddHourPlan(2)
+        AddHourPlan(3)
+        Dim start = Today.AddDays(-14)
+        If start.Year <> Today.Year Then start = New Date(Today.Year, 1, 1)
+        Scalar("UPDATE Employee SET TimeBalanceStart = ? WHERE UserCounter IN (2, 3)", start)
+        ' The working days after the start, up to yesterday.
+        Dim days = Enumerable.Range(1, Math.Max(0, (Today - start).Days - 1)).Select(Function(n) start.AddDays(n)).Where(Function(d) Plan(d) > 0).ToList()
+        Assert.True(days.Count >= 5, "too early in the year for this test")
+        ' Bob is on holiday, sick, off on a company holiday and missing on the first four days, and
+        ' works 8.5 hours on the others; Cora works 8 hours on every day but the company holiday.
+        Scalar("INSERT INTO Holiday (UserCounter, StartDate) VALUES (2, ?)", days(0))
+        Scalar("INSERT INTO Absent (UserCounter, StartDate) VALUES (2, ?)", days(1))
+        Scalar("INSERT INTO CompanyHoliday (DateHoliday, HolidayReason) VALUES (?, 'Founders day')", days(2))
+        Dim bobDays = {start}.Concat(days.Skip(4)).ToList()
+        Dim coraDays = {start}.Concat(days).Where(Function(d) d <> days(2)).ToList()
+        bobDays.ForEach(Sub(d) AddLog(2, d, "08:00", "16:30"))
+        coraDays.ForEach(Sub(d) AddLog(3, d, "07:00", "15:00"))
+        Dim bob = bobDays.Sum(Function(d) 8.5 - Plan(d)) - 7.5
+        Dim cora = coraDays.Sum(Function(d) 8 - Plan(d))
+        LogIn()
+        For Each pass In {1, 2}
+            Run(Sub()
+                    Main().ToolStripButton7.PerformClick()
+                    Pump()
+                    Dim f = Shown(Of frmTimeBalance)()
+                    Assert.Equal({"Ada  Admin", "Bob  Baker", "Cora  Cook"}, f.List1.Items.Cast(Of String)())
+                    f.cmdReCalculate.PerformClick()
+                    Pump()
+                    f.List1.SelectedIndex = 1
+                    Assert.Equal(Format(bob, "0.00"), f.txtBalance.Text)
+                    f.Close()
+                End Sub)
+            Assert.Equal("Finished re-calculating !", Messages.Last())
+            Assert.Equal(bob, Scalar("SELECT TimeBalance FROM Employee WHERE UserCounter = 2"))
+            Assert.Equal(cora, Scalar("SELECT TimeBalance FROM Employee WHERE UserCounter = 3"))
+        Next
+        ' The days off and the missing day got a row each, with the plan's times or none.
+        Assert.Equal("Holiday 08:00-15:30|Sick 08:00-15:30|Company holiday 08:00-15:30|Missing 00:00-00:00",
+                     Scalar("SELECT GROUP_CONCAT(CONCAT(DateNote, ' ', DATE_FORMAT(TimeIn, '%H:%i'), '-', DATE_FORMAT(TimeOut, '%H:%i')) ORDER BY DateIn SEPARATOR '|') FROM EmployeeLogInOut WHERE UserCounter = 2 AND DateNote IS NOT NULL"))
+        Assert.Equal("Company holiday", Scalar("SELECT GROUP_CONCAT(DateNote) FROM EmployeeLogInOut WHERE UserCounter = 3 AND DateNote IS NOT NULL"))
+    End Sub
+
+    ' Raises a protected event method of a control, as the user's action on it does.
+    Private Sub Raise(c As Control, method As String)
+        c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Pump(50)
+    End Sub
+
+    <Fact>
+    Public Sub ResetArchivesTheBalancesAndTheLogsBeforeTheNewStart()
+        AddStaff()
+        Dim start = New Date(2026, 1, 5)
+        Dim reset = New Date(2026, 2, 2)
+        Scalar("UPDATE Employee SET TimeBalance = -1.5, TimeBalanceStart = ? WHERE UserCounter = 2", start)
+        Scalar("UPDATE Employee SET TimeBalance = 2, TimeBalanceStart = ? WHERE UserCounter = 3", start)
+        AddLog(2, reset.AddDays(-3), "08:00", "16:00", "Before")
+        AddLog(3, reset.AddDays(-4), "08:00", "16:00")
+        AddLog(2, reset, "08:00", "16:00", "After")
+        LogIn()
+        Run(Sub()
+                Main().ToolStripButton7.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmTimeBalance)()
+                Raise(f.txtDate, "OnClick")
+                f.dateReset.Value = reset
+                Raise(f.dateReset, "OnCloseUp")
+                Assert.Equal("02/02/2026", f.txtDate.Text)
+                f.cmdOK.PerformClick()
+            End Sub)
+        Assert.Equal("Finished resetting !", Messages.Last())
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM Employee WHERE TimeBalance <> 0 OR TimeBalanceStart <> ?", reset))
+        Assert.Equal("2 Bob Baker 2026-01-05 2026-02-02 -1.5|3 Cora Cook 2026-01-05 2026-02-02 2",
+                     Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', UserCounter, UserName, DATE(TimeBalanceFrom), DATE(TimeBalanceTo), TimeBalance) ORDER BY UserCounter SEPARATOR '|') FROM TimeBalance"))
+        Assert.Equal("2 Before|3 ", Scalar("SELECT GROUP_CONCAT(CONCAT(UserCounter, ' ', DateNote) ORDER BY UserCounter SEPARATOR '|') FROM EmployeeLogInOutAll"))
+        Assert.Equal("After", Scalar("SELECT GROUP_CONCAT(DateNote) FROM EmployeeLogInOut"))
+        ' The previous balances of a year; a year with none says so.
+        Run(Sub()
+                Dim f = OpenForm(Of frmTimeBalance)()
+                f.TabControl1.SelectedIndex = 1
+                f.txtYear.Text = "2025"
+                f.cmdShow.PerformClick()
+                Assert.Equal("No Time Balance for this year !", Messages.Last())
+                f.txtYear.Text = "2026"
+                f.cmdShow.PerformClick()
+                Assert.Equal({"2", "Bob Baker", "05/01/2026", "02/02/2026", "-1.50"}, Enumerable.Range(0, 5).Select(Function(c) CStr(f.Grid1.Rows(0).Cells(c).Value)))
+                Assert.Equal("Cora Cook", f.Grid1.Rows(1).Cells(1).Value)
+            End Sub)
+    End Sub
+
+    ' Bob's sheet since 2 March 2026: +0.50 on Monday, -1.00 on Tuesday; an earlier log is left
+    ' out. Cora has a balance and an archived one.
+    Private Sub AddBalances()
+        AddStaff()
+        AddHourPlan(2)
+        Scalar("UPDATE Employee SET TimeBalance = -0.5, TimeBalanceStart = '2026-03-02' WHERE UserCounter = 2")
+        Scalar("UPDATE Employee SET TimeBalance = 2, TimeBalanceStart = '2026-03-02' WHERE UserCounter = 3")
+        AddLog(2, New Date(2026, 2, 27), "08:00", "16:30")
+        AddLog(2, New Date(2026, 3, 2), "08:00", "16:30", "Early")
+        AddLog(2, New Date(2026, 3, 3), "08:00", "15:00")
+        Scalar("INSERT INTO TimeBalance (UserCounter, UserName, TimeBalanceFrom, TimeBalanceTo, TimeBalance, Note) VALUES (3, 'Cora Cook', '2025-01-01', '2025-12-31', 4, 'Year end')")
+    End Sub
+
+    ' Starts the chosen report (1 complete, 2 sum, 3 previous) on the chosen output (1 printer,
+    ' 2 Word, 3 screen).
+    Private Sub StartReport(f As frmTimeBalance, report As Integer, output As Integer)
+        f.Option1.Checked = report = 1
+        f.Option2.Checked = report = 2
+        f.Option3.Checked = report = 3
+        f.chk1.Checked = output = 1
+        f.chk2.Checked = output = 2
+        f.chk3.Checked = output = 3
+        f.cmdStartPrint.PerformClick()
+        Pump()
+    End Sub
+
+    Private Function Cells(g As DataGridView) As String
+        Return String.Join("|", g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value))))
+    End Function
+
+    <Fact>
+    Public Sub BalanceReportsShowOnTheScreen()
+        AddBalances()
+        LogIn()
+        Run(Sub()
+                Main().ToolStripButton7.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmTimeBalance)()
+                f.List1.SelectedIndex = 1
+                StartReport(f, 1, 3)
+                Dim screen = Shown(Of frmTimeBalanceScreen)()
+                screen.cboEmployee.SelectedIndex = 1
+                Assert.Equal("02/03/2026 08:00 16:30 8.00 7.50 0.50|03/03/2026 08:00 15:00 6.50 7.50 -1.00|Sum:     -0.50", Cells(screen.Grid1))
+                screen.Close()
+                StartReport(f, 2, 3)
+                Assert.Equal("Employee Time Balance|Bob Baker -0.50|Cora Cook 2.00", Cells(Shown(Of frmTimeBalanceScreen)().Grid2))
+                OpenForm(Of frmTimeBalanceScreen)().Close()
+                StartReport(f, 3, 3)
+                Assert.Equal("Cora Cook 01/01/2025 31/12/2025 4.00 Year end", Cells(Shown(Of frmTimeBalanceScreen)().Grid3))
+            End Sub)
+    End Sub
+
+    ' The documents the Word stand-in wrote into a fresh folder, oldest first, as text.
+    Private Function WordFolder() As String
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "TimeTestsWord")
+        If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+        Environment.SetEnvironmentVariable("MASTEREMP_OFFICE_OUT", folder)
+        Return folder
+    End Function
+
+    Private Function Documents(folder As String) As String()
+        Return IO.Directory.GetFiles(folder).OrderBy(Function(n) n).Select(Function(n) IO.File.ReadAllText(n).Replace(vbTab, " ").Replace(vbLf, "|").TrimEnd("|"c)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub BalanceReportsGoToWord()
+        AddBalances()
+        Dim folder = WordFolder()
+        LogIn()
+        Run(Sub()
+                Main().ToolStripButton7.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmTimeBalance)()
+                f.List1.SelectedIndex = 1
+                For Each report In {1, 2, 3}
+                    StartReport(f, report, 2)
+                    Threading.Thread.Sleep(5)
+                Next
+            End Sub)
+        Dim docs = Documents(folder)
+        Assert.Equal(3, docs.Length)
+        Assert.All(docs, Sub(d) Assert.StartsWith("Example Ltd|1 Example Street|EX1 1AA Exampleton|", d))
+        Assert.EndsWith("|Bob Baker|02/03/2026 08:00 16:30 Early 8.00 7.50 0.50|03/03/2026 08:00 15:00  6.50 7.50 -1.00|      |Sum: -0.50", docs(0))
+        Assert.EndsWith("|Employee Time Balance|Bob Baker -0.50|Cora Cook 2.00| ", docs(1))
+        Assert.EndsWith("|Cora Cook 01/01/2025 31/12/2025 4.00 Year end", docs(2))
+    End Sub
+
+    ' Clicks a print button of the form, answers its print dialog with OK and closes the print
+    ' preview once its pages are made; gives the number of pages (at most 30, which ends a report
+    ' that would never end).
+    Private Function PreviewPages(f As Form, click As Action) As Integer
+        Dim doc = CType(f.GetType().GetProperty("mPD", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Drawing.Printing.PrintDocument)
+        Dim pages = 0, done = False
+        Dim begin As Drawing.Printing.PrintEventHandler = Sub(s, e) pages = 0
+        Dim page As Drawing.Printing.PrintPageEventHandler = Sub(s, e)
+                                                         pages += 1
+                                                         If pages >= 30 Then e.HasMorePages = False
+                                                     End Sub
+        Dim ended As Drawing.Printing.PrintEventHandler = Sub(s, e) done = True
+        AddHandler doc.BeginPrint, begin
+        AddHandler doc.PrintPage, page
+        AddHandler doc.EndPrint, ended
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each w In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If TypeOf w Is PrintPreviewDialog Then
+                                       If done Then w.Close()
+                                   ElseIf w.Modal AndAlso w.GetType().Name <> "MessageBoxForm" Then
+                                       w.DialogResult = DialogResult.OK
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        click()
+        t.Stop()
+        RemoveHandler doc.BeginPrint, begin
+        RemoveHandler doc.PrintPage, page
+        RemoveHandler doc.EndPrint, ended
+        Assert.True(done, "no preview")
+        Return pages
+    End Function
+
+    ' The form's print document printed to a file, as text (pdftotext's layout, runs of blanks as one).
+    Private Function PrintedText(f As Form) As String
+        Dim doc = CType(f.GetType().GetProperty("mPD", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Drawing.Printing.PrintDocument)
+        Dim ps = IO.Path.Combine(IO.Path.GetTempPath(), "TimeTests.ps")
+        doc.PrinterSettings.PrintToFile = True
+        doc.PrinterSettings.PrintFileName = ps
+        doc.PrintController = New Drawing.Printing.StandardPrintController
+        doc.Print()
+        doc.PrinterSettings.PrintToFile = False
+        doc.PrintController = Nothing
+        Process.Start("ps2pdf", ps & " " & ps & ".pdf").WaitForExit()
+        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-layout " & ps & ".pdf -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim text = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return System.Text.RegularExpressions.Regex.Replace(text, "[ \t]+", " ")
+    End Function
+
+    <Fact>
+    Public Sub BalanceReportsArePreviewedPageByPage()
+        AddBalances()
+        ' Two pages of Bob's days; the sum goes on over the page break.
+        For n = 0 To 59
+            AddLog(2, New Date(2026, 3, 4).AddDays(n), "08:00", "16:00")
+        Next
+        LogIn()
+        Run(Sub()
+                Main().ToolStripButton7.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmTimeBalance)()
+                f.List1.SelectedIndex = 1
+                Assert.Equal(2, PreviewPages(f, Sub() StartReport(f, 1, 1)))
+                Dim text = PrintedText(f)
+                Assert.Contains("Bob Baker", text)
+                Assert.Contains("02/03/2026 08:00 16:30 Early 8.00 7.50 0.50", text)
+                Assert.Contains("Sum: 127.00", text)
+                Assert.Equal(1, PreviewPages(f, Sub() StartReport(f, 2, 1)))
+                text = PrintedText(f)
+                Assert.Contains("Bob Baker -0.50", text)
+                Assert.Contains("Cora Cook 2.00", text)
+                Assert.DoesNotContain("Ada", text)
+                Assert.Equal(1, PreviewPages(f, Sub() StartReport(f, 3, 1)))
+                Assert.Contains("Cora Cook 01/01/2025 31/12/2025 4.00", PrintedText(f))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TimeBankAndLogEditingNeedASecurityLevelBelowThree()
+        AddStaff()
+        Scalar("UPDATE Employee SET UserID = 'bob', IDThisSystem = 'secret' WHERE UserCounter = 2")
+        LogIn("bob", "secret")
+        Run(Sub()
+                Main().ToolStripButton7.PerformClick()
+                Main().EditInOutLogToolStripMenuItem.PerformClick()
+                Pump()
+                Assert.Null(OpenForm(Of frmTimeBalance)())
+                Assert.Null(OpenForm(Of frmTimeEdit)())
+            End Sub)
+        Assert.Equal(2, Messages.Where(Function(m) m = "Sorry, your security is not heigh enough to see this menu item!").Count())
+    End Sub
 End Class

@@ -52,6 +52,7 @@ Partial Class MDIEmployee
         Me.EmployeeHolidaysToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TimesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditInOutLogToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HourPlanToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ReportsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AbsentStatisticToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TimeStatisticToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -253,7 +254,7 @@ Partial Class MDIEmployee
         '
         'TimesToolStripMenuItem
         '
-        Me.TimesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditInOutLogToolStripMenuItem})
+        Me.TimesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditInOutLogToolStripMenuItem, Me.HourPlanToolStripMenuItem})
         Me.TimesToolStripMenuItem.Name = "TimesToolStripMenuItem"
         Me.TimesToolStripMenuItem.Size = New System.Drawing.Size(188, 22)
         Me.TimesToolStripMenuItem.Text = "Times"
@@ -263,6 +264,12 @@ Partial Class MDIEmployee
         Me.EditInOutLogToolStripMenuItem.Name = "EditInOutLogToolStripMenuItem"
         Me.EditInOutLogToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
         Me.EditInOutLogToolStripMenuItem.Text = "Edit In/Out log"
+        '
+        'HourPlanToolStripMenuItem
+        '
+        Me.HourPlanToolStripMenuItem.Name = "HourPlanToolStripMenuItem"
+        Me.HourPlanToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.HourPlanToolStripMenuItem.Text = "Hour Plan"
         '
         'ReportsToolStripMenuItem
         '
@@ -521,6 +528,7 @@ Partial Class MDIEmployee
     Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
     Friend WithEvents TimesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EditInOutLogToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HourPlanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PrintEmployeeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

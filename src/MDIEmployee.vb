@@ -525,6 +525,10 @@ Public Class MDIEmployee
         End If
     End Sub
 
+    Private Sub HourPlanToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HourPlanToolStripMenuItem.Click
+        frmHourPlan.Show()
+    End Sub
+
     Private Sub EvaluationQuestionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EvaluationQuestionsToolStripMenuItem.Click
         frmEvaluationLanguage.Show()
     End Sub

@@ -9,8 +9,8 @@ Public Class frmHourPlan
     Dim rsHourPlan As ADODB.Recordset
     Dim rsEmployee As ADODB.Recordset
     ''' <summary>
-    ''' Runs its setup only once, on the first activation after a successful Load. boolFirst stays
-    ''' True until the end, so the SelectedIndex change below does not save or load a plan.
+    ''' Runs its setup only once, on the first activation after a successful Load. boolFirst is
+    ''' cleared before the first employee is selected, so that selection loads the employee's plan.
     ''' </summary>
     Private Sub frmHourPlan_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
@@ -25,12 +25,11 @@ Public Class frmHourPlan
 
         ' SelectEmployees returns False when no employee has LeftCompany set to False, and the
         ' list is then left empty.
+        boolFirst = False
         If SelectEmployees() = True Then
             LoadList1()
             List1.SelectedIndex = 0
         End If
-
-        boolFirst = False
 
     End Sub
     ''' <summary>

@@ -434,4 +434,64 @@ Public Class TimeTests
             End Sub)
         Assert.Equal(2, Messages.Where(Function(m) m = "Sorry, your security is not heigh enough to see this menu item!").Count())
     End Sub
+
+    ' One day of the hour plan form: from, to and hours.
+    Private Sub SetDay(f As frmHourPlan, day As String, timeFrom As String, timeTo As String, hours As String)
+        CType(f.Frame1.Controls("txt" & day & "From"), TextBox).Text = timeFrom
+        CType(f.Frame1.Controls("txt" & day & "To"), TextBox).Text = timeTo
+        CType(f.Frame1.Controls("txt" & day & "Hours"), TextBox).Text = hours
+    End Sub
+
+    Private Function HourPlanOf(user As Integer) As Object
+        Return Scalar("SELECT CONCAT_WS(' ', COUNT(*), Monday, DATE_FORMAT(MondayFrom, '%H:%i'), DATE_FORMAT(MondayTo, '%H:%i'), Friday, DATE_FORMAT(FridayTo, '%H:%i'), UserDepartmentID) FROM HourPlan WHERE UserCounter = ?", user)
+    End Function
+
+    <Fact>
+    Public Sub HourPlansAreMadeEditedAndDeleted()
+        AddStaff()
+        AddHourPlan(1)
+        LogIn()
+        Run(Sub()
+                Main().HourPlanToolStripMenuItem.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmHourPlan)()
+                ' The first employee's plan shows at once.
+                Assert.Equal("Ada Admin", f.Frame1.Text)
+                Assert.Equal({"08:00", "15:30", "7.50"}, {f.txtMondayFrom.Text, f.txtMondayTo.Text, f.txtMondayHours.Text})
+                f.List1.SelectedIndex = 1
+                Assert.Equal("Employee not registred!", f.Frame1.Text)
+                Assert.False(f.Frame1.Enabled)
+                f.cmdNew.PerformClick()
+                Assert.True(f.Frame1.Enabled)
+                Assert.Equal("Administration", f.cboDepartment.Text)
+                SetDay(f, "Monday", "08:00", "15:30", "7.5")
+                SetDay(f, "Friday", "08:00", "14:00", "6")
+                f.List1.SelectedIndex = 2
+                f.cmdNew.PerformClick()
+                SetDay(f, "Monday", "09:00", "13:00", "4")
+                f.Close()
+            End Sub)
+        Assert.Equal("1 7.5 08:00 15:30 6 14:00 1", HourPlanOf(2))
+        Assert.Equal("1 4 09:00 13:00 1", HourPlanOf(3))
+        Run(Sub()
+                Main().HourPlanToolStripMenuItem.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmHourPlan)()
+                f.List1.SelectedIndex = 1
+                Assert.Equal({"08:00", "14:00", "6.00"}, {f.txtFridayFrom.Text, f.txtFridayTo.Text, f.txtFridayHours.Text})
+                SetDay(f, "Friday", "08:00", "15:30", "7.5")
+                f.List1.SelectedIndex = 2
+                ' Asked first; No keeps the plan, Yes deletes it.
+                Answers.Enqueue(DialogResult.No)
+                f.cmdDelete.PerformClick()
+                Answers.Enqueue(DialogResult.Yes)
+                f.cmdDelete.PerformClick()
+                Assert.Equal("0", f.txtMondayHours.Text)
+                f.Close()
+            End Sub)
+        Assert.Equal(2, Messages.Where(Function(m) m = "Do you really want to delete this Employee Hour Plan ?").Count())
+        Assert.Equal("1 7.5 08:00 15:30 7.5 15:30 1", HourPlanOf(2))
+        Assert.Equal("0", HourPlanOf(3))
+        Assert.Equal("1 7.5 08:00 15:30 7.5 15:30 1", HourPlanOf(1))
+    End Sub
 End Class

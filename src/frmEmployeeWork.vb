@@ -188,21 +188,15 @@ Public Class frmEmployeeWork
     End Function
 
     ''' <summary>
-    ''' Turns a year, week and weekday into a date. eWeekDay 1 maps to 7 and 2 to 1. DateSerial
-    ''' rolls day numbers past January into later months.
+    ''' Turns a year, week and weekday into a date. Weeks are counted as WorkPlan.WeekNo is: they
+    ''' start on Sunday and week 1 holds 1 January. eWeekDay 1 is Monday.
     ''' </summary>
     Private Function WeekNum2Date(ByVal iYear As Integer, _
                                   ByVal iWeekNum As Integer, _
                                   ByVal eWeekDay As Integer) As Date
-        Dim WeekDayNumber As Integer
-        ' Example: year 2024, week 10, eWeekDay 1 gives day 7 * 9 + 7 = 70, which is 10 March.
-        ' Three days back gives 7 March.
-        WeekDayNumber = eWeekDay - 1
-        If WeekDayNumber = 0 Then WeekDayNumber = 7
-        ' Jan 1, next year +7 days*weeknum + Sunday(0), Monday (1), ...
-        WeekNum2Date = DateSerial(iYear, 1, 7 * (iWeekNum - 1) + WeekDayNumber)
-        'Saturday(7) Sunday(1) Monday(2), ...
-        WeekNum2Date = DateAdd("d", -3, WeekNum2Date)
+        ' Example: 1 January 2026 is a Thursday (5), so week 1 starts on Sunday 28 December 2025,
+        ' and year 2026, week 10, eWeekDay 1 gives 1 January + 63 + 1 + 1 - 5 days, Monday 2 March.
+        WeekNum2Date = DateAdd("d", 7 * (iWeekNum - 1) + eWeekDay + 1 - Weekday(DateSerial(iYear, 1, 1), vbSunday), DateSerial(iYear, 1, 1))
     End Function
 
     ''' <summary>
@@ -348,11 +342,11 @@ Public Class frmEmployeeWork
 
                 ' The month filter spans several weeks, so each record is checked against the week
                 ' in cmbWeekNumber.
-                WeekNo = Format(CDate(rsHoliday.Fields("StartDate").Value), "ww")
+                WeekNo = DatePart(DateInterval.WeekOfYear, CDate(rsHoliday.Fields("StartDate").Value), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
                 If WeekNo = CLng(cmbWeekNumber.Text) Then
-                    iWeekDay = Format(DatePart(DateInterval.Weekday, CDate(rsHoliday.Fields("StartDate").Value), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1))
+                    iWeekDay = Format(DatePart(DateInterval.Weekday, CDate(rsHoliday.Fields("StartDate").Value), FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1))
 
-                    ' DatePart with Sunday first gives 1 for Sunday up to 7 for Saturday. Only
+                    ' DatePart with Monday first gives 1 for Monday up to 7 for Sunday. Only
                     ' values 1 to 5 are kept, and they are used directly as the index into
                     ' aWeekDay.
                     If iWeekDay < 6 Then
@@ -412,10 +406,10 @@ Public Class frmEmployeeWork
                                          FirstDayOfWeek.Sunday, _
                                          FirstWeekOfYear.Jan1))
                 If WeekNo = lngWeekNo Then
-                    'Get the week day number (monday = 2, sunday = 1, ...)
+                    'Get the week day number (monday = 1, sunday = 7, ...)
                     iWeekDay = Format(DatePart(DateInterval.Weekday, _
                                                CDate(rsAbsent.Fields("StartDate").Value), _
-                                               FirstDayOfWeek.Sunday, _
+                                               FirstDayOfWeek.Monday, _
                                                FirstWeekOfYear.Jan1))
                     If iWeekDay < 6 Then
                         boolFound = True
@@ -1077,6 +1071,7 @@ Public Class frmEmployeeWork
                                ByVal e As System.Drawing.Printing.PrintEventArgs) _
                                Handles mPD.BeginPrint
         cPrint.pStartDoc()
+        intLine = 0
     End Sub
 
     Private Sub mPD_PrintPage(ByVal sender As Object, _
@@ -1084,8 +1079,9 @@ Public Class frmEmployeeWork
           Handles mPD.PrintPage
         cPrint.PrintPage = e
 
-        ' Same tab check as in cmdStartPrint_Click.
-        If cboMonth.Enabled = True Then   'weekly
+        ' The tab as in cmdStartPrint_Click, read from the tab control: while the modal preview is
+        ' open, Mono gives Enabled False for every control of this form.
+        If TabControl1.SelectedIndex = 0 Then   'weekly
             PrintWeeklyPlan()
         Else ' from date to date
             PrintFromTo()
@@ -1118,7 +1114,7 @@ Public Class frmEmployeeWork
             .pPrint(rsLanguage.Fields("Grid1Coln5").Value, 600)
             .pLine(30, .PageWidth - 30, 1, True)
 
-            For i = 0 To Grid1.RowCount - 1
+            For i = intLine To Grid1.RowCount - 1
                 .pPrint(Grid1.Rows(i).Cells(0).Value, 30, True)
                 .pPrint(Grid1.Rows(i).Cells(1).Value, 200, True)
                 .pPrint(Grid1.Rows(i).Cells(2).Value, 300, True)
@@ -1126,6 +1122,8 @@ Public Class frmEmployeeWork
                 .pPrint(Grid1.Rows(i).Cells(4).Value, 500, True)
                 .pPrint(Grid1.Rows(i).Cells(5).Value, 600)
                 If .pEndOfPage Then
+                    ' The next page goes on with the next row.
+                    intLine = i + 1
                     .pFooter()
                     .pNewPage()
                     Exit For

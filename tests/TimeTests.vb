@@ -494,4 +494,109 @@ Public Class TimeTests
         Assert.Equal("0", HourPlanOf(3))
         Assert.Equal("1 7.5 08:00 15:30 7.5 15:30 1", HourPlanOf(1))
     End Sub
+
+    ' A week's plan of the employee in department 1: the given days (Monday = 0) with 7.5 hours,
+    ' 08:00 to 15:30.
+    Private Sub AddWorkPlan(user As Integer, year As Integer, week As Integer, ParamArray days() As Integer)
+        Scalar("INSERT INTO WorkPlan (UserCounter, UserNameLong, UserDepartment, PlanYear, WeekNo, SumWeekHours) SELECT UserCounter, CONCAT(FirstName, ' ', SurName), 1, ?, ?, ? FROM Employee WHERE UserCounter = ?", year, week, 7.5 * days.Length, user)
+        For Each d In days
+            Dim name = WeekdayName(d + 1, False, FirstDayOfWeek.Monday)
+            Scalar("UPDATE WorkPlan SET " & name & " = 7.5, " & name & "From = '1899-12-30 08:00', " & name & "To = '1899-12-30 15:30' WHERE UserCounter = ? AND PlanYear = ? AND WeekNo = ?", user, year, week)
+        Next
+    End Sub
+
+    Private Function Rows(g As DataGridView) As String()
+        Return g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub WorkWeekShowsTheDepartmentsPlanWithHolidaysAndSickness()
+        AddStaff()
+        Scalar("UPDATE Employee SET PartTimeWork = 1 WHERE UserCounter = 3")
+        ' Week 10 of 2026 runs from Sunday 1 March; Bob has Wednesday off, Cora is sick on Tuesday.
+        AddWorkPlan(2, 2026, 10, 0, 1, 2, 3, 4)
+        AddWorkPlan(3, 2026, 10, 0, 1, 2)
+        AddWorkPlan(2, 2026, 11, 0, 1, 2, 3, 4)
+        Scalar("INSERT INTO Holiday (UserCounter, StartDate) VALUES (2, '2026-03-04')")
+        Scalar("INSERT INTO Absent (UserCounter, StartDate) VALUES (3, '2026-03-03')")
+        Dim folder = WordFolder()
+        LogIn()
+        Run(Sub()
+                Main().ToolStripButton5.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmEmployeeWork)()
+                Assert.Equal("1 - Administration", f.cboDepartment.Text)
+                f.txtYear.Text = "2026"
+                f.cboMonth.Text = "3"
+                f.cmbWeekNumber.Text = "10"
+                f.cmdCalcWeek.PerformClick()
+                Assert.Equal({"Bob Baker|08:00 - 15:30|08:00 - 15:30|Holiday|08:00 - 15:30|08:00 - 15:30",
+                              "Cora Cook|08:00 - 15:30|Sick|08:00 - 15:30||",
+                              "|||||",
+                              "Employees at work|2|1|1|1|1",
+                              "|||||",
+                              "Hours worked|15.0|15.0|15.0|7.5|7.5",
+                              "Hours this week|60.0||||"}, Rows(f.Grid1))
+                Assert.Equal("Monday" & vbNewLine & "02/03/2026", f.Column2.HeaderText)
+                Assert.Equal("Friday" & vbNewLine & "06/03/2026", f.Column6.HeaderText)
+                ' From week 10 to week 11: Bob full time two weeks, Cora part time one week, against
+                ' two weeks of MyRec's 37.5 hours.
+                f.TabControl1.SelectedIndex = 1
+                Raise(f.TabPage2, "OnEnter")
+                f.txtFromYear.Text = "2026"
+                f.txtToYear.Text = "2026"
+                f.cboFromWeek.Text = "10"
+                f.cboToWeek.Text = "11"
+                f.cmdCalc.PerformClick()
+                Assert.Equal({"75.00", "22.50", "97.50", "1", "1", "2", "1.30"}, {f.txtHours_0.Text, f.txtHours_1.Text, f.txtHours_2.Text, f.txtNumber_0.Text, f.txtNumber_1.Text, f.txtNumber_2.Text, f.txtHours_3.Text})
+                Assert.Equal({"Bob Baker"}, Rows(f.Grid2))
+                Assert.Equal({"Cora Cook"}, Rows(f.Grid3))
+                f.cmdPrint.PerformClick()
+                f.Check2.Checked = True
+                f.cmdStartPrint.PerformClick()
+                f.TabControl1.SelectedIndex = 0
+                Raise(f.TabPage1, "OnEnter")
+                f.cmdPrint.PerformClick()
+                f.cmdStartPrint.PerformClick()
+                Dim docs = Documents(folder)
+                Assert.EndsWith("|Department:  1 - Administration|From Week:  10 / 2026  To Week:  11 / 2026|Full time employee: Part time employee:  |   |Bob Baker Cora Cook  |   |Sum Hours fulltime employee: 75.00 Number of full time Employee: 1|Sum Hours parttime employee: 22.50 Number of part time Employee: 1|Sum Hours: 97.50 Total number of Employee: 2|Number Of Work Years: 1.30", docs(0).TrimEnd())
+                Assert.EndsWith("|Employee Name Monday Tuesday Wednesday Thursday Friday|Bob Baker 08:00 - 15:30 08:00 - 15:30 Holiday 08:00 - 15:30 08:00 - 15:30|Cora Cook 08:00 - 15:30 Sick 08:00 - 15:30  |     |Employees at work 2 1 1 1 1|     |Hours worked 15.0 15.0 15.0 7.5 7.5|Hours this week 60.0", docs(1).TrimEnd())
+                f.TabControl1.SelectedIndex = 1
+                Raise(f.TabPage2, "OnEnter")
+                f.cmdPrint.PerformClick()
+                f.Check1.Checked = True
+                Assert.Equal(1, PreviewPages(f, Sub() f.cmdStartPrint.PerformClick()))
+                Dim text = PrintedText(f)
+                Assert.Contains("Bob Baker Cora Cook", text)
+                Assert.Contains("Sum Hours: 97.50", text)
+                Assert.Contains("Number Of Work Years: 1.30", text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WorkWeekOfALargeDepartmentPrintsPageByPage()
+        AddStaff()
+        For n = 1 To 90
+            Scalar("INSERT INTO WorkPlan (UserCounter, UserNameLong, UserDepartment, PlanYear, WeekNo, Monday, MondayFrom, MondayTo, SumWeekHours) VALUES (?, ?, 1, 2026, 10, 7.5, '1899-12-30 08:00', '1899-12-30 15:30', 7.5)", 100 + n, "Person " & (100 + n))
+        Next
+        LogIn()
+        Run(Sub()
+                Main().ToolStripButton5.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmEmployeeWork)()
+                f.txtYear.Text = "2026"
+                f.cboMonth.Text = "3"
+                f.cmbWeekNumber.Text = "10"
+                f.cmdCalcWeek.PerformClick()
+                f.cmdPrint.PerformClick()
+                f.Check1.Checked = True
+                Assert.Equal(2, PreviewPages(f, Sub() f.cmdStartPrint.PerformClick()))
+                ' The second page goes on after the first.
+                Dim text = PrintedText(f)
+                Assert.Contains("Person 101 08:00 - 15:30", text)
+                Assert.Equal(1, System.Text.RegularExpressions.Regex.Matches(text, "Person 101 ").Count)
+                Assert.Contains("Person 190 08:00 - 15:30", text)
+                Assert.Contains("Hours this week 675.0", text)
+            End Sub)
+    End Sub
 End Class

@@ -599,4 +599,39 @@ Public Class TimeTests
                 Assert.Contains("Hours this week 675.0", text)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub WorkCalendarPlansADepartmentsWeekFromTheHourPlans()
+        AddStaff()
+        AddHourPlan(2)
+        AddHourPlan(3)
+        Scalar("UPDATE HourPlan SET Friday = 0, FridayFrom = NULL, FridayTo = NULL WHERE UserCounter = 3")
+        ' Cora already has a plan for the week; a plan of another week stays apart.
+        AddWorkPlan(3, 2026, 12, 0)
+        AddWorkPlan(2, 2026, 11, 0)
+        LogIn()
+        Run(Sub()
+                Main().ToolStripButton6.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmWorkCalendar)()
+                Assert.Same(Main(), f.MdiParent)
+                Assert.Equal("1 - Administration", f.cboDepartment.Text)
+                Assert.Equal(CStr(Year(Now)), f.txtYear.Text)
+                f.txtYear.Text = "2026"
+                f.cboWeek.Text = "12"
+                f.cmdShow.PerformClick()
+                Assert.Equal({"Cora Cook|08:00 - 15:30 (7.50)|||||7.50"}, Rows(f.Grid1))
+                ' A year that is no number does nothing.
+                f.txtYear.Text = "year"
+                f.cmdCreate.PerformClick()
+                Assert.Empty(Rows(f.Grid1))
+                f.txtYear.Text = "2026"
+                f.cmdCreate.PerformClick()
+                Assert.Equal({"Bob Baker|08:00 - 15:30 (7.50)|08:00 - 15:30 (7.50)|08:00 - 15:30 (7.50)|08:00 - 15:30 (7.50)|08:00 - 15:30 (7.50)|37.50",
+                              "Cora Cook|08:00 - 15:30 (7.50)|||||7.50"}, Rows(f.Grid1))
+            End Sub)
+        Assert.Equal(2L, Scalar("SELECT COUNT(*) FROM WorkPlan WHERE PlanYear = 2026 AND WeekNo = 12"))
+        Assert.Equal(37.5, Scalar("SELECT SumWeekHours FROM WorkPlan WHERE UserCounter = 2 AND WeekNo = 12"))
+        Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM WorkPlan WHERE WeekNo = 11"))
+    End Sub
 End Class

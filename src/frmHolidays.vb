@@ -125,7 +125,7 @@ Public Class frmHolidays
         rs = rsHoliday
 
         With rs
-            .Fields("StartDate").Value = Format(txtHolidayFrom.Text, m_strDateFormat)
+            .Fields("StartDate").Value = txtHolidayFrom.Text
             .Fields("WhereToReach").Value = txtWhere.Text
             If chkOKToCall.Checked Then
                 .Fields("OkToCall").Value = True
@@ -259,6 +259,10 @@ Public Class frmHolidays
                 End If
             End If
         Next
+
+        ' Reading the list again leaves no holiday current, so picking a day next saves nothing
+        ' over the last one added.
+        If SelectHolidays() Then LoadList1()
 
         Label4.Enabled = False
         txtHolidayTo.Enabled = False

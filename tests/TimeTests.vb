@@ -634,4 +634,68 @@ Public Class TimeTests
         Assert.Equal(37.5, Scalar("SELECT SumWeekHours FROM WorkPlan WHERE UserCounter = 2 AND WeekNo = 12"))
         Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM WorkPlan WHERE WeekNo = 11"))
     End Sub
+
+    ' Picks a date with the picker under a date box, as the user does.
+    Private Sub PickDate(box As TextBox, picker As DateTimePicker, day As Date)
+        Raise(box, "OnClick")
+        Assert.True(picker.Visible)
+        picker.Value = day
+        Raise(picker, "OnCloseUp")
+    End Sub
+
+    Private Function HolidaysOf(user As Integer) As Object
+        Return Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', DATE(StartDate), WhereToReach, OkToCall, CallNumber) ORDER BY StartDate SEPARATOR '|') FROM Holiday WHERE UserCounter = ?", user)
+    End Function
+
+    <Fact>
+    Public Sub EmployeeHolidaysAreAddedAsARangeEditedAndDeleted()
+        AddStaff()
+        Scalar("INSERT INTO Holiday (UserCounter, StartDate, WhereToReach, OkToCall, CallNumber) VALUES (2, '2025-07-01', 'Home', 0, ''), (2, '2026-07-01', 'Home', 0, ''), (3, '2026-07-02', 'Away', 0, '')")
+        LogIn()
+        Run(Sub()
+                Main().EmployeeHolidaysToolStripMenuItem.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmHolidays)()
+                f.ListBox1.SelectedIndex = f.ListBox1.Items.IndexOf("Bob Baker")
+                f.txtYear.Text = "2026"
+                Assert.Equal({"01/07/2026"}, f.List1.Items.Cast(Of String)())
+                Assert.Equal("Bob Baker has 1 holiday entries", f.Frame1.Text)
+                ' Without New, and with the To date before the From date, nothing is added.
+                PickDate(f.txtHolidayFrom, f.dateHolidayFrom, New Date(2026, 8, 3))
+                f.txtHolidayTo.Text = "10/08/2026"
+                f.cmdCalculate.PerformClick()
+                f.cmdNew.PerformClick()
+                Assert.True(f.cmdCalculate.Enabled)
+                PickDate(f.txtHolidayFrom, f.dateHolidayFrom, New Date(2026, 8, 3))
+                Assert.True(f.txtHolidayTo.Enabled)
+                PickDate(f.txtHolidayTo, f.dateHolidayTo, New Date(2026, 7, 31))
+                f.cmdCalculate.PerformClick()
+                Assert.Equal(1, f.List1.Items.Count)
+                Assert.False(f.cmdCalculate.Enabled)
+                ' Monday 3 to Monday 10 August: six working days.
+                f.cmdNew.PerformClick()
+                PickDate(f.txtHolidayFrom, f.dateHolidayFrom, New Date(2026, 8, 3))
+                PickDate(f.txtHolidayTo, f.dateHolidayTo, New Date(2026, 8, 10))
+                f.txtWhere.Text = "Cottage"
+                f.chkOKToCall.Checked = True
+                f.txtPhone.Text = "555 0100"
+                f.cmdCalculate.PerformClick()
+                Assert.Equal({"01/07/2026", "03/08/2026", "04/08/2026", "05/08/2026", "06/08/2026", "07/08/2026", "10/08/2026"}, f.List1.Items.Cast(Of String)())
+                ' A day is changed, and saved when the next day is picked.
+                f.List1.SelectedIndex = 0
+                Assert.Equal({"01/07/2026", "Home"}, {f.txtHolidayFrom.Text, f.txtWhere.Text})
+                f.txtHolidayFrom.Text = "02/07/2026"
+                f.txtWhere.Text = "Abroad"
+                f.List1.SelectedIndex = 6
+                Assert.Equal({"10/08/2026", "Cottage", "555 0100"}, {f.txtHolidayFrom.Text, f.txtWhere.Text, f.txtPhone.Text})
+                Answers.Enqueue(DialogResult.No)
+                f.cmdDelete.PerformClick()
+                Answers.Enqueue(DialogResult.Yes)
+                f.cmdDelete.PerformClick()
+                Assert.Equal("Bob Baker has 6 holiday entries", f.Frame1.Text)
+            End Sub)
+        Assert.Equal(2, Messages.Where(Function(m) m = "Do you really want to delete this Holiday ?").Count())
+        Assert.Equal("2025-07-01 Home 0 |2026-07-02 Abroad 0 |2026-08-03 Cottage 1 555 0100|2026-08-04 Cottage 1 555 0100|2026-08-05 Cottage 1 555 0100|2026-08-06 Cottage 1 555 0100|2026-08-07 Cottage 1 555 0100", HolidaysOf(2))
+        Assert.Equal("2026-07-02 Away 0 ", HolidaysOf(3))
+    End Sub
 End Class

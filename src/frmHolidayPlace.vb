@@ -225,10 +225,12 @@ Public Class frmHolidayPlace
     ''' <summary>
     ''' This runs on every activation and returns the view to the current month. The year is set
     ''' before the month so the ValueChanged handler builds the grid with the new year. If the month
-    ''' value does not change, no ValueChanged event fires and the grid is not rebuilt here.
+    ''' value does not change, no ValueChanged event fires and the grid is not rebuilt here; on the
+    ''' first activation in January (the value is already 1) the grid is built directly.
     ''' </summary>
     Private Sub frmMeetingPlace_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         txtYear.Text = CStr(Year(Now))
+        If boolFirst And txtMonthNo.Value = Month(Now) Then txtMonthNo_ValueChanged(txtMonthNo, e)
         txtMonthNo.Value = Month(Now)
         boolFirst = False
     End Sub
@@ -719,7 +721,7 @@ Public Class frmHolidayPlace
                     strDate = Format(.Fields("DateToDo").Value, "dd.mm.yyyy")
                     lngDate = CInt(Strings.Left(strDate, 2))
                     ' To-do entries show only the time, prefixed with "Private: ".
-                    strDays(lngDate + (m% - 1)) = strDays(lngDate + (m% - 1)) & vbCrLf & "Private: " & Format(.Fields("TimeToDo").Value, "hh:mm")
+                    strDays(lngDate + (m% - 1)) = strDays(lngDate + (m% - 1)) & vbCrLf & "Private: " & Format(.Fields("TimeToDo").Value, "HH:mm")
                     .MoveNext()
                 Loop
             End With

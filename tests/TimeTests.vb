@@ -698,4 +698,48 @@ Public Class TimeTests
         Assert.Equal("2025-07-01 Home 0 |2026-07-02 Abroad 0 |2026-08-03 Cottage 1 555 0100|2026-08-04 Cottage 1 555 0100|2026-08-05 Cottage 1 555 0100|2026-08-06 Cottage 1 555 0100|2026-08-07 Cottage 1 555 0100", HolidaysOf(2))
         Assert.Equal("2026-07-02 Away 0 ", HolidaysOf(3))
     End Sub
+
+    ' The text of the calendar's box for the day of the shown month.
+    Private Function DayBox(f As frmHolidayPlace, day As Integer) As TextBox
+        Dim first = New Date(CInt(f.txtYear.Text), CInt(f.txtMonthNo.Value), 1)
+        Return CType(f.Controls.Find("lstDays" & (day + Weekday(first, FirstDayOfWeek.Monday) - 1), True)(0), TextBox)
+    End Function
+
+    <Fact>
+    Public Sub HolidayCalendarShowsTheMonthWithHolidaysBirthdaysAndToDos()
+        AddStaff()
+        Dim month = Today.Month
+        Dim company = If(Today.Day = 10, 11, 10)
+        Scalar("INSERT INTO CompanyHoliday (DateHoliday, HolidayReason) VALUES (?, 'Staff party')", New Date(Today.Year, month, company))
+        Scalar("INSERT INTO Holiday (UserCounter, StartDate) VALUES (2, ?)", New Date(Today.Year, month, 15))
+        Scalar("UPDATE Employee SET DateOfBirth = ? WHERE UserCounter = 3", New Date(1990, month, 20))
+        Scalar("INSERT INTO ToDo (UserID, DateToDo, TimeToDo, ToDoText) VALUES (1, ?, '1899-12-30 14:30', 'Dentist')", New Date(Today.Year, month, 5))
+        Dim name = MonthName(month)
+        LogIn()
+        Run(Sub()
+                Main().ToolStripButton2.PerformClick()
+                Pump()
+                Dim f = Shown(Of frmHolidayPlace)()
+                Assert.Same(Main(), f.MdiParent)
+                Assert.Equal({CStr(Today.Year), name}, {f.txtYear.Text, f.txtMonthName.Text})
+                Assert.Equal("1. " & name & vbCrLf & vbCrLf, DayBox(f, 1).Text)
+                Assert.Equal(company & ". " & name & vbCrLf & "Staff party" & vbCrLf & vbCrLf, DayBox(f, company).Text)
+                Assert.Equal(Drawing.Color.OrangeRed, DayBox(f, company).BackColor)
+                Assert.Equal("5. " & name & vbCrLf & "Private: 14:30" & vbCrLf & vbCrLf, DayBox(f, 5).Text)
+                Assert.Equal("15. " & name & vbCrLf & vbCrLf & "Holiday: Bob Baker" & vbCrLf, DayBox(f, 15).Text)
+                Assert.Equal("20. " & name & vbCrLf & vbCrLf & vbCrLf & "Birthday: Cora Cook", DayBox(f, 20).Text)
+                Assert.Equal(Drawing.Color.LimeGreen, DayBox(f, Today.Day).BackColor)
+                ' The month before and back; the year stays.
+                f.cmdPreviousMonth.PerformClick()
+                Assert.Equal(Math.Max(1, month - 1), CInt(f.txtMonthNo.Value))
+                If month > 1 Then Assert.Equal("15. " & MonthName(month - 1) & vbCrLf & vbCrLf, DayBox(f, 15).Text)
+                f.cmdNextMonth.PerformClick()
+                If month > 1 Then Assert.Equal(month, CInt(f.txtMonthNo.Value))
+                f.txtMonthNo.Value = month
+                Assert.Equal("15. " & name & vbCrLf & vbCrLf & "Holiday: Bob Baker" & vbCrLf, DayBox(f, 15).Text)
+                f.cmdNewHoliday.PerformClick()
+                Pump()
+                Assert.True(OpenForm(Of frmHolidays)().Visible)
+            End Sub)
+    End Sub
 End Class

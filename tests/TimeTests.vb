@@ -85,6 +85,13 @@ Public Class TimeTests
                 Main().ToolStripButton8.PerformClick()
                 Pump()
                 Dim f = Shown(Of frmLogInOut)()
+                ' A name typed that is in no list finds no employee record.
+                f.cboEmployee.Text = "Bobby"
+                f.cmdShowWeek.PerformClick()
+                Pump()
+                Shown(Of frmShowWeekToNow)()
+                Assert.Equal("Sorry - can not find your employee record !", Messages.Last())
+                Assert.Null(OpenForm(Of frmShowWeekToNow)())
                 f.cboEmployee.SelectedIndex = f.cboEmployee.Items.IndexOf("Bob Baker")
                 f.cmdShowWeek.PerformClick()
                 Pump()

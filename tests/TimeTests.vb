@@ -1,9 +1,27 @@
 ' Time recording, time bank, hour and work plans, and holidays, through the program's own main window.
 <Collection("program")>
 Public Class TimeTests
+    Implements IDisposable
+    ' Folders this test made (Word output, printed files), removed afterwards.
+    Private ReadOnly Folders As New List(Of String)
+
     Public Sub New()
         Reset()
     End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("MASTEREMP_OFFICE_OUT", Nothing)
+        For Each made In Folders.Where(AddressOf IO.Directory.Exists)
+            IO.Directory.Delete(made, True)
+        Next
+    End Sub
+
+    Private Function NewFolder() As String
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "TimeTests-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Folders.Add(folder)
+        Return folder
+    End Function
 
     ' Two staff members of department 1 besides the administrator.
     Private Sub AddStaff()
@@ -15,19 +33,12 @@ Public Class TimeTests
         Return OpenForm(Of MDIEmployee)()
     End Function
 
-    ' The form just opened, activated as the user's click on it does (Mono on a bare Xvfb raises no
-    ' Activated itself).
+    ' The form just opened, activated as the user's click on it does.
     Private Function Shown(Of T As Form)() As T
         Dim f = OpenForm(Of T)()
         Activate(f)
         Return f
     End Function
-
-    Private Sub Activate(f As Form)
-        f.Activate()
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
-        Pump()
-    End Sub
 
     <Fact>
     Public Sub EmployeeClocksInAndOutWithANote()
@@ -312,14 +323,14 @@ Public Class TimeTests
             End Sub)
     End Sub
 
-    ' The documents the Word stand-in wrote into a fresh folder, oldest first, as text.
+    ' A fresh folder for the Word stand-in's output.
     Private Function WordFolder() As String
-        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "TimeTestsWord")
-        If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+        Dim folder = NewFolder()
         Environment.SetEnvironmentVariable("MASTEREMP_OFFICE_OUT", folder)
         Return folder
     End Function
 
+    ' The documents the Word stand-in wrote there, oldest first, as text (lines joined by |).
     Private Function Documents(folder As String) As String()
         Return IO.Directory.GetFiles(folder).OrderBy(Function(n) n).Select(Function(n) IO.File.ReadAllText(n).Replace(vbTab, " ").Replace(vbLf, "|").TrimEnd("|"c)).ToArray()
     End Function
@@ -385,7 +396,7 @@ Public Class TimeTests
     ' The form's print document printed to a file, as text (pdftotext's layout, runs of blanks as one).
     Private Function PrintedText(f As Form) As String
         Dim doc = CType(f.GetType().GetProperty("mPD", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Drawing.Printing.PrintDocument)
-        Dim ps = IO.Path.Combine(IO.Path.GetTempPath(), "TimeTests.ps")
+        Dim ps = IO.Path.Combine(NewFolder(), "report.ps")
         doc.PrinterSettings.PrintToFile = True
         doc.PrinterSettings.PrintFileName = ps
         doc.PrintController = New Drawing.Printing.StandardPrintController
@@ -479,7 +490,7 @@ Public Class TimeTests
                 f.Close()
             End Sub)
         Assert.Equal("1 7.5 08:00 15:30 6 14:00 1", HourPlanOf(2))
-        Assert.Equal("1 4 09:00 13:00 1", HourPlanOf(3))
+        Assert.Equal("1 4 09:00 13:00 0 1", HourPlanOf(3))
         Run(Sub()
                 Main().HourPlanToolStripMenuItem.PerformClick()
                 Pump()

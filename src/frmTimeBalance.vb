@@ -710,6 +710,9 @@ Public Class frmTimeBalance
             rsEmployeeLogInOut.MoveFirst()
         Catch
             Err.Clear()
+            ' With no employee current (or one without a start date) every year's rows are read,
+            ' since the report loops over this recordset.
+            If rsEmployeeLogInOut.State = 0 Then rsEmployeeLogInOut.Open("SELECT * FROM EmployeeLogInOut ORDER BY UserCounter, DateIn", , 3, 2)
         End Try
 
     End Sub

@@ -344,7 +344,6 @@ Public Class TimeTests
                 Main().ToolStripButton7.PerformClick()
                 Pump()
                 Dim f = Shown(Of frmTimeBalance)()
-                f.List1.SelectedIndex = 1
                 For Each report In {1, 2, 3}
                     StartReport(f, report, 2)
                     Threading.Thread.Sleep(5)
@@ -422,7 +421,6 @@ Public Class TimeTests
                 Main().ToolStripButton7.PerformClick()
                 Pump()
                 Dim f = Shown(Of frmTimeBalance)()
-                f.List1.SelectedIndex = 1
                 Assert.Equal(2, PreviewPages(f, Sub() StartReport(f, 1, 1)))
                 Dim text = PrintedText(f)
                 Assert.Contains("Bob Baker", text)

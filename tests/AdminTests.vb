@@ -24,6 +24,21 @@ Public Class AdminTests
         Scalar("INSERT INTO Country (Country, Currency, ExchangeRate, CountryPrefix, CountryFix, CountryLanguage) VALUES ('Deutschland', 'EUR', 1.2, 49, 'DE', 'Deutsch')")
     End Sub
 
+    ''' <summary>Raises Activated as a user's click on the window does (Mono on a bare Xvfb raises none).</summary>
+    ''' <summary>Answers the dialog's next showing with the given file, as a user types it in Mono's file dialog and clicks Open.</summary>
+    Private Shared Sub ChooseFile(dialog As FileDialog, file As String)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim form = CType(GetType(FileDialog).GetField("form", flags).GetValue(dialog), Form)
+                               If form Is Nothing OrElse Not form.Visible Then Return
+                               t.Stop()
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = file
+                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     <Fact>
     Public Sub WrongLiberationKeyIsRefusedAndTheFailureMailed()
         Dim before = SinkMail.Files()
@@ -355,7 +370,7 @@ Public Class AdminTests
                 f = OpenForm(Of frmUser)()
                 Activate(f)
                 f.TabControl1.SelectedTab = f.TabPage2
-                ChooseFile(file)
+                ChooseFile(f.Cmd1, file)
                 f.cmdNew.PerformClick()
                 Pump()
                 Assert.NotNull(f.picLogo.Image)

@@ -191,6 +191,14 @@ Public Class CourseTests
         f.cboCurrency.Text = "GBP"
     End Sub
 
+    ' Types the path into the open file dialog's File name box and presses Open.
+    Private Shared Sub ChooseFile(path As String)
+        OnDialog("DialogForm", Sub(d)
+                                   d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                                   d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                               End Sub)
+    End Sub
+
     <Fact>
     Public Sub UpcomingCoursesAreKeptWithDocumentsParticipantsAndPrinted()
         AddEmployee("Bob", "Baker")

@@ -19,6 +19,19 @@ Public Class EmployeeTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Answers the next file dialog: types the path into its File name box and presses Open.</summary>
+    Private Shared Sub ChooseFile(path As String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
+                               If d Is Nothing Then Return
+                               t.Stop()
+                               d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                               d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     ''' <summary>A small one-colour PNG file, made here.</summary>
     Private Shared Function Png(name As String, colour As Drawing.Color) As String
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), name)

@@ -65,19 +65,6 @@ Public Module Ui
         Pump()
     End Sub
 
-    ''' <summary>Answers the next file dialog: types the path into its File name box and presses Open.</summary>
-    Public Sub ChooseFile(path As String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
-                               If d Is Nothing Then Return
-                               t.Stop()
-                               d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                               d.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
-
     ''' <summary>The open form of the given type, or Nothing.</summary>
     Public Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault()

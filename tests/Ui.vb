@@ -5,6 +5,7 @@ Public Module Ui
     Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
     Private UiThread As Threading.Thread
     Private WithEvents Closer As Timer
+    Private Stuck As Boolean
     ''' <summary>Texts of the message boxes shown so far.</summary>
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>Answers given to the next message boxes (OK where none is queued).</summary>
@@ -13,6 +14,7 @@ Public Module Ui
 
     ''' <summary>Runs body on the forms' thread and waits for it, passing on what it throws.</summary>
     Public Sub Run(body As Action)
+        If Stuck Then Throw New TimeoutException("the forms' thread is still held by an earlier test")
         If UiThread Is Nothing Then
             UiThread = New Threading.Thread(Sub()
                                                 Closer = New Timer With {.Interval = 50}
@@ -35,7 +37,10 @@ Public Module Ui
                      End Try
                      done.Set()
                  End Sub)
-        If Not done.Wait(180000) Then Throw New TimeoutException("the forms' thread did not answer")
+        If Not done.Wait(180000) Then
+            Stuck = True
+            Throw New TimeoutException("the forms' thread did not answer")
+        End If
         If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
     End Sub
 

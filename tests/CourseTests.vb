@@ -316,7 +316,7 @@ Public Class CourseTests
         Assert.EndsWith("Course Participants" & vbLf, OfficeText(office))
     End Sub
 
-    <Fact(Skip:="Debian's Mono 6.8 finds xdg-open but never runs it for a shell start (Process.Start says ""Cannot find the specified file""; mono/mono#19836)")>
+    <Fact(Skip:="Debian's Mono 6.8 finds xdg-open but never runs it for a shell start (Process.Start says ""Cannot find the specified file"")")>
     Public Sub SupplierMailWebPageAndDocumentGoToTheDesktopOpener()
         Dim doc = Agenda()
         Dim before = Opened().Length

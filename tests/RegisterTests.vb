@@ -270,7 +270,7 @@ Public Class RegisterTests
         Assert.Equal("First Bank York", Scalar("SELECT GROUP_CONCAT(BankName, ' ', BankTown) FROM Bank"))
     End Sub
 
-    <Fact(Skip:="Debian's Mono 6.8 finds xdg-open for a mailto: address but never runs it (Process.Start gives ""Cannot find the specified file""; mono/mono#19836)")>
+    <Fact(Skip:="Debian's Mono 6.8 finds xdg-open for a mailto: address but never runs it (Process.Start gives ""Cannot find the specified file"")")>
     Public Sub BankMailButtonsHandAMailtoAddressToTheDesktopOpener()
         Scalar("INSERT INTO Bank (BankNumber, BankName, BankEmail, BankContactMail) VALUES ('40-11-22', 'First Bank', 'info@first.example', 'jo@first.example')")
         Dim opened = "/var/tmp/masteremp/opened.txt"

@@ -65,6 +65,7 @@ Public Class frmBirthdays
 
         With rsEmployee
             lblName.Text = .Fields("FirstName").Value & " " & .Fields("SurName").Value
+            lblYears.Text = Age(.Fields("DateOfBirth").Value)
 
             If Not IsDBNull(.Fields("EmployeePicture").Value) Then
                 abBytes = rsEmployee.Fields("EmployeePicture").Value

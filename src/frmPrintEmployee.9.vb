@@ -59,9 +59,11 @@ Partial Public Class frmPrintEmployee
 
 					'Print picture of the employee if exists
 					If Not IsDBNull(rsEmployee.Fields("EmployeePicture").Value) Then
-						' The null test is on EmployeePicture, but the image drawn is
-						' Picture1.Image. It fills a 200x200 box against the right page edge at
-						' the current line.
+						' The photo is loaded into Picture1 and fills a 200x200 box against the
+						' right page edge at the current line.
+						abBytes = CType(rsEmployee.Fields("EmployeePicture").Value, Byte())
+						memStream = New System.IO.MemoryStream(abBytes)
+						Picture1.Image = New Bitmap(System.Drawing.Image.FromStream(memStream))
 						.pPrintPicture(Picture1.Image, .PageWidth - 200, .CurrentY, 200, 200)
 					End If
 

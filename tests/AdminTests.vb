@@ -114,6 +114,7 @@ Public Class AdminTests
                 cards.ForEach(AddressOf Activate)
                 Assert.Equal({"Bea Born", "Cid Cake"}, cards.Select(Function(c) c.lblName.Text).OrderBy(Function(n) n))
                 Assert.NotNull(cards.Single(Function(c) c.lblName.Text = "Bea Born").Picture1.Image)
+                Assert.Equal({"30", "41"}, cards.OrderBy(Function(c) c.lblName.Text).Select(Function(c) c.lblYears.Text))
             End Sub)
     End Sub
 

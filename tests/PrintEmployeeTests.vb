@@ -26,12 +26,17 @@ Public Class PrintEmployeeTests
                 AddRows(id, i, If(i = 1, CObj("2022-12-31"), DBNull.Value))
             Next
         Next
-        Using logo As New Drawing.Bitmap(20, 20), g = Drawing.Graphics.FromImage(logo), png As New IO.MemoryStream
-            g.Clear(Drawing.Color.Red)
-            logo.Save(png, Drawing.Imaging.ImageFormat.Png)
-            Scalar("UPDATE MyRec SET Picture = ?", png.ToArray())
-        End Using
+        Scalar("UPDATE MyRec SET Picture = ?", Png(Drawing.Color.Red))
     End Sub
+
+    ' A 20x20 picture of one colour, as PNG bytes.
+    Private Shared Function Png(colour As Drawing.Color) As Byte()
+        Using picture As New Drawing.Bitmap(20, 20), g = Drawing.Graphics.FromImage(picture), stream As New IO.MemoryStream
+            g.Clear(colour)
+            picture.Save(stream, Drawing.Imaging.ImageFormat.Png)
+            Return stream.ToArray()
+        End Using
+    End Function
 
     ' Row i of each list for employee id, named after the employee ("Car Bob01", "Firm Bob01", ...).
     Private Sub AddRows(id As Integer, i As Integer, endDate As Object)
@@ -181,6 +186,7 @@ Public Class PrintEmployeeTests
     <Fact>
     Public Sub EmployeeSheetOfTheEmployeeHandedOverByTheEmployeeForm()
         AddStaff()
+        Scalar("UPDATE Employee SET EmployeePicture = ? WHERE UserCounter = 2", Png(Drawing.Color.Blue))
         LogIn()
         Dim f = PrintFromEmployeeForm("Bob Baker")
         Assert.Equal("2", f.txtUser.Text)
@@ -193,6 +199,9 @@ Public Class PrintEmployeeTests
             Assert.True(Ink(image, 700, 30, 97, 16), "company address")
             Assert.True(Ink(image, 760, 1105, 37, 20), "footer")
         Next
+        ' Bob's blue photo, not the red logo, in the 200-wide box at the right edge of page 1.
+        Dim sheet = preview.Images(0)
+        Assert.True(Enumerable.Range(0, 600).Any(Function(y) sheet.GetPixel(sheet.Width - 100, y).ToArgb() = Drawing.Color.Blue.ToArgb()), "photo")
         Assert.Contains("Bob Baker", pages(0))
         Assert.Contains("Date Of Birth:" & vbLf & "Material Status:", pages(0))
         Assert.Contains("Private Phone Number: 0201", pages(0))

@@ -13,18 +13,10 @@ Public Class AdminTests
         Return OpenForm(Of MDIEmployee)()
     End Function
 
-    Private Shared Function Png() As Byte()
-        Using b As New Drawing.Bitmap(40, 20), s As New IO.MemoryStream
-            b.Save(s, Drawing.Imaging.ImageFormat.Png)
-            Return s.ToArray()
-        End Using
-    End Function
-
     Private Shared Sub AddGermany()
         Scalar("INSERT INTO Country (Country, Currency, ExchangeRate, CountryPrefix, CountryFix, CountryLanguage) VALUES ('Deutschland', 'EUR', 1.2, 49, 'DE', 'Deutsch')")
     End Sub
 
-    ''' <summary>Raises Activated as a user's click on the window does (Mono on a bare Xvfb raises none).</summary>
     ''' <summary>Answers the dialog's next showing with the given file, as a user types it in Mono's file dialog and clicks Open.</summary>
     Private Shared Sub ChooseFile(dialog As FileDialog, file As String)
         Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
@@ -104,7 +96,7 @@ Public Class AdminTests
     <Fact>
     Public Sub BirthdayCardShowsForEachActiveEmployeeBornToday()
         Const Add As String = "INSERT INTO Employee (FirstName, SurName, DateOfBirth, LeftCompany, EmployeePicture) VALUES (?, ?, ?, ?, ?)"
-        Scalar(Add, "Bea", "Born", Today.AddYears(-30), 0, Png())
+        Scalar(Add, "Bea", "Born", Today.AddYears(-30), 0, Png(Drawing.Color.Green))
         Scalar(Add, "Cid", "Cake", Today.AddYears(-41), 0, DBNull.Value)
         Scalar(Add, "Lea", "Left", Today.AddYears(-25), 1, DBNull.Value)
         Scalar(Add, "Tom", "Morrow", Today.AddDays(1).AddYears(-30), 0, DBNull.Value)
@@ -362,7 +354,7 @@ Public Class AdminTests
     <Fact>
     Public Sub CompanyLogoIsLoadedCopiedAndDeleted()
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "masteremp-logo.png")
-        IO.File.WriteAllBytes(file, Png())
+        IO.File.WriteAllBytes(file, Png(Drawing.Color.Green))
         LogIn()
         Dim f As frmUser = Nothing
         Run(Sub()

@@ -35,12 +35,7 @@ Public Class EmployeeTests
     ''' <summary>A small one-colour PNG file, made here.</summary>
     Private Shared Function Png(name As String, colour As Drawing.Color) As String
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), name)
-        Using b As New Drawing.Bitmap(8, 6)
-            Using g = Drawing.Graphics.FromImage(b)
-                g.Clear(colour)
-            End Using
-            b.Save(path, Drawing.Imaging.ImageFormat.Png)
-        End Using
+        IO.File.WriteAllBytes(path, Ui.Png(colour))
         Return path
     End Function
 

@@ -29,15 +29,6 @@ Public Class PrintEmployeeTests
         Scalar("UPDATE MyRec SET Picture = ?", Png(Drawing.Color.Red))
     End Sub
 
-    ' A 20x20 picture of one colour, as PNG bytes.
-    Private Shared Function Png(colour As Drawing.Color) As Byte()
-        Using picture As New Drawing.Bitmap(20, 20), g = Drawing.Graphics.FromImage(picture), stream As New IO.MemoryStream
-            g.Clear(colour)
-            picture.Save(stream, Drawing.Imaging.ImageFormat.Png)
-            Return stream.ToArray()
-        End Using
-    End Function
-
     ' Row i of each list for employee id, named after the employee ("Car Bob01", "Firm Bob01", ...).
     Private Sub AddRows(id As Integer, i As Integer, endDate As Object)
         Dim first = CStr(Scalar("SELECT FirstName FROM Employee WHERE UserCounter = ?", id))

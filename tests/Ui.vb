@@ -137,4 +137,13 @@ Public Module Ui
                 Pump()
             End Sub)
     End Sub
+
+    ''' <summary>A 20x20 picture of one colour, as PNG bytes.</summary>
+    Public Function Png(colour As Drawing.Color) As Byte()
+        Using picture As New Drawing.Bitmap(20, 20), g = Drawing.Graphics.FromImage(picture), stream As New IO.MemoryStream
+            g.Clear(colour)
+            picture.Save(stream, Drawing.Imaging.ImageFormat.Png)
+            Return stream.ToArray()
+        End Using
+    End Function
 End Module

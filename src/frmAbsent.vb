@@ -35,6 +35,7 @@ Public Class frmAbsent
 
         If SelectEmployees() = True Then
             LoadList1()
+            boolFirst = False
             List1.SelectedIndex = 0
         End If
 
@@ -71,7 +72,8 @@ Public Class frmAbsent
                 Loop
 
             End With
-        Catch
+        Catch eR As Exception
+            If Not (rsDepartment.State <> 0 AndAlso rsDepartment.BOF AndAlso rsDepartment.EOF) Then MsgBox(eR.Message, MsgBoxStyle.Information, "")
             Err.Clear()
 
         End Try
@@ -80,13 +82,18 @@ Public Class frmAbsent
 
     Private Sub frmAbsent_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SaveAbsent()
-        rsDepartment.Close()
-        rsEmployee.Close()
-        rsAbsent.Close()
-        rsLanguage.Close()
+        If Not rsDepartment Is Nothing AndAlso rsDepartment.State <> ADODB.ObjectStateEnum.adStateClosed Then rsDepartment.Close()
+        If Not rsEmployee Is Nothing AndAlso rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
+        If Not rsAbsent Is Nothing AndAlso rsAbsent.State <> ADODB.ObjectStateEnum.adStateClosed Then rsAbsent.Close()
+        If Not rsLanguage Is Nothing AndAlso rsLanguage.State <> ADODB.ObjectStateEnum.adStateClosed Then rsLanguage.Close()
     End Sub
     Private Sub SaveAbsent()
         If boolFirst = True Then
+            Exit Sub
+        End If
+
+        If boolNewRecord = True Then
+            boolNewRecord = False
             Exit Sub
         End If
 
@@ -119,7 +126,13 @@ Public Class frmAbsent
                 .Fields("AbsenceChild").Value = False
             End If
 
+            Err.Clear()
             .Update()
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Information, "")
+                .CancelUpdate()
+                Err.Clear()
+            End If
         End With
 
 
@@ -129,7 +142,7 @@ Public Class frmAbsent
             txtDate.Text = Format(.Fields("StartDate").Value, m_strDateFormat)
             txtReason.Text = .Fields("AbsenceWhy").Value & ""
             cboDepartment.Text = .Fields("UserDepartment").Value & ""
-            txtDepartmentID.Text = .Fields("UserDepartmentID").Value
+            txtDepartmentID.Text = .Fields("UserDepartmentID").Value & ""
 
             If .Fields("AbsenceWDoc").Value Then
                 chkWDocu.Checked = True
@@ -346,7 +359,7 @@ Public Class frmAbsent
         If SelectAbsence() = True Then
 
             LoadList2()
-            List2.SelectedItem = 0
+            List2.SelectedIndex = 0
             LoadCalendar()
 
         End If
@@ -437,6 +450,7 @@ Public Class frmAbsent
             intDiff = DateDiff("d", CDate(txtDate.Text), CDate(txtAbsentTo.Text))
             If intDiff < 0 Then
                 txtDate.Focus()
+                Exit Sub
             End If
 
             Dim AbsentDate As Date

@@ -210,6 +210,12 @@ Public Class Recordset
         If row.RowState <> DataRowState.Unchanged Then m_adapter.Update(New DataRow() {row})
     End Sub
 
+    ' Drops the changes to the current row that Update did not write.
+    Public Sub CancelUpdate()
+        m_dirty = False
+        CurrentRow().RejectChanges()
+    End Sub
+
     Public Sub Delete(Optional ByVal AffectRecords As AffectEnum = AffectEnum.adAffectCurrent)
         Dim row As DataRow = CurrentRow()
         m_dirty = False

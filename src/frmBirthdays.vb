@@ -70,11 +70,15 @@ Public Class frmBirthdays
             If Not IsDBNull(.Fields("EmployeePicture").Value) Then
                 abBytes = rsEmployee.Fields("EmployeePicture").Value
                 memStream = New IO.MemoryStream(abBytes)
-                curPicture = New Bitmap(Bitmap.FromStream(memStream))
+                Dim oldPicture As Bitmap = curPicture
+                Using srcImage As Image = Bitmap.FromStream(memStream)
+                    curPicture = New Bitmap(srcImage)
+                End Using
                 'provenas kalutera oi eikones mesa ston pictureBox
                 Me.Picture1.Image = curPicture
                 'anupologistos tropos gia na stopothetithoun kala oi eikones
                 StretchSourcePictureFromPicture(curPicture, Me.Picture1)
+                If oldPicture IsNot Nothing AndAlso oldPicture IsNot curPicture Then oldPicture.Dispose()
             End If
 
         End With

@@ -26,7 +26,7 @@ Public Class frmDepartmentTree
     End Function
 
     Private Sub frmDepartmentTree_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        On Error Resume Next
+        Try
 
         ' Activated fires on every activation, so the tree is built once and only after Load
         ' opened all recordsets.
@@ -43,11 +43,11 @@ Public Class frmDepartmentTree
         TreeView1.Nodes.Add(tnode)
 
         With rsDepartment
-            .MoveFirst()
+            If Not .EOF Then .MoveFirst()
             Do Until .EOF
                 tnode = New TreeNode
-                ' ReadDepartmentStruckture finds this node by this name, so units of a later
-                ' department with the same text go under the first one.
+                ' ReadDepartmentStruckture adds the units under the last department node, which
+                ' is this one.
                 tnode.Name = .Fields("DepartmentText").Value
                 tnode.Text = .Fields("DepartmentNumber").Value & " - " & .Fields("DepartmentText").Value & " - " & .Fields("DepartmentResponsible").Value & ""
                 TreeView1.Nodes(strCompany).Nodes.Add(tnode)
@@ -57,6 +57,10 @@ Public Class frmDepartmentTree
         End With
 
         boolFirst = False
+        Catch ex As Exception
+            boolFirst = False
+            MsgBox(ex.Message, vbInformation)
+        End Try
     End Sub
 
     Private Sub ReadDepartmentStruckture(ByVal lDepartment As Long, ByVal txtName As String)
@@ -76,11 +80,12 @@ Public Class frmDepartmentTree
                     tnode.Name = .Fields("ConsistName").Value
                     ' A stored "007" shows as "7 - ...".
                     tnode.Text = CStr(CLng(.Fields("ConsistOf").Value)) & " - " & .Fields("ConsistName").Value
-                    TreeView1.Nodes(strCompany).Nodes(txtName).Nodes.Add(tnode)
+                    TreeView1.Nodes(strCompany).LastNode.Nodes.Add(tnode)
                     .MoveNext()
                 Loop
             End With
-        Catch
+        Catch ex As Exception
+            If rsDepartmentStructure.State = 0 OrElse Not rsDepartmentStructure.EOF Then MsgBox(ex.Message, vbInformation)
             Err.Clear()
         End Try
     End Sub

@@ -160,6 +160,7 @@ Partial Public Class frmEmployee
     End Sub
 
     Private Sub ShowPicture()
+        Dim srcImage As Image
 
         On Error Resume Next
         If IsDBNull(rsEmployee.Fields("EmployeePicture").Value) = False Then
@@ -167,24 +168,32 @@ Partial Public Class frmEmployee
             memStream = New MemoryStream(abBytes)
             ' The Bitmap copy lets the picture outlive memStream. An image from Image.FromStream
             ' alone needs its stream kept open.
-            curPicture = New Bitmap(Image.FromStream(memStream))
+            srcImage = Image.FromStream(memStream)
+            curPicture = New Bitmap(srcImage)
+            srcImage.Dispose()
+            If picEmployee.Image IsNot Nothing Then picEmployee.Image.Dispose()
             picEmployee.Image = curPicture
 
             StretchSourcePictureFromPicture(curPicture, picEmployee)
         Else
             ' A null column clears the box, so the previous employee's picture is not left
             ' showing.
+            If picEmployee.Image IsNot Nothing Then picEmployee.Image.Dispose()
             picEmployee.Image = Nothing
         End If
 
         If IsDBNull(rsEmployee.Fields("SignaturePic").Value) = False Then
             abBytes = rsEmployee.Fields("SignaturePic").Value
             memStream = New MemoryStream(abBytes)
-            curPicture = New Bitmap(Image.FromStream(memStream))
+            srcImage = Image.FromStream(memStream)
+            curPicture = New Bitmap(srcImage)
+            srcImage.Dispose()
+            If picSignature.Image IsNot Nothing Then picSignature.Image.Dispose()
             picSignature.Image = curPicture
 
             StretchSourcePictureFromPicture(curPicture, picSignature)
         Else
+            If picSignature.Image IsNot Nothing Then picSignature.Image.Dispose()
             picSignature.Image = Nothing
         End If
 

@@ -221,7 +221,9 @@ Partial Public Class frmEmployee
 
             .Fields("Notes").Value = txtNotes.Text
 
+            Err.Clear()
             .Update()
+            If Err.Number <> 0 Then MsgBox("The employee record could not be saved: " & Err.Description)
         End With
 
     End Sub
@@ -552,7 +554,7 @@ Partial Public Class frmEmployee
             ' is loaded back as a Bitmap. Its RawFormat is then used to encode the bytes into
             ' stmContent. Signature paste uses the same file name and overwrites it.
             picEmployee.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
-            curPicture = New System.Drawing.Bitmap(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+            curPicture = New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(My.Application.Info.DirectoryPath & "\TempPicture.bmp")))
             curPicture.Save(stmContent, curPicture.RawFormat)
             arBuffer = stmContent.ToArray
 
@@ -592,7 +594,7 @@ Partial Public Class frmEmployee
         If My.Computer.Clipboard.ContainsImage() = True Then
             picSignature.Image = My.Computer.Clipboard.GetImage()
             picSignature.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
-            curPicture = New System.Drawing.Bitmap(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+            curPicture = New System.Drawing.Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(My.Application.Info.DirectoryPath & "\TempPicture.bmp")))
             curPicture.Save(stmContent, curPicture.RawFormat)
             arBuffer = stmContent.ToArray
 

@@ -6,7 +6,7 @@ Partial Public Class frmEmployee
 
     Private Sub cmdDeleteSign_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDeleteSign.Click
         ' Any runtime error is skipped and execution carries on with the next statement, so a
-        ' failing Update does not stop the picture box being cleared.
+        ' failing Update is checked through Err before the picture box is cleared.
         On Error Resume Next
 
         Dim msgStyle As Object
@@ -22,11 +22,17 @@ Partial Public Class frmEmployee
 
         If mResponse = MsgBoxResult.Yes Then
 
+            Err.Clear()
             With rsEmployee
                 ' The signature is blanked to an empty string rather than Null, and Update writes
                 ' that change to the current employee row.
                 .Fields("SignaturePic").Value = ""
                 .Update()
+                If Err.Number <> 0 Then
+                    MsgBox(Err.Description, MsgBoxStyle.Exclamation, strCaption)
+                    .CancelUpdate()
+                    Exit Sub
+                End If
             End With
 
             picSignature.Image = Nothing
@@ -45,7 +51,7 @@ Partial Public Class frmEmployee
     End Sub
 
     Private Sub cmdDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDelete.Click
-        ' Errors are skipped here too, so the list reload still runs if Delete fails.
+        ' Errors are skipped here too, so a failed Delete is checked through Err before the list reload.
         On Error Resume Next
 
         Dim msgStyle As Object
@@ -62,7 +68,12 @@ Partial Public Class frmEmployee
 
             ' Delete removes the current row of rsEmployee, so the employee shown must be the
             ' current record at this point.
+            Err.Clear()
             rsEmployee.Delete()
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Exclamation, strCaption)
+                Exit Sub
+            End If
             ' The employee set and the list are reloaded after the delete so the removed employee
             ' no longer appears in List1.
             SelectAllEmployee()
@@ -126,10 +137,11 @@ Partial Public Class frmEmployee
                 Loop
             End With
             GridBenefits.Refresh()
-        Catch
+        Catch ex As Exception
             ' Rows already added before a failure are removed, so the grid never shows a partial
             ' list.
             GridBenefits.Rows.Clear()
+            If Not (rsBenefit.State <> 0 AndAlso rsBenefit.BOF AndAlso rsBenefit.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -174,11 +186,12 @@ Partial Public Class frmEmployee
                 Loop
             End With
             GridGrievance.Refresh()
-        Catch
+        Catch ex As Exception
             ' The Err object is reset so a stale error number is not left behind after the failed
             ' load.
             Err.Clear()
             GridGrievance.Rows.Clear()
+            If Not (rsGrievance.State <> 0 AndAlso rsGrievance.BOF AndAlso rsGrievance.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -267,8 +280,9 @@ Partial Public Class frmEmployee
                 Loop
             End With
             GridJobbHistory.Refresh()
-        Catch
+        Catch ex As Exception
             GridJobbHistory.Rows.Clear()
+            If Not (rsJobHistory.State <> 0 AndAlso rsJobHistory.BOF AndAlso rsJobHistory.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -319,8 +333,9 @@ Partial Public Class frmEmployee
                 Loop
             End With
             GridTraining.Refresh()
-        Catch
+        Catch ex As Exception
             GridTraining.Rows.Clear()
+            If Not (rsCourses.State <> 0 AndAlso rsCourses.BOF AndAlso rsCourses.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -355,8 +370,9 @@ Partial Public Class frmEmployee
                 Loop
             End With
             GridEducation.Refresh()
-        Catch
+        Catch ex As Exception
             GridEducation.Rows.Clear()
+            If Not (rsEducation.State <> 0 AndAlso rsEducation.BOF AndAlso rsEducation.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -397,10 +413,11 @@ Partial Public Class frmEmployee
                 Loop
             End With
             GridMedical.Refresh()
-        Catch
+        Catch ex As Exception
             ' The grid is cleared on any failure, so stale rows from an earlier employee are never
             ' left showing.
             GridMedical.Rows.Clear()
+            If Not (rsMedical.State <> 0 AndAlso rsMedical.BOF AndAlso rsMedical.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

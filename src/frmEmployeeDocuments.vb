@@ -82,6 +82,7 @@ Public Class frmEmployeeDocuments
         UpdateDocument()
 
         rsEmpDocuments.Close()
+        rsLanguage.Close()
 
     End Sub
 
@@ -141,6 +142,7 @@ Public Class frmEmployeeDocuments
 
     Private Sub List1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles List1.SelectedIndexChanged
         On Error Resume Next
+        If List1.SelectedIndex < 0 Then Exit Sub
         ' Save the current record before its fields are cleared and the next one is loaded.
         ' List1_1 must be synced before ShowDocument reads its selected item.
         UpdateDocument()
@@ -154,6 +156,7 @@ Public Class frmEmployeeDocuments
         Dim DocPath As String
 
         ' A record with no stored file does nothing.
+        If rsEmpDocuments.EOF OrElse rsEmpDocuments.BOF Then Exit Sub
         If IsDBNull(rsEmpDocuments.Fields("Document").Value) Then Exit Sub
 
         m_myStm = New ADODB.Stream
@@ -169,6 +172,7 @@ Public Class frmEmployeeDocuments
             Exit Sub
         End If
         m_myStm.SaveToFile(DocPath, SaveOptionsEnum.adSaveCreateOverWrite)
+        m_myStm.Close()
 
         'start the application associated to document.(extension - .doc, .txt, .rtf)
         FileOpen = New Process
@@ -199,6 +203,7 @@ Public Class frmEmployeeDocuments
             ' Deletes the row last opened by ShowDocument or cmdNew, then reloads the list for the
             ' employee.
             rsEmpDocuments.Delete(AffectEnum.adAffectCurrent)
+            ClearFields()
             SelectEmployeeDocuments()
             LoadList1()
         End If

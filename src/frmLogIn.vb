@@ -117,11 +117,16 @@ Public Class frmLogIn
             cmdEmployee.Parameters.Append(cmdEmployee.CreateParameter("IDThisSystem", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, 255, Trim(txtPassword.Text)))
 
             rsEmployee.Open(cmdEmployee, , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            If rsEmployee.BOF And rsEmployee.EOF Then
+                SelectEmployee = False
+                Exit Function
+            End If
             rsEmployee.MoveFirst()
             SelectEmployee = True
 
-        Catch
+        Catch ex As Exception
 
+            MsgBox(ex.Message, MsgBoxStyle.Information, "")
             Err.Clear()
             SelectEmployee = False
 

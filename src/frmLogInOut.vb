@@ -91,9 +91,11 @@ Public Class frmLogInOut
                     .MoveNext()
                 Loop
             End With
-        Catch
-            ' Any failure, including having no log-in row, is discarded and the form still closes.
+        Catch ex As Exception
+            ' Any failure, including having no log-in row, is shown and the form stays open.
+            MsgBox(ex.Message, MsgBoxStyle.Information, "")
             Err.Clear()
+            Exit Sub
         End Try
         Me.Close()
     End Sub

@@ -133,6 +133,7 @@ Public Class frmMedical
             ' Moves onto the row just added so the save on close writes to it.
             .MoveLast()
         End With
+        cmdNew.Enabled = False
         txtAlergies.Focus()
     End Sub
 

@@ -23,7 +23,7 @@ Partial Public Class frmPrintEmployee
 
         With m_wdApp
             .Application.Visible = True
-            Dim wdDoc As New Word.Document
+            Dim wdDoc As Word.Document
             wdDoc = .Documents.Add()
 
             .ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView   'Afficher en mode page
@@ -148,6 +148,7 @@ Partial Public Class frmPrintEmployee
             '=== Private Contact ===
             .ActiveWindow.Selection.Font.Bold = True
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2("Frame4").Value
+            oTable1.Cell(intLine, 1).Range.Font.Bold = True
             .ActiveWindow.Selection.Font.Bold = False
             intLine = intLine + 1
 
@@ -217,6 +218,7 @@ Partial Public Class frmPrintEmployee
             '=== Emergency Contact ===
             .ActiveWindow.Selection.Font.Bold = True
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2("Frame5").Value
+            oTable1.Cell(intLine, 1).Range.Font.Bold = True
             .ActiveWindow.Selection.Font.Bold = False
             intLine = intLine + 1
 
@@ -280,6 +282,7 @@ Partial Public Class frmPrintEmployee
             '=== Emergency Contact 2 ===
             .ActiveWindow.Selection.Font.Bold = True
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage2("Frame6").Value
+            oTable1.Cell(intLine, 1).Range.Font.Bold = True
             .ActiveWindow.Selection.Font.Bold = False
             intLine = intLine + 1
 
@@ -345,6 +348,7 @@ Partial Public Class frmPrintEmployee
             '=== Working Contact ===
             .ActiveWindow.Selection.Font.Bold = True
             oTable1.Cell(intLine, 1).Range.Text = rsLanguage("HeadingWork").Value
+            oTable1.Cell(intLine, 1).Range.Font.Bold = True
             .ActiveWindow.Selection.Font.Bold = False
             intLine = intLine + 1
 

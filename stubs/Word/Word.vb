@@ -256,6 +256,7 @@ Namespace Microsoft.Office.Interop.Word
         Friend Table As Table
         Friend Row, Col As Integer
         Public ReadOnly Property Tables As New Tables
+        Public ReadOnly Property Font As New Font
         Public ReadOnly Property [End] As Integer
 
         Public Property Text As String

@@ -8,6 +8,7 @@ Partial Public Class frmPrintEmployee
     Private oTable6 As Word.Table
     Private oTable61 As Word.Table
     Private rsDepartment As ADODB.Recordset
+    Private blnPagesPending As Boolean
 
     ''' <summary>
     ''' Item i of cboDepartment shows the department whose number is item i of lstDepartment, so the
@@ -39,7 +40,10 @@ Partial Public Class frmPrintEmployee
             If IsDBNull(rsMyREc!Picture.Value) = False Then
                 abBytes = rsMyREc!Picture.Value
                 memStream = New MemoryStream(abBytes)
-                curPicture = New Bitmap(Image.FromStream(memStream))
+                Dim imgDecoded As Image = Image.FromStream(memStream)
+                curPicture = New Bitmap(imgDecoded)
+                imgDecoded.Dispose()
+                memStream.Dispose()
                 Picture1.Image = curPicture
                 modEmployee.StretchSourcePictureFromPicture(curPicture, Picture1)
                 ' The logo reaches Word through the clipboard, which replaces whatever the user
@@ -127,8 +131,8 @@ Partial Public Class frmPrintEmployee
 
             oTable6.Cell(1, 1).Range.Text = rsLanguage.Fields("1stAnd2ndOfKin").Value
             oTable6.Cell(1, 2).Range.Text = rsLanguage.Fields("PhoneNumbers").Value
-            oTable61.Cell(3, 1).Range.Text = rsLanguage.Fields("1stOfKin").Value & Chr(11) & rsEmployee.Fields("Kin1Name").Value & "" & vbCrLf & rsLanguage.Fields("2ndOfKin").Value & Chr(11) & rsEmployee.Fields("Kin2Name").Value & ""
-            oTable61.Cell(3, 2).Range.Text = rsLanguage.Fields("1stOfKindPhone").Value & Chr(11) & rsLanguage.Fields("HomePhone").Value & " " & rsEmployee.Fields("Kin1HomePhone").Value & "" & Chr(11) & rsLanguage.Fields("WorkPhone").Value & " " & rsEmployee.Fields("Kin1WorkPhone").Value & "" & vbCrLf & rsLanguage.Fields("2ndOfKinPhone").Value & Chr(11) & rsLanguage.Fields("HomePhone").Value & " " & rsEmployee.Fields("Kin2HomePhone").Value & "" & Chr(11) & rsLanguage.Fields("WorkPhone").Value & " " & rsEmployee.Fields("Kin2WorkPhone").Value & ""
+            oTable6.Cell(3, 1).Range.Text = rsLanguage.Fields("1stOfKin").Value & Chr(11) & rsEmployee.Fields("Kin1Name").Value & "" & vbCrLf & rsLanguage.Fields("2ndOfKin").Value & Chr(11) & rsEmployee.Fields("Kin2Name").Value & ""
+            oTable6.Cell(3, 2).Range.Text = rsLanguage.Fields("1stOfKindPhone").Value & Chr(11) & rsLanguage.Fields("HomePhone").Value & " " & rsEmployee.Fields("Kin1HomePhone").Value & "" & Chr(11) & rsLanguage.Fields("WorkPhone").Value & " " & rsEmployee.Fields("Kin1WorkPhone").Value & "" & vbCrLf & rsLanguage.Fields("2ndOfKinPhone").Value & Chr(11) & rsLanguage.Fields("HomePhone").Value & " " & rsEmployee.Fields("Kin2HomePhone").Value & "" & Chr(11) & rsLanguage.Fields("WorkPhone").Value & " " & rsEmployee.Fields("Kin2WorkPhone").Value & ""
 
             .Selection.SetRange(oTable6.Range.End + 1, oTable6.Range.End + 1)
             .Selection.Collapse(Direction:=Word.WdCollapseDirection.wdCollapseEnd)
@@ -166,7 +170,7 @@ Partial Public Class frmPrintEmployee
         Dim rsLoad As ADODB.Recordset
 
 
-        If RadioButton2.Checked = True Then
+        If Not blnPagesPending AndAlso RadioButton2.Checked = True Then
             ' If no department is chosen, the method beeps, returns focus to the list and prints
             ' nothing.
             If Len(cboDepartment.Text) = 0 Then
@@ -182,11 +186,13 @@ Partial Public Class frmPrintEmployee
             strSql = strSql & " AND CBool(LeftCompany) = False"
             strSql = strSql & " ORDER BY FirstName, SurName"
             rsEmployee.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
-        Else
+        ElseIf Not blnPagesPending Then
+            If Not rsEmployee.State = ObjectStateEnum.adStateClosed Then rsEmployee.Close()
             strSql = "SELECT * FROM Employee WHERE CBool(LeftCompany) = False"
             strSql = strSql & " ORDER BY FirstName, SurName"
             rsEmployee.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
         End If
+        blnPagesPending = True
 
         ' Each of these lines ends 30 units from the right edge, matching the 30-unit left margin
         ' used below.
@@ -248,6 +254,7 @@ Partial Public Class frmPrintEmployee
             cPrint.pFooter("")
             cPrint.pEndDoc()
             rsEmployee.MoveFirst()
+            blnPagesPending = False
         End If
 
     End Sub

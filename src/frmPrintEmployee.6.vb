@@ -303,6 +303,7 @@ Partial Public Class frmPrintEmployee
         Else
             ' Only staff whose LeftCompany flag is False are listed, sorted by first name and then
             ' surname.
+            If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
             strSql = "SELECT * FROM Employee WHERE CBool(LeftCompany) = False"
             strSql = strSql & " ORDER BY FirstName, SurName"
             rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)

@@ -163,6 +163,7 @@ Partial Public Class frmPrintEmployee
 
                 rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             Else
+                If rsEmployee.State Then rsEmployee.Close()
                 strSql = "SELECT * FROM Employee WHERE CBool(LeftCompany) = False"
                 strSql = strSql & " " & "ORDER BY FirstName, SurName"
                 rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
@@ -177,11 +178,16 @@ Partial Public Class frmPrintEmployee
                 While Not .EOF
                     'main info
                     m_wdApp.Selection.TypeText(!FirstName & " " & !SurName)
+                    m_wdApp.Selection.TypeParagraph()
                     ' Chr(13) & Chr(10) starts a new line inside the typed block, so each phone
                     ' number gets its own line.
                     m_wdApp.Selection.TypeText(rsLanguage2!Label21 & " " & Format(!PrivatePhoneNo, "") & Chr(13) & Chr(10) & rsLanguage2!Label55 & " " & Format(!MobilePhoneNo, ""))
+                    m_wdApp.Selection.TypeParagraph()
                     m_wdApp.Selection.TypeText(rsLanguage2!Frame5 & ":  " & Format(!Kin1Name, "") & Chr(13) & Chr(10) & rsLanguage2!Label31 & " " & Format(!Kin1HomePhone, "") & Chr(13) & Chr(10) & rsLanguage2!Label32 & " " & Format(!Kin1WorkPhone, ""))
+                    m_wdApp.Selection.TypeParagraph()
                     m_wdApp.Selection.TypeText(rsLanguage2!Frame6 & ":  " & Format(!Kin2Name, "") & Chr(13) & Chr(10) & rsLanguage2!Label31 & " " & Format(!Kin2HomePhone, "") & Chr(13) & Chr(10) & rsLanguage2!Label32 & " " & Format(!Kin2WorkPhone, ""))
+                    m_wdApp.Selection.TypeParagraph()
+                    m_wdApp.Selection.TypeParagraph()
                     .MoveNext()
                 End While
             End With
@@ -196,12 +202,13 @@ Partial Public Class frmPrintEmployee
 
                 If rsEmployee.State Then rsEmployee.Close()
                 strSql = "SELECT * FROM Employee WHERE CLng(Department) ="
-                strSql = strSql & Chr(34) & CLng(cboDepartment.Text) & Chr(34)
+                strSql = strSql & Chr(34) & CLng(lstDepartment.SelectedItem) & Chr(34)
                 strSql = strSql & " " & "AND CBool(LeftCompany) = False"
                 strSql = strSql & " " & "ORDER BY FirstName, SurName"
                 rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             Else
+                If rsEmployee.State Then rsEmployee.Close()
                 strSql = "SELECT * FROM Employee WHERE CBool(LeftCompany) = False"
                 strSql = strSql & " " & "ORDER BY FirstName, SurName"
                 rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)

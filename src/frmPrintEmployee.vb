@@ -69,7 +69,10 @@ Partial Public Class frmPrintEmployee
             If Not IsDBNull(rsMyREc.Fields!Picture.Value) Then
                 abBytes = rsMyREc.Fields!Picture.Value
                 memStream = New System.IO.MemoryStream(abBytes)
-                Call .pPrintPicture(Image.FromStream(memStream), 30, 10, 50, 50, False, True)
+                Dim imgLogo As Image = Image.FromStream(memStream)
+                Call .pPrintPicture(imgLogo, 30, 10, 50, 50, False, True)
+                imgLogo.Dispose()
+                memStream.Dispose()
             End If
 
             'further data

@@ -93,7 +93,8 @@ Public Class frmTimeBalanceScreen
         Dim j As Integer
         Dim k As Integer
 
-        ' When no log rows are found nothing below runs, and Grid1 keeps its previous content.
+        ' When no log rows are found nothing below runs, and Grid1 stays empty.
+        Grid1.Rows.Clear()
         Status = SelectEmployeeLogInOut()
         If Status = True Then
             j = 0

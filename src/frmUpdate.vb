@@ -38,10 +38,17 @@ Public Class frmUpdate
     Private Sub ReadCheckFile()
         ' Reads the text file containing the version data
         Dim sr As StreamReader = New StreamReader(strFile)
-        intMajor = CInt(sr.ReadLine)
-        intMinor = CInt(sr.ReadLine)
-        intExtra = CInt(sr.ReadLine)
-        sr.Close()
+        Try
+            intMajor = CInt(sr.ReadLine)
+            intMinor = CInt(sr.ReadLine)
+            intExtra = CInt(sr.ReadLine)
+        Catch
+            Text1.Text = Text1.Text & vbCrLf & Err.Description
+            Err.Clear()
+            Exit Sub
+        Finally
+            sr.Close()
+        End Try
         Dim intMajor0 As Integer = My.Application.Info.Version.Major
         Dim intMinor0 As Integer = My.Application.Info.Version.Minor
         Dim intExtra0 As Integer = My.Application.Info.Version.Revision

@@ -65,12 +65,15 @@ Public Class frmWriteToMe
             mail.Body = Tex1.Text
             mail.IsBodyHtml = False
             mail.Priority = MailPriority.Normal
-            Dim smtp As New SmtpClient(emailserver)
-            smtp.Send(mail)
+            Using smtp As New SmtpClient(emailserver)
+                smtp.Send(mail)
+            End Using
         Catch excp As Exception
             MsgBox(excp.Message, MsgBoxStyle.Information, "")
             Me.Close()
             Exit Sub
+        Finally
+            mail.Dispose()
         End Try
         MsgBox("Mail Send !", MsgBoxStyle.Information, "")
         Me.Close()

@@ -392,7 +392,7 @@ Public Class frmUser
         If My.Computer.Clipboard.ContainsImage Then
             picLogo.Image = My.Computer.Clipboard.GetImage()
             picLogo.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
-            curPicture = New Bitmap(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+            curPicture = New Bitmap(New MemoryStream(File.ReadAllBytes(My.Application.Info.DirectoryPath & "\TempPicture.bmp")))
             curPicture.Save(pasteStream, curPicture.RawFormat)
             bytes = pasteStream.ToArray()
             With rsMyRec

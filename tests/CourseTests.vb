@@ -115,6 +115,9 @@ Public Class CourseTests
                 f.cmdDelete.PerformClick()
                 Pump()
                 Assert.Equal("Bob Baker has been absent 2 times", f.Frame1.Text)
+                f.cmdNew.PerformClick()
+                f.dateAbsent.Value = #6/14/2024#
+                f.List2.SelectedIndex = 1
                 f.cmdPrint.PerformClick()
                 Assert.NotNull(OpenForm(Of frmAbsentStatistic)())
             End Sub)
@@ -126,10 +129,12 @@ Public Class CourseTests
     Public Sub ReversedRangeAddsNothingAndNoKeepsTheDay()
         AddEmployee("Bob", "Baker")
         Scalar("INSERT INTO Absent (UserCounter, UserName, StartDate) VALUES (2, 'Bob Baker', '2024-06-07')")
+        Scalar("INSERT INTO Absent (UserCounter, UserName, StartDate, AbsenceWhy, UserDepartment, UserDepartmentID) VALUES (1, 'Ada Admin', '2010-03-15', 'Cold', 'Administration', 1)")
         LogIn()
         Run(Sub()
                 OpenForm(Of MDIEmployee)().ToolStripButton3.PerformClick()
                 Dim f = Active(Of frmAbsent)()
+                Assert.Equal({"15/03/2010", "Cold"}, {f.txtDate.Text, f.txtReason.Text})
                 f.txtYear.Text = "2024"
                 f.List1.SelectedIndex = f.List1.Items.IndexOf("Bob Baker")
                 f.cmdNew.PerformClick()
@@ -142,7 +147,7 @@ Public Class CourseTests
                 f.cmdDelete.PerformClick()
                 Pump()
             End Sub)
-        Assert.Equal("Bob Baker 07.06 0", Absences())
+        Assert.Equal("Ada Admin 15.03 Cold Administration 0; Bob Baker 07.06 0", Absences())
     End Sub
 
     <Fact>

@@ -411,6 +411,7 @@ Public Class EmployeeTests
                 Dim m = Editor(Of frmMedical)(f, f.TabPage13, f.cmdEditMedical)
                 Assert.True(m.cmdNew.Enabled)
                 m.cmdNew.PerformClick()
+                Assert.False(m.cmdNew.Enabled)
                 m.txtAlergies.Text = "Pollen"
                 m.txtMedications.Text = "Antihistamine"
                 m.Close()
@@ -512,6 +513,7 @@ Public Class EmployeeTests
                 Pump()
                 Dim d = OpenForm(Of frmEmployeeDocuments)()
                 Activate(d)
+                d.cmdShow.PerformClick()
                 Assert.Equal({"Contract"}, Names(d.List1))
                 d.List1.SelectedIndex = 0
                 Pump()
@@ -520,14 +522,20 @@ Public Class EmployeeTests
                 Record.Exception(Sub() d.cmdShow.PerformClick())
             End Sub)
         Assert.Equal("Bob's contract", IO.File.ReadAllText(IO.Path.Combine(m_Path, "Contract.txt")))
+        Scalar("INSERT INTO EmpDocuments (UserCounter, DocumentName, DocumentType) VALUES (2, 'Payslip', 'pdf')")
         Run(Sub()
                 Dim d = OpenForm(Of frmEmployeeDocuments)()
                 Answers.Enqueue(DialogResult.Yes)
                 d.cmdDelete.PerformClick()
                 Pump()
-                Assert.Empty(d.List1.Items)
+                Assert.Equal({"Payslip"}, Names(d.List1))
+                d.cmdNew.PerformClick()
+                d.txtDocuName.Text = "Letter"
+                d.txtDocNote.Focus()
+                Pump()
+                Assert.Equal({"Payslip", "Letter"}, Names(d.List1))
             End Sub)
-        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM EmpDocuments"))
+        Assert.Equal("Payslip,Letter", Scalar("SELECT GROUP_CONCAT(DocumentName ORDER BY Counter) FROM EmpDocuments"))
     End Sub
 
     <Fact>

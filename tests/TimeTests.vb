@@ -314,6 +314,8 @@ Public Class TimeTests
                 Dim screen = Shown(Of frmTimeBalanceScreen)()
                 screen.cboEmployee.SelectedIndex = 1
                 Assert.Equal("02/03/2026 08:00 16:30 8.00 7.50 0.50|03/03/2026 08:00 15:00 6.50 7.50 -1.00|Sum:     -0.50", Cells(screen.Grid1))
+                screen.cboEmployee.SelectedIndex = 0
+                Assert.Equal("", Cells(screen.Grid1))
                 screen.Close()
                 StartReport(f, 2, 3)
                 Assert.Equal("Employee Time Balance|Bob Baker -0.50|Cora Cook 2.00", Cells(Shown(Of frmTimeBalanceScreen)().Grid2))

@@ -37,8 +37,7 @@ Public Class frmBirthdays
             ' card closes.
             strSql = strSql & """" & CLng(txtEmployeeID.Text) & """"
             ' No connection is passed, so this reuses the one the recordset was bound to in Load;
-            ' 3 and 2 are a static cursor and pessimistic locking.
-            rsEmployee.Open(strSql, , 3, 2)
+            rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             ' Raises an error when no employee matches, which also returns False.
             rsEmployee.MoveFirst()
 
@@ -89,11 +88,11 @@ Public Class frmBirthdays
     Private Sub frmBirthdays_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Try
             rsEmployee = New ADODB.Recordset
-            rsEmployee.Open("Employee", m_ConEmployee, 3, 2)
+            rsEmployee.Open("Employee", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             'Gets the translation of the form
             rsLanguage = New ADODB.Recordset
-            rsLanguage.Open("frmBirthdays", m_ConLanguage, 3, 2)
+            rsLanguage.Open("frmBirthdays", m_ConLanguage, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             'Read form's text
             ReadText()

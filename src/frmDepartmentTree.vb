@@ -14,8 +14,7 @@ Public Class frmDepartmentTree
             ' reopened.
             If Not rsDepartment.State = 0 Then rsDepartment.Close()
             strSql = "SELECT * FROM Department ORDER BY DepartmentNumber"
-            ' 3 and 2 are the ADO values for a static cursor and pessimistic locking.
-            rsDepartment.Open(strSql, , 3, 2)
+            rsDepartment.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             ' On an empty table this raises, and the function returns False.
             rsDepartment.MoveFirst()
             SelectDepartments = True
@@ -70,7 +69,7 @@ Public Class frmDepartmentTree
             strSql = "SELECT * FROM DepartmentStructure WHERE CLng(DepartmentNumber) ="
             ' For department 5 the filter reads CLng(DepartmentNumber) ="5".
             strSql = strSql & Chr(34) & CType(lDepartment, String) & Chr(34)
-            rsDepartmentStructure.Open(strSql, , 3, 2)
+            rsDepartmentStructure.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             ' A department without units raises here and gets no child nodes.
             rsDepartmentStructure.MoveFirst()
 
@@ -95,13 +94,13 @@ Public Class frmDepartmentTree
             rsDepartment = New ADODB.Recordset
             ' Opening here binds each recordset to m_ConEmployee, and the later Open calls, which
             ' pass no connection, reuse it.
-            rsDepartment.Open("Department", m_ConEmployee, 3, 2)
+            rsDepartment.Open("Department", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             rsDepartmentStructure = New ADODB.Recordset
-            rsDepartmentStructure.Open("DepartmentStructure", m_ConEmployee, 3, 2)
+            rsDepartmentStructure.Open("DepartmentStructure", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             rsMyRec = New ADODB.Recordset
-            rsMyRec.Open("MyRec", m_ConEmployee, 3, 2)
+            rsMyRec.Open("MyRec", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             boolFirst = True
         Catch ex As Exception

@@ -26,9 +26,8 @@ Public Class frmMeetingGroups
         ' sort order matches the "first last" text put in cboEmployee.
         strSql = "SELECT * FROM Employee WHERE Len(EMail) <> 0 AND CBool(LeftCompany) = False"
         strSql = strSql + " ORDER BY FirstName, SurName"
-        ' 3 and 2 are adOpenStatic and adLockPessimistic. No connection is passed, so the
-        ' ActiveConnection set in Load is used.
-        rsEmployee.Open(strSql, , 3, 2)
+        ' No connection is passed, so the ActiveConnection set in Load is used.
+        rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
         Me.cboEmployee.Items.Clear()
         Me.lstEmployee.Items.Clear()
         With rsEmployee
@@ -54,7 +53,7 @@ Public Class frmMeetingGroups
 
             If rsMeetingGroup.State <> ADODB.ObjectStateEnum.adStateClosed Then rsMeetingGroup.Close()
             Me.strSql = "SELECT * FROM MeetingGroup ORDER BY GroupName"
-            rsMeetingGroup.Open(strSql, , 3, 2)
+            rsMeetingGroup.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             SelectGroups = True
 
         Catch
@@ -96,7 +95,7 @@ Public Class frmMeetingGroups
             Me.strSql = Me.strSql & Chr(34) & CStr(CLng(Me.List1_1.SelectedItem)) & Chr(34)
 
             Me.strSql = Me.strSql & " ORDER BY FirstName"
-            rsMeetingGroupParticipants.Open(strSql, , 3, 2)
+            rsMeetingGroupParticipants.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             ' On an empty result MoveFirst raises, so this returns False and the grid stays
             ' cleared.
             rsMeetingGroupParticipants.MoveFirst()
@@ -261,13 +260,13 @@ Public Class frmMeetingGroups
 
         Try
             Me.rsMeetingGroup = New ADODB.Recordset()
-            Me.rsMeetingGroup.Open("MeetingGroup", m_ConEmployee, 3, 2)
+            Me.rsMeetingGroup.Open("MeetingGroup", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             Me.rsMeetingGroupParticipants = New ADODB.Recordset()
-            Me.rsMeetingGroupParticipants.Open("MeetingGroupParticipant", m_ConEmployee, 3, 2)
+            Me.rsMeetingGroupParticipants.Open("MeetingGroupParticipant", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             Me.rsEmployee = New ADODB.Recordset()
-            Me.rsEmployee.Open("Employee", m_ConEmployee, 3, 2)
+            Me.rsEmployee.Open("Employee", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             Me.rsLanguage = New ADODB.Recordset()
-            Me.rsLanguage.Open("frmMeetingGroups", m_ConLanguage, 3, 2)
+            Me.rsLanguage.Open("frmMeetingGroups", m_ConLanguage, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             Me.boolFirst = True
 
         Catch ex As Exception
@@ -311,7 +310,7 @@ Public Class frmMeetingGroups
             If rsMeetingGroup.State <> ADODB.ObjectStateEnum.adStateClosed Then rsMeetingGroup.Close()
             Me.strSql = "SELECT * FROM MeetingGroup WHERE CLng(GroupID) ="
             strSql = strSql & Chr(34) & CStr(CLng(Me.List2_1.SelectedItem)) & Chr(34)
-            Me.rsMeetingGroup.Open(strSql, , 3, 2)
+            Me.rsMeetingGroup.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             SelectGroup = True
 
         Catch
@@ -350,7 +349,7 @@ Public Class frmMeetingGroups
         strSql = "SELECT * FROM Employee WHERE CLng(UserCounter)="
         ' CLng keeps the text put into the SQL to a whole number.
         strSql = strSql & Chr(34) & CStr(CLng(Me.lstEmployee.SelectedItem)) & Chr(34)
-        rsEmployee.Open(strSql, , 3, 2)
+        rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
         ' Rows.Add inserts above the grid's new-row placeholder, so the added row lands at the old
         ' RowCount - 1. For example, 2 data rows plus the placeholder give RowCount 3, and the new
@@ -406,7 +405,7 @@ Public Class frmMeetingGroups
 
             If rsMeetingGroup.State = ADODB.ObjectStateEnum.adStateClosed Then
                 Me.strSql = "SELECT * FROM MeetingGroup"
-                rsMeetingGroup.Open(strSql, , 3, 2)
+                rsMeetingGroup.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             End If
             With rsMeetingGroup
                 .AddNew()

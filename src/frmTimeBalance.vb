@@ -117,7 +117,7 @@ Public Class frmTimeBalance
             Err.Clear()
             If rsEmployeeLogInOut.State = 0 Then
                 strSql = "SELECT * FROM EmployeeLogInOut"
-                rsEmployeeLogInOut.Open(strSql, , 3, 2)
+                rsEmployeeLogInOut.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             End If
             Return False
         End Try
@@ -479,7 +479,7 @@ Public Class frmTimeBalance
     Private Function SelectHoliday(ByVal strDate As Date, ByVal lngUser As Long) As Boolean
         Try
             rsHoliday = New ADODB.Recordset
-            rsHoliday.Open("Holiday", m_ConEmployee, 3, 2)
+            rsHoliday.Open("Holiday", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             If rsHoliday.State Then rsHoliday.Close()
 
             strSql = ("SELECT * FROM Holiday WHERE CLng(UserCounter) =")
@@ -508,7 +508,7 @@ Public Class frmTimeBalance
     Private Function SelectAbsence(ByVal strDate As String, ByVal lngUser As Long) As Boolean
         Try
             rsAbsent = New ADODB.Recordset
-            rsAbsent.Open("Absent", m_ConEmployee, 3, 2)
+            rsAbsent.Open("Absent", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             If rsAbsent.State Then rsAbsent.Close()
 
             strSql = ("SELECT * FROM Absent WHERE CLng(UserCounter) =")
@@ -556,7 +556,7 @@ Public Class frmTimeBalance
 
         Try
             rsCompanyHoliday = New ADODB.Recordset
-            rsCompanyHoliday.Open("CompanyHoliday", m_ConEmployee, 3, 2)
+            rsCompanyHoliday.Open("CompanyHoliday", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             If rsCompanyHoliday.State Then rsCompanyHoliday.Close()
 
             strSql = "SELECT * FROM CompanyHoliday WHERE CDate(DateHoliday) ="
@@ -712,7 +712,7 @@ Public Class frmTimeBalance
             Err.Clear()
             ' With no employee current (or one without a start date) every year's rows are read,
             ' since the report loops over this recordset.
-            If rsEmployeeLogInOut.State = 0 Then rsEmployeeLogInOut.Open("SELECT * FROM EmployeeLogInOut ORDER BY UserCounter, DateIn", , 3, 2)
+            If rsEmployeeLogInOut.State = 0 Then rsEmployeeLogInOut.Open("SELECT * FROM EmployeeLogInOut ORDER BY UserCounter, DateIn", , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
         End Try
 
     End Sub
@@ -1150,7 +1150,7 @@ Public Class frmTimeBalance
         ' The log rows dated before the new start are copied to EmployeeLogInOutAll and deleted;
         ' later rows stay for the next balance.
         If rsEmployeeLogInOut.State Then rsEmployeeLogInOut.Close()
-        rsEmployeeLogInOut.Open("SELECT * FROM EmployeeLogInOut", , 3, 2)
+        rsEmployeeLogInOut.Open("SELECT * FROM EmployeeLogInOut", , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
         With rsEmployeeLogInOut
             .MoveFirst()
             Do While .EOF = False
@@ -1527,28 +1527,28 @@ ErrHandle:
 
         Try
             rsEmployee = New ADODB.Recordset
-            rsEmployee.Open("Employee", m_ConEmployee, 3, 2)
+            rsEmployee.Open("Employee", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             rsTimeBalance = New ADODB.Recordset
-            rsTimeBalance.Open("TimeBalance", m_ConEmployee, 3, 2)
+            rsTimeBalance.Open("TimeBalance", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             rsEmployeeLogInOut = New ADODB.Recordset
-            rsEmployeeLogInOut.Open("EmployeeLogInOut", m_ConEmployee, 3, 2)
+            rsEmployeeLogInOut.Open("EmployeeLogInOut", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             rsEmployeeLogInOut2 = New ADODB.Recordset
-            rsEmployeeLogInOut2.Open("EmployeeLogInOut", m_ConEmployee, 3, 2)
+            rsEmployeeLogInOut2.Open("EmployeeLogInOut", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             rsEmployeeLogInOutAll = New ADODB.Recordset
-            rsEmployeeLogInOutAll.Open("EmployeeLogInOutAll", m_ConEmployee, 3, 2)
+            rsEmployeeLogInOutAll.Open("EmployeeLogInOutAll", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             rsHourPlan = New ADODB.Recordset
-            rsHourPlan.Open("HourPlan", m_ConEmployee, 3, 2)
+            rsHourPlan.Open("HourPlan", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             rsMyRec = New ADODB.Recordset
-            rsMyRec.Open("MyRec", m_ConEmployee, 3, 2)
+            rsMyRec.Open("MyRec", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             rsLanguage = New ADODB.Recordset
-            rsLanguage.Open("frmTimeBalance", m_ConLanguage, 3, 2)
+            rsLanguage.Open("frmTimeBalance", m_ConLanguage, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             boolFirst = True
         Catch ex As Exception

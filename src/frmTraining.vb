@@ -40,7 +40,7 @@ Public Class frmTraining
         If rsCountry.State <> ADODB.ObjectStateEnum.adStateClosed Then rsCountry.Close()
 
         strSql = "SELECT * FROM Country ORDER BY Currency"
-        rsCountry.Open(strSql, , 3, 2)
+        rsCountry.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
         rsCountry.MoveFirst()
 
         rs = rsCountry
@@ -171,8 +171,8 @@ Public Class frmTraining
             strSql = strSql & Chr(34) & CLng(List1_1.SelectedItem) & Chr(34)
 
             ' No connection is passed, so the recordset must already carry the one set in
-            ' frmTraining_Load. Arguments 3, 2 are a static cursor with pessimistic locking.
-            rsCourses.Open(strSql, , 3, 2)
+            ' frmTraining_Load.
+            rsCourses.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             rsCourses.MoveFirst()
 
             Return True
@@ -194,7 +194,7 @@ Public Class frmTraining
             strSql = strSql & Chr(34) & CLng(txtUser.Text) & Chr(34)
             strSql = strSql & " ORDER By CourseDate"
 
-            rsCourses.Open(strSql, , 3, 2)
+            rsCourses.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             ' MoveFirst raises an error on an empty result, so a user with no courses returns
             ' False and the list stays empty.
             rsCourses.MoveFirst()
@@ -290,14 +290,14 @@ Public Class frmTraining
         Try
             'open Training file
             rsCourses = New Recordset
-            rsCourses.Open("Courses", m_ConEmployee, 3, 2)
+            rsCourses.Open("Courses", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             rsCountry = New Recordset
-            rsCountry.Open("Country", m_ConEmployee, 3, 2)
+            rsCountry.Open("Country", m_ConEmployee, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             'Language Table
             rsLanguage = New Recordset
-            rsLanguage.Open("frmTraining", m_ConLanguage, 3, 2)
+            rsLanguage.Open("frmTraining", m_ConLanguage, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
 
             ' Set only after all three tables open; on failure the form closes and Activated does
             ' nothing.
@@ -363,7 +363,7 @@ Public Class frmTraining
             Try
                 If rsCourses.State = ADODB.ObjectStateEnum.adStateClosed Then
                     strSql = "SELECT * FROM Courses"
-                    rsCourses.Open(strSql, , 3, 2)
+                    rsCourses.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
                 End If
 
                 With rsCourses

@@ -30,7 +30,7 @@ Public Class frmBirthdays
 
     Private Function SelectEmployee() As Boolean
         Try
-            If rsEmployee.State <> 0 Then rsEmployee.Close()
+            If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
 
             strSql = "SELECT * FROM Employee WHERE CLng(UserCounter) ="
             ' Empty or non-numeric text makes CLng throw, so the function returns False and the

@@ -10,9 +10,8 @@ Public Class frmDepartmentTree
 
     Private Function SelectDepartments() As Boolean
         Try
-            ' State 0 means closed, and an open recordset must be closed before it can be
-            ' reopened.
-            If Not rsDepartment.State = 0 Then rsDepartment.Close()
+            ' An open recordset must be closed before it can be reopened.
+            If Not rsDepartment.State = ADODB.ObjectStateEnum.adStateClosed Then rsDepartment.Close()
             strSql = "SELECT * FROM Department ORDER BY DepartmentNumber"
             rsDepartment.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             ' On an empty table this raises, and the function returns False.
@@ -65,7 +64,7 @@ Public Class frmDepartmentTree
     Private Sub ReadDepartmentStruckture(ByVal lDepartment As Long, ByVal txtName As String)
         ' Sub Department
         Try
-            If Not rsDepartmentStructure.State = 0 Then rsDepartmentStructure.Close()
+            If Not rsDepartmentStructure.State = ADODB.ObjectStateEnum.adStateClosed Then rsDepartmentStructure.Close()
             strSql = "SELECT * FROM DepartmentStructure WHERE CLng(DepartmentNumber) ="
             ' For department 5 the filter reads CLng(DepartmentNumber) ="5".
             strSql = strSql & Chr(34) & CType(lDepartment, String) & Chr(34)
@@ -84,7 +83,7 @@ Public Class frmDepartmentTree
                 Loop
             End With
         Catch ex As Exception
-            If rsDepartmentStructure.State = 0 OrElse Not rsDepartmentStructure.EOF Then MsgBox(ex.Message, vbInformation)
+            If rsDepartmentStructure.State = ADODB.ObjectStateEnum.adStateClosed OrElse Not rsDepartmentStructure.EOF Then MsgBox(ex.Message, vbInformation)
             Err.Clear()
         End Try
     End Sub

@@ -213,8 +213,8 @@ Partial Public Class frmEmployee
 
         lstDepartment.Items.Clear()
 
-        ' 0 is adStateClosed. An ADODB recordset must be closed before it can be opened again.
-        If rsDepartment.State <> 0 Then
+        ' An ADODB recordset must be closed before it can be opened again.
+        If rsDepartment.State <> ADODB.ObjectStateEnum.adStateClosed Then
             rsDepartment.Close()
         End If
 
@@ -241,7 +241,7 @@ Partial Public Class frmEmployee
 
         lstCarrier.Items.Clear()
 
-        If rsCarrier.State <> 0 Then
+        If rsCarrier.State <> ADODB.ObjectStateEnum.adStateClosed Then
             rsCarrier.Close()
         End If
 
@@ -302,7 +302,7 @@ Partial Public Class frmEmployee
         ' cboUnion and lstUnion are index-paired: name in the combo, LineCounter in the list.
         cboUnion.Items.Clear()
         lstUnion.Items.Clear()
-        If rsUnion.State <> 0 Then
+        If rsUnion.State <> ADODB.ObjectStateEnum.adStateClosed Then
             rsUnion.Close()
         End If
         strSql = "SELECT * FROM Unions ORDER BY UnionName"
@@ -324,7 +324,7 @@ Partial Public Class frmEmployee
         ' LineCounter.
         cboBankName.Items.Clear()
         lstBankName.Items.Clear()
-        If rsBank.State <> 0 Then
+        If rsBank.State <> ADODB.ObjectStateEnum.adStateClosed Then
             rsBank.Close()
         End If
         strSql = "SELECT * FROM Bank ORDER BY BankName"
@@ -371,7 +371,7 @@ Partial Public Class frmEmployee
     Private Function SelectEmployee() As Boolean
 
         Try
-            If rsEmployee.State <> 0 Then
+            If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then
                 rsEmployee.Close()
             End If
             ' CStr(CLng(...)) means only an integer's digits are put into the SQL text. With

@@ -9,9 +9,8 @@ Partial Public Class frmEmployee
 	
 	Private Function SelectAll() As Boolean
 		Try 
-			' A State of 0 means closed. An open recordset must be closed before Open can run a
-			' new query on it.
-			If rsEmployee.State <> 0 Then rsEmployee.Close()
+			' An open recordset must be closed before Open can run a new query on it.
+			If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
 			strSql = "SELECT * FROM Employee ORDER By FirstName, SurName"
 			rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 			SelectAll = True
@@ -23,7 +22,7 @@ Partial Public Class frmEmployee
 	
     Private Function SelectAllEmployee() As Boolean
         Try
-            If rsEmployee.State <> 0 Then rsEmployee.Close()
+            If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
             strSql = "SELECT * FROM Employee WHERE CBool(LeftCompany) = False ORDER By FirstName, SurName"
             rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             SelectAllEmployee = True
@@ -35,7 +34,7 @@ Partial Public Class frmEmployee
 	
 	Private Function SelectAllLeft() As Boolean
 		Try 
-			If rsEmployee.State <> 0 Then rsEmployee.Close()
+			If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
 			strSql = "SELECT * FROM Employee WHERE CBool(LeftCompany) = True"
 			strSql = strSql & " ORDER By FirstName, SurName"
 			rsEmployee.Open(strSql, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -49,7 +48,7 @@ Partial Public Class frmEmployee
 	Private Function SelectAllDepartment() As Boolean
 		
 		Try 
-			If rsEmployee.State <> 0 Then rsEmployee.Close()
+			If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
 			' The selected item goes through CLng and back to text. For example, "007" becomes 7
 			' and "12.6" becomes 13. The resulting clause is WHERE CLng(Department) ="7".
 			strSql = "SELECT * FROM Employee WHERE CLng(Department) ="
@@ -65,7 +64,7 @@ Partial Public Class frmEmployee
 	
 	Private Function SelectBank() As Boolean
 		Try 
-			If rsBank.State <> 0 Then rsBank.Close()
+			If rsBank.State <> ADODB.ObjectStateEnum.adStateClosed Then rsBank.Close()
 			strSql = "SELECT * FROM Bank WHERE CLng(BankID) ="
 			' An empty or non-numeric bank ID makes CLng throw, so the function returns False and
 			' no query runs.

@@ -101,7 +101,7 @@ Partial Public Class frmEmployee
         Try
             ' Open on a recordset that is already open raises an error, so a second click first
             ' closes the previous result.
-            If rsBenefit.State <> 0 Then rsBenefit.Close()
+            If rsBenefit.State <> ADODB.ObjectStateEnum.adStateClosed Then rsBenefit.Close()
 
             ' For UserCounter 42 the finished statement reads: SELECT * FROM Benefits WHERE
             ' CLng(UserCounter) ="42" ORDER By Benefit.
@@ -141,7 +141,7 @@ Partial Public Class frmEmployee
             ' Rows already added before a failure are removed, so the grid never shows a partial
             ' list.
             GridBenefits.Rows.Clear()
-            If Not (rsBenefit.State <> 0 AndAlso rsBenefit.BOF AndAlso rsBenefit.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not (rsBenefit.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsBenefit.BOF AndAlso rsBenefit.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -151,7 +151,7 @@ Partial Public Class frmEmployee
         GridGrievance.Rows.Clear()
 
         Try
-            If rsGrievance.State <> 0 Then rsGrievance.Close()
+            If rsGrievance.State <> ADODB.ObjectStateEnum.adStateClosed Then rsGrievance.Close()
 
             strSql = "SELECT * FROM Grievance WHERE CLng(UserCounter) ="
             strSql = strSql & """" & CStr(CLng(rsEmployee.Fields("UserCounter").Value)) & """"
@@ -191,7 +191,7 @@ Partial Public Class frmEmployee
             ' load.
             Err.Clear()
             GridGrievance.Rows.Clear()
-            If Not (rsGrievance.State <> 0 AndAlso rsGrievance.BOF AndAlso rsGrievance.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not (rsGrievance.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsGrievance.BOF AndAlso rsGrievance.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -246,7 +246,7 @@ Partial Public Class frmEmployee
         GridJobbHistory.Rows.Clear()
 
         Try
-            If rsJobHistory.State <> 0 Then rsJobHistory.Close()
+            If rsJobHistory.State <> ADODB.ObjectStateEnum.adStateClosed Then rsJobHistory.Close()
 
             strSql = "SELECT * FROM JobHistory WHERE CLng(UserCounter) ="
             strSql = strSql & """" & CStr(CLng(rsEmployee.Fields("UserCounter").Value)) & """"
@@ -282,7 +282,7 @@ Partial Public Class frmEmployee
             GridJobbHistory.Refresh()
         Catch ex As Exception
             GridJobbHistory.Rows.Clear()
-            If Not (rsJobHistory.State <> 0 AndAlso rsJobHistory.BOF AndAlso rsJobHistory.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not (rsJobHistory.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsJobHistory.BOF AndAlso rsJobHistory.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -292,7 +292,7 @@ Partial Public Class frmEmployee
         GridTraining.Rows.Clear()
 
         Try
-            If rsCourses.State <> 0 Then rsCourses.Close()
+            If rsCourses.State <> ADODB.ObjectStateEnum.adStateClosed Then rsCourses.Close()
 
             ' The training grid reads the Courses table, filtered on the same employee counter as
             ' the other grids.
@@ -335,7 +335,7 @@ Partial Public Class frmEmployee
             GridTraining.Refresh()
         Catch ex As Exception
             GridTraining.Rows.Clear()
-            If Not (rsCourses.State <> 0 AndAlso rsCourses.BOF AndAlso rsCourses.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not (rsCourses.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsCourses.BOF AndAlso rsCourses.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -345,7 +345,7 @@ Partial Public Class frmEmployee
         GridEducation.Rows.Clear()
 
         Try
-            If rsEducation.State <> 0 Then rsEducation.Close()
+            If rsEducation.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEducation.Close()
 
             strSql = "SELECT * FROM Education WHERE CLng(UserCounter) ="
             strSql = strSql & """" & CStr(CLng(rsEmployee.Fields("UserCounter").Value)) & """"
@@ -372,7 +372,7 @@ Partial Public Class frmEmployee
             GridEducation.Refresh()
         Catch ex As Exception
             GridEducation.Rows.Clear()
-            If Not (rsEducation.State <> 0 AndAlso rsEducation.BOF AndAlso rsEducation.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not (rsEducation.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsEducation.BOF AndAlso rsEducation.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -390,7 +390,7 @@ Partial Public Class frmEmployee
         GridMedical.Rows.Clear()
 
         Try
-            If rsMedical.State <> 0 Then rsMedical.Close()
+            If rsMedical.State <> ADODB.ObjectStateEnum.adStateClosed Then rsMedical.Close()
 
             strSql = "SELECT * FROM MedicalInfo WHERE CLng(UserCounter) ="
             strSql = strSql & """" & CStr(CLng(rsEmployee.Fields("UserCounter").Value)) & """"
@@ -417,7 +417,7 @@ Partial Public Class frmEmployee
             ' The grid is cleared on any failure, so stale rows from an earlier employee are never
             ' left showing.
             GridMedical.Rows.Clear()
-            If Not (rsMedical.State <> 0 AndAlso rsMedical.BOF AndAlso rsMedical.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not (rsMedical.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsMedical.BOF AndAlso rsMedical.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

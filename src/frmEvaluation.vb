@@ -94,7 +94,7 @@ Public Class frmEvaluation
 
     Private Sub MakeEvaluationText()
         Try
-            If rsEvaluationQuestions.State <> 0 Then
+            If rsEvaluationQuestions.State <> ADODB.ObjectStateEnum.adStateClosed Then
                 rsEvaluationQuestions.Close()
             End If
 
@@ -139,7 +139,7 @@ Public Class frmEvaluation
     Private Function SelectAnswers() As Boolean
 
         Try
-            If rsPerformanceEvaluationText.State <> 0 Then rsPerformanceEvaluationText.Close()
+            If rsPerformanceEvaluationText.State <> ADODB.ObjectStateEnum.adStateClosed Then rsPerformanceEvaluationText.Close()
 
             strSql = "SELECT * FROM PerformanceEvaluationText WHERE CLng(PerformanceLineCounter) ="
             strSql = strSql & """" & CLng(rsPerformanceEvaluation.Fields("LineCounter").Value) & """"
@@ -160,7 +160,7 @@ Public Class frmEvaluation
     Private Function SelectAnswer() As Boolean
 
         Try
-            If rsPerformanceEvaluationText.State <> 0 Then rsPerformanceEvaluationText.Close()
+            If rsPerformanceEvaluationText.State <> ADODB.ObjectStateEnum.adStateClosed Then rsPerformanceEvaluationText.Close()
 
             strSql = "SELECT * FROM PerformanceEvaluationText WHERE CLng(LineCounter) ="
             strSql = strSql & """" & CLng(List2_1.SelectedItem) & """"
@@ -181,7 +181,7 @@ Public Class frmEvaluation
     Private Function SelectQuestions() As Boolean
 
         Try
-            If rsEvaluationQuestions.State <> 0 Then rsEvaluationQuestions.Close()
+            If rsEvaluationQuestions.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEvaluationQuestions.Close()
 
             strSql = "SELECT * FROM EvaluationQuestions WHERE CLng(EvaluationType) ="
             strSql = strSql & """" & CLng(cboReviewType.Text) & """"
@@ -201,7 +201,7 @@ Public Class frmEvaluation
     Private Function SelectQuestion() As Boolean
 
         Try
-            If rsEvaluationQuestions.State <> 0 Then rsEvaluationQuestions.Close()
+            If rsEvaluationQuestions.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEvaluationQuestions.Close()
 
             strSql = "SELECT * FROM EvaluationQuestions WHERE CLng(LineCounter) ="
             strSql = strSql & """" & CLng(List2_1.SelectedItem) & """"
@@ -302,7 +302,7 @@ Public Class frmEvaluation
     Private Sub LoadCombo()
         On Error Resume Next
 
-        If rsEmployee.State <> 0 Then rsEmployee.Close()
+        If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
 
         strSql = "SELECT * FROM Employee WHERE CBool(LeftCompany) = False"
         strSql = strSql & " ORDER BY FirstName, SurName"
@@ -328,7 +328,7 @@ Public Class frmEvaluation
             Loop
         End With
 
-        If rsManager.State <> 0 Then rsManager.Close()
+        If rsManager.State <> ADODB.ObjectStateEnum.adStateClosed Then rsManager.Close()
 
         strSql = "SELECT * FROM Employee WHERE CBool(LeftCompany) = False"
         strSql = strSql & " ORDER BY FirstName, SurName"
@@ -400,7 +400,7 @@ Public Class frmEvaluation
         On Error Resume Next
         SaveFieldsEvaluation()
         SelectEvaluation()
-        If rsPerformanceEvaluation.State = 0 Then rsPerformanceEvaluation.Open("PerformanceEvaluation", m_ConEmployee, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
+        If rsPerformanceEvaluation.State = ADODB.ObjectStateEnum.adStateClosed Then rsPerformanceEvaluation.Open("PerformanceEvaluation", m_ConEmployee, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
 
         boolNew = True
         With rsPerformanceEvaluation
@@ -426,7 +426,7 @@ Public Class frmEvaluation
     Private Function SelectEmployee() As Boolean
 
         Try
-            If rsEmployee.State <> 0 Then rsEmployee.Close()
+            If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
 
             strSql = "SELECT * FROM Employee WHERE CLng(UserCounter) ="
             strSql = strSql & """" & CLng(List1_1.SelectedItem) & """"
@@ -450,7 +450,7 @@ Public Class frmEvaluation
     Private Function FindEvaluation() As Boolean
 
         Try
-            If rsPerformanceEvaluation.State <> 0 Then rsPerformanceEvaluation.Close()
+            If rsPerformanceEvaluation.State <> ADODB.ObjectStateEnum.adStateClosed Then rsPerformanceEvaluation.Close()
 
             strSql = "SELECT * FROM PerformanceEvaluation WHERE CLng(LineCounter) ="
             strSql = strSql & """" & CLng(List1_1.SelectedItem) & """"
@@ -474,7 +474,7 @@ Public Class frmEvaluation
     Private Function SelectEvaluation() As Boolean
 
         Try
-            If rsPerformanceEvaluation.State <> 0 Then rsPerformanceEvaluation.Close()
+            If rsPerformanceEvaluation.State <> ADODB.ObjectStateEnum.adStateClosed Then rsPerformanceEvaluation.Close()
 
             strSql = "SELECT * FROM PerformanceEvaluation WHERE CLng(UserCounter) ="
             strSql = strSql & """" & CLng(lstEmployee0.SelectedItem) & """"
@@ -717,7 +717,7 @@ Public Class frmEvaluation
     Private Function FindEmployee() As Boolean
 
         Try
-            If rsEmployee.State <> 0 Then rsEmployee.Close()
+            If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
 
             strSql = "SELECT * FROM Employee WHERE CLng(UserCounter) ="
             strSql = strSql & """" & CLng(lstEmployee0.SelectedItem) & """"
@@ -1004,7 +1004,7 @@ Public Class frmEvaluation
 
             ' SelectAnswer closes this recordset, and a failed reopen leaves it closed, so it is
             ' reopened on the whole table before AddNew.
-            If rsPerformanceEvaluationText.State = 0 Then
+            If rsPerformanceEvaluationText.State = ADODB.ObjectStateEnum.adStateClosed Then
                 strSql = "SELECT * FROM PerformanceEvaluationText"
                 rsPerformanceEvaluationText.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
             End If

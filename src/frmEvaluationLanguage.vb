@@ -58,7 +58,7 @@ Public Class frmEvaluationLanguage
         Try
             ' ADO will not open a recordset that is still open, so any earlier query is closed
             ' first.
-            If rsEvaluationQuestions.State <> 0 Then
+            If rsEvaluationQuestions.State <> ADODB.ObjectStateEnum.adStateClosed Then
                 rsEvaluationQuestions.Close()
             End If
             strSql = "SELECT * FROM EvaluationQuestions WHERE CLng(LineCounter) ="
@@ -74,7 +74,7 @@ Public Class frmEvaluationLanguage
     End Function
     Private Function FindEvaluationText() As Boolean
         Try
-            If rsEvaluationQuestions.State <> 0 Then
+            If rsEvaluationQuestions.State <> ADODB.ObjectStateEnum.adStateClosed Then
                 rsEvaluationQuestions.Close()
             End If
 
@@ -125,7 +125,7 @@ Public Class frmEvaluationLanguage
     Private Sub LoadCombo()
         On Error Resume Next
         Dim oldText As String
-        If rsCountry.State <> 0 Then rsCountry.Close()
+        If rsCountry.State <> ADODB.ObjectStateEnum.adStateClosed Then rsCountry.Close()
         strSql = "SELECT * FROM Country WHERE Not IsNull(CountryLanguage)"
         ' Sorting by language puts equal names next to each other, so comparing with the previous
         ' name below is enough to drop repeats: French, French, German gives French, German.
@@ -489,7 +489,7 @@ Public Class frmEvaluationLanguage
     End Sub
     Private Function ReadType(ByVal i As Integer) As Boolean
         Try
-            If rsPerformanceType.State <> 0 Then
+            If rsPerformanceType.State <> ADODB.ObjectStateEnum.adStateClosed Then
                 rsPerformanceType.Close()
             End If
             strSql = "SELECT * FROM PerformanceType WHERE CLng(PerformanceTypeNo) ="

@@ -25,9 +25,9 @@ Public Class frmHolidayPlace
     ''' </summary>
     Private Function SelectEmployee2(ByVal intMonth As Integer) As Boolean
         Try
-            ' Opening a Recordset that is already open raises an error, so it is closed first;
-            ' State 0 means closed. Open is given no connection, so the one set in Load is reused.
-            If rsEmployee.State <> 0 Then rsEmployee.Close()
+            ' Opening a Recordset that is already open raises an error, so it is closed first.
+            ' Open is given no connection, so the one set in Load is reused.
+            If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
 
             strSql = "SELECT * FROM Employee " & _
                      "WHERE CBool(LeftCompany) = False"
@@ -51,7 +51,7 @@ Public Class frmHolidayPlace
     ''' </summary>
     Private Function SelectEmployee(ByVal lngUser As Long) As Boolean
         Try
-            If rsEmployee.State <> 0 Then rsEmployee.Close()
+            If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
 
             strSql = "SELECT * FROM Employee " & _
                      "WHERE CLng(UserCounter) ="
@@ -72,7 +72,7 @@ Public Class frmHolidayPlace
     ''' </summary>
     Private Function SelectEmployeeHolidays(ByVal intMonth As Integer, ByVal intYear As Integer) As Boolean
         Try
-            If rsHoliday.State <> 0 Then rsHoliday.Close()
+            If rsHoliday.State <> ADODB.ObjectStateEnum.adStateClosed Then rsHoliday.Close()
             strSql = "SELECT * FROM Holiday WHERE Year(StartDate) ="
             strSql = strSql & Chr(34) & CStr(intYear) & Chr(34)
             strSql = strSql & " AND Month(StartDate) ="
@@ -93,7 +93,7 @@ Public Class frmHolidayPlace
     ''' </summary>
     Private Function SelectToDo(ByVal intMonth As Integer, ByVal intYear As Integer) As Boolean
         Try
-            If rsToDo.State <> 0 Then rsToDo.Close()
+            If rsToDo.State <> ADODB.ObjectStateEnum.adStateClosed Then rsToDo.Close()
             strSql = "SELECT * FROM ToDo WHERE CLng(UserID) ="
             strSql = strSql & Chr(34) & CStr(m_lngUser) & Chr(34)
             strSql = strSql & " AND Year(DateToDo) ="
@@ -206,7 +206,7 @@ Public Class frmHolidayPlace
     ''' </summary>
     Private Function SelectHolidays(ByVal intMonth As Integer, ByVal intYear As Integer) As Boolean
         Try
-            If rsCompanyHoliday.State <> 0 Then rsCompanyHoliday.Close()
+            If rsCompanyHoliday.State <> ADODB.ObjectStateEnum.adStateClosed Then rsCompanyHoliday.Close()
             strSql = "SELECT * FROM CompanyHoliday WHERE Year(DateHoliday) ="
             strSql = strSql & Chr(34) & CStr(intYear) & Chr(34)
             strSql = strSql & " AND Month(DateHoliday) ="

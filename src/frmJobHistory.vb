@@ -219,7 +219,7 @@ Partial Public Class frmJobHistory
         Try
             With rsJobHistory
                 ' The recordset is closed when the last select failed.
-                If .State = 0 Then
+                If .State = ADODB.ObjectStateEnum.adStateClosed Then
                     strSql = "SELECT * FROM JobHistory"
                     .Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
                 End If

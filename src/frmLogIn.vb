@@ -101,7 +101,7 @@ Public Class frmLogIn
     Private Function SelectEmployee() As Boolean
 
         Try
-            If rsEmployee.State <> 0 Then
+            If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then
                 rsEmployee.Close()
             End If
 

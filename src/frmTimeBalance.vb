@@ -115,7 +115,7 @@ Public Class frmTimeBalance
             Return True
         Catch
             Err.Clear()
-            If rsEmployeeLogInOut.State = 0 Then
+            If rsEmployeeLogInOut.State = ADODB.ObjectStateEnum.adStateClosed Then
                 strSql = "SELECT * FROM EmployeeLogInOut"
                 rsEmployeeLogInOut.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             End If
@@ -712,7 +712,7 @@ Public Class frmTimeBalance
             Err.Clear()
             ' With no employee current (or one without a start date) every year's rows are read,
             ' since the report loops over this recordset.
-            If rsEmployeeLogInOut.State = 0 Then rsEmployeeLogInOut.Open("SELECT * FROM EmployeeLogInOut ORDER BY UserCounter, DateIn", , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
+            If rsEmployeeLogInOut.State = ADODB.ObjectStateEnum.adStateClosed Then rsEmployeeLogInOut.Open("SELECT * FROM EmployeeLogInOut ORDER BY UserCounter, DateIn", , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
         End Try
 
     End Sub

@@ -33,7 +33,7 @@ Public Class frmTimeEdit
 
         On Error Resume Next
 
-        If rsEmployee.State <> 0 Then rsEmployee.Close()
+        If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
 
         strSql = "SELECT * FROM Employee WHERE CBool(LeftCompany) = False ORDER BY FirstName, SurName"
         ' The connection argument is omitted, so the recordset reuses the connection it was given
@@ -137,7 +137,7 @@ Public Class frmTimeEdit
 
         Try
             Grid1.Rows.Clear()
-            If rsLogInOut.State <> 0 Then rsLogInOut.Close()
+            If rsLogInOut.State <> ADODB.ObjectStateEnum.adStateClosed Then rsLogInOut.Close()
 
             strSql = "SELECT * FROM EmployeeLogInOut WHERE CLng(UserCounter) ="
             ' Each value passes CLng or CInt first, so only digits enter the SQL; non-numeric

@@ -215,9 +215,9 @@ Public Class frmUser
     Private Function LoadEmployee() As Boolean
 
         Try
-            ' State 0 is adStateClosed. The recordset is reopened with a new query, and no
+            ' The recordset is reopened with a new query, and no
             ' connection is passed here, so it uses the one set by the Open in frmUser_Load.
-            If rsEmployee.State <> 0 Then rsEmployee.Close()
+            If rsEmployee.State <> ADODB.ObjectStateEnum.adStateClosed Then rsEmployee.Close()
             strSql = "SELECT * FROM Employee ORDER BY FirstName, SurName"
             rsEmployee.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             ' On an empty table MoveFirst raises an error, and the Catch returns False before the
@@ -245,7 +245,7 @@ Public Class frmUser
     Private Function LoadDepartment()
 
         Try
-            If rsDepartment.State <> 0 Then rsDepartment.Close()
+            If rsDepartment.State <> ADODB.ObjectStateEnum.adStateClosed Then rsDepartment.Close()
             strSql = "SELECT * FROM Department ORDER BY DepartmentText"
             rsDepartment.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             rsDepartment.MoveFirst()
@@ -273,7 +273,7 @@ Public Class frmUser
 
 
         Try
-            If rsCountry.State <> 0 Then rsCountry.Close()
+            If rsCountry.State <> ADODB.ObjectStateEnum.adStateClosed Then rsCountry.Close()
             strSql = "SELECT * FROM Country ORDER BY Country"
             rsCountry.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             rsCountry.MoveFirst()

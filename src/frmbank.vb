@@ -268,7 +268,7 @@ Public Class frmBank
                 Exit Sub
             End If
             Try
-                If rsBank.State = 0 Then
+                If rsBank.State = ADODB.ObjectStateEnum.adStateClosed Then
                     strSql = "SELECT * FROM Bank"
                     rsBank.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
                 End If

@@ -379,9 +379,9 @@ Public Class frmAbsent
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         On Error Resume Next
         Dim intAnswer As Integer
-        intAnswer = MsgBox("Do you really want to delete this Absent Record ?", 292, "Delete Record")
+        intAnswer = MsgBox("Do you really want to delete this Absent Record ?", vbYesNo + vbQuestion + vbDefaultButton2, "Delete Record")
 
-        If intAnswer = 6 Then
+        If intAnswer = vbYes Then
 
             rsAbsent.Delete()
 

@@ -259,13 +259,11 @@ Public Class frmDepartment
         Dim msg As Object
         Dim myTitle As Object
 
-        ' 256 + 32 + 4 = 292: second button as default, question icon, Yes and No; 6 is the Yes
-        ' answer.
-        msgStyle = 256 + 32 + 4
+        msgStyle = vbDefaultButton2 + vbQuestion + vbYesNo
         msg = "Do you really want to delete this Department ?"
         myTitle = "Delete Record"
         response = MsgBox(msg, msgStyle, myTitle)
-        If response = 6 Then
+        If response = vbYes Then
             rsDepartment.Delete()
             ClearFields()
             SelectDepartments()

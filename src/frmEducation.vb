@@ -297,8 +297,7 @@ Public Class frmEducation
         ' Display message.
         msg = "Do you really want to delete this Education Record ?"
         nret = MsgBox(msg, Style, ttitle)
-        ' 6 is the Yes result of the dialog.
-        If (nret = 6) Then
+        If (nret = vbYes) Then
             ' Delete Record
             rsEducation.Delete()
             Call ClearFields()

@@ -656,8 +656,8 @@ Partial Public Class frmEmployee
         strMessage = "Do you really want to delete this Employee Picture ?"
 
         intAnswert = MsgBox(strMessage, intStyle, strDeleteEmployeePicture)
-        ' 6 is the Yes result of MsgBox. Any other answer leaves the record untouched.
-        If intAnswert = 6 Then
+        ' Any other answer leaves the record untouched.
+        If intAnswert = vbYes Then
             '' Delete the actual Employee picture
             With rsEmployee
                 ' Only EmployeePicture is changed here. The signature image is kept.

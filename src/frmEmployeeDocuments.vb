@@ -196,9 +196,7 @@ Public Class frmEmployeeDocuments
         Dim iAnswer As Integer
         On Error Resume Next
 
-        ' 292 = 4 (Yes/No) + 32 (question icon) + 256 (second button default), so No is the
-        ' default.
-        iAnswer = MsgBox("Do you really want to delete this Document ?", 292, "Delete Record")
+        iAnswer = MsgBox("Do you really want to delete this Document ?", vbYesNo + vbQuestion + vbDefaultButton2, "Delete Record")
         If iAnswer = vbYes Then
             ' Deletes the row last opened by ShowDocument or cmdNew, then reloads the list for the
             ' employee.

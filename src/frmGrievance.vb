@@ -405,11 +405,9 @@ Public Class frmGrievance
         Dim Ans
         On Error Resume Next
 
-        ' 292 is Yes/No buttons (4), a question icon (32) and No as the default button (256). A
-        ' reply of 6 means Yes.
-        Ans = MsgBox("Do you really want to delete this Grievance ?", 292, "Delete Record")
+        Ans = MsgBox("Do you really want to delete this Grievance ?", vbYesNo + vbQuestion + vbDefaultButton2, "Delete Record")
 
-        If Ans = 6 Then
+        If Ans = vbYes Then
 
             ' After SelectGrievanceRecord, rsGrievance holds only the selected row, so this
             ' deletes that grievance. The full list is then reread for the employee.

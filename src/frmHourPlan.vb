@@ -433,8 +433,7 @@ Public Class frmHourPlan
 
         Dim i, intMessage, Title
 
-        ' MsgBox style value. The vbYes check below expects a dialog that offers a Yes button.
-        i = 292
+        i = vbYesNo + vbQuestion + vbDefaultButton2
         Title = "Delete Record"
         intMessage = MsgBox("Do you really want to delete this Employee Hour Plan ?", i, Title)
 

@@ -267,10 +267,8 @@ Partial Public Class frmJobHistory
 
         Dim intAnswer As Object
 
-        ' 292 is Yes/No buttons (4), question icon (32) and second button as default (256). The
-        ' answer 6 means Yes.
-        intAnswer = MsgBox("Do you really want to delete this Job History ?", 292, "Delete Record")
-        If intAnswer = 6 Then
+        intAnswer = MsgBox("Do you really want to delete this Job History ?", vbYesNo + vbQuestion + vbDefaultButton2, "Delete Record")
+        If intAnswer = vbYes Then
             Call rsJobHistory.Delete()
             ClearFields()
 

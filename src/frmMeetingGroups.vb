@@ -431,8 +431,7 @@ Public Class frmMeetingGroups
 
         On Error Resume Next
 
-        ' 292 = 4 (Yes/No buttons) + 32 (question icon) + 256 (second button, No, is the default).
-        If MsgBox("Do you really want to delete this Meeting Group ?", 292, "Delete Record") = vbYes Then
+        If MsgBox("Do you really want to delete this Meeting Group ?", vbYesNo + vbQuestion + vbDefaultButton2, "Delete Record") = vbYes Then
             ' Deletes the current row of rsMeetingGroup, which List2_SelectedIndexChanged has
             ' narrowed to the selected group.
             rsMeetingGroup.Delete()

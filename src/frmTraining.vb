@@ -414,13 +414,11 @@ Public Class frmTraining
 
         On Error Resume Next
 
-        ' 292 is 4 + 32 + 256: Yes/No buttons, a question icon, and the second button as default.
-        ' The MsgBox result 6 means Yes.
-        vrErg = 292
+        vrErg = vbYesNo + vbQuestion + vbDefaultButton2
         strTitel = "Delete Record"
         strMessage = "Do you really want to delete this Course ?"
         vrErg = MsgBox(strMessage, CInt(vrErg), strTitel)
-        If vrErg = 6 Then
+        If vrErg = vbYes Then
             ' rsCourses holds only the selected course here, as reopened by SelectTrainingRecord.
             ' The list is then rebuilt from the database.
             rsCourses.Delete()

@@ -638,15 +638,13 @@ Public Class frmUpcomingCourses
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         On Error Resume Next
         Dim msg, Mszeile, InhaltAktuell, Titelzeile
-        ' 292 is 4 (Yes/No buttons) + 32 (question icon) + 256 (second button as default), so No
-        ' is preselected. 6 is the value MsgBox returns for Yes.
-        Mszeile = 292 'Icon and None and YesNo
+        Mszeile = vbYesNo + vbQuestion + vbDefaultButton2
         Titelzeile = "Delete Record"
 
         msg = "Do you really want to delete this comming Course ?"
 
         InhaltAktuell = MsgBox(msg, Mszeile, Titelzeile)
-        If InhaltAktuell = 6 Then 'YesNo = Yes
+        If InhaltAktuell = vbYes Then
             Dim intIndex As Integer = List1.SelectedIndex
             ' Deletes the current row, which is the course SelectCourse loaded. The same index is
             ' then removed from all three parallel lists.
@@ -1005,7 +1003,7 @@ Public Class frmUpcomingCourses
     Private Sub cmdDeleteDocument_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteDocument.Click
         On Error Resume Next
         Dim msg, Mszeile, InhaltAktuell, Titelzeile
-        Mszeile = 292 'Icon and None and YesNo
+        Mszeile = vbYesNo + vbQuestion + vbDefaultButton2
         Titelzeile = "Delete Record"
 
         msg = "Do you really want to delete this Course document ?"
@@ -1013,7 +1011,7 @@ Public Class frmUpcomingCourses
 
 
         InhaltAktuell = MsgBox(msg, Mszeile, Titelzeile)
-        If InhaltAktuell = 6 Then 'YesNo = Yes
+        If InhaltAktuell = vbYes Then
             Dim intIndex As Integer = List4.SelectedIndex
             ' Deletes the current row of rsCoursesUpcomingFiles, which is the document
             ' SelectDocument loaded.
@@ -1027,14 +1025,14 @@ Public Class frmUpcomingCourses
     Private Sub cmdDelteParticipants_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelteParticipants.Click
         On Error Resume Next
         Dim msg, Mszeile, InhaltAktuell, Titelzeile
-        Mszeile = 292 'Icon and None and YesNo
+        Mszeile = vbYesNo + vbQuestion + vbDefaultButton2
         Titelzeile = "Delete Record"
 
         msg = "Do you really want to delete this Course participant ?"
 
 
         InhaltAktuell = MsgBox(msg, Mszeile, Titelzeile)
-        If InhaltAktuell = 6 Then 'YesNo = Yes
+        If InhaltAktuell = vbYes Then
             Dim intIndex As Integer = List3.SelectedIndex
             rsCoursesUpcomingParticipants.MoveFirst()
             rsCoursesUpcomingParticipants.Find("LineCounter = " & List3_1.SelectedItem)

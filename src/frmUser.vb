@@ -367,9 +367,7 @@ Public Class frmUser
 
         Dim iAnswer As Integer
 
-        ' 292 is vbYesNo (4) + vbQuestion (32) + vbDefaultButton2 (256), so No is the default
-        ' button.
-        iAnswer = MsgBox("Do you really want to delete this Company Logo ?", 292, "DELETE Picture")
+        iAnswer = MsgBox("Do you really want to delete this Company Logo ?", vbYesNo + vbQuestion + vbDefaultButton2, "DELETE Picture")
         If iAnswer = vbYes Then
             With rsMyRec
                 .Fields("Picture").Value = ""

@@ -320,9 +320,8 @@ Public Class frmBank
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         On Error Resume Next
         Dim m_disMsg As MsgBoxResult
-        ' 292 is Yes/No (4) + question icon (32) + second button as default (256); 6 is Yes.
-        m_disMsg = MsgBox("Do you really want to delete this Bank Record ?", 292, "Delete Record")
-        If m_disMsg = 6 Then
+        m_disMsg = MsgBox("Do you really want to delete this Bank Record ?", vbYesNo + vbQuestion + vbDefaultButton2, "Delete Record")
+        If m_disMsg = vbYes Then
             ' Deletes the row SelectBankRecord left current, then reloads the full list.
             rsBank.Delete(AffectEnum.adAffectCurrent)
             ' Cleared so that SaveBank does not write the deleted bank again.

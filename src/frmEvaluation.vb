@@ -513,12 +513,12 @@ Public Class frmEvaluation
         With m_wdApp
             ' documents word ouvert, documents word activé automatiquement
             .Application.Visible = True
-            .ActiveWindow.ActivePane.View.Type = 3
-            .ActiveDocument.PageSetup.Orientation = 1 'wdOrientLandscape
+            .ActiveWindow.ActivePane.View.Type = WdViewType.wdPrintView
+            .ActiveDocument.PageSetup.Orientation = WdOrientation.wdOrientLandscape
 
             .Selection.TypeParagraph()
             .Selection.TypeParagraph()
-            .Selection.ParagraphFormat.Alignment = 1
+            .Selection.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphCenter
 
             ' The logo from the current MyRec row reaches Word through the clipboard. Whatever the
             ' user had on the clipboard is replaced.
@@ -554,12 +554,12 @@ Public Class frmEvaluation
             .Selection.TypeParagraph()
             .Selection.TypeParagraph()
             .Selection.TypeParagraph()
-            .Selection.ParagraphFormat.Alignment = 0    ' ATTENTION wdParagraphAlignmentLeft = 0
+            .Selection.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphLeft
 
             Range = oDoc.Paragraphs.Add.Range
             oTable1 = Range.Tables.Add(.Selection.Range, 4, 1)
-            oTable1.Borders.OutsideLineStyle = 1    ' wdLineStyleSingle = 1
-            oTable1.Borders.InsideLineStyle = 1     ' wdLineStyleSingle = 1
+            oTable1.Borders.OutsideLineStyle = WdLineStyle.wdLineStyleSingle
+            oTable1.Borders.InsideLineStyle = WdLineStyle.wdLineStyleSingle
 
             .ActiveWindow.Selection.Font.Size = 8
 
@@ -578,8 +578,8 @@ Public Class frmEvaluation
             ' are separate pages.
             .Selection.InsertBreak()
 
-            .ActiveWindow.ActivePane.View.SeekView = 9 'wdSeekCurrentPageHeader
-            .Selection.ParagraphFormat.Alignment = 2 'wdAlignParagraphRight
+            .ActiveWindow.ActivePane.View.SeekView = WdSeekView.wdSeekCurrentPageHeader
+            .Selection.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphRight
 
             If Not IsDBNull(rsMyRec.Fields("Picture").Value) Then
                 abBytes = rsMyRec.Fields("Picture").Value
@@ -604,7 +604,7 @@ Public Class frmEvaluation
 
             .Selection.TypeParagraph()
             .Selection.TypeParagraph()
-            .Selection.ParagraphFormat.Alignment = 0
+            .Selection.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphLeft
 
         End With
 
@@ -617,8 +617,8 @@ Public Class frmEvaluation
 
             Range = oDoc.Paragraphs.Add.Range
             oTable2 = Range.Tables.Add(.Selection.Range, 1, 3)
-            oTable2.Borders.OutsideLineStyle = 1    ' wdLineStyleSingle = 1
-            oTable2.Borders.InsideLineStyle = 1     ' wdLineStyleSingle = 1
+            oTable2.Borders.OutsideLineStyle = WdLineStyle.wdLineStyleSingle
+            oTable2.Borders.InsideLineStyle = WdLineStyle.wdLineStyleSingle
 
             oTable2.Cell(1, 1).Range.Text = rsLanguage.Fields("TableHead1").Value
             oTable2.Cell(1, 2).Range.Text = rsLanguage.Fields("TableHead2").Value
@@ -627,12 +627,12 @@ Public Class frmEvaluation
             ' Switches to whichever of header or footer is not active, so the grade legend goes
             ' into the other one.
             If .Selection.HeaderFooter.IsHeader = True Then
-                .ActiveWindow.ActivePane.View.SeekView = 10 'wdSeekCurrentPageFooter
+                .ActiveWindow.ActivePane.View.SeekView = WdSeekView.wdSeekCurrentPageFooter
             Else
-                .ActiveWindow.ActivePane.View.SeekView = 9 'wdSeekCurrentPageHeader
+                .ActiveWindow.ActivePane.View.SeekView = WdSeekView.wdSeekCurrentPageHeader
             End If
 
-            .Selection.ParagraphFormat.Alignment = 1 'wdAlignParagraphCenter
+            .Selection.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphCenter
 
             rsPerformancePoints.MoveFirst()
 
@@ -646,8 +646,8 @@ Public Class frmEvaluation
             ' The break above put the cover on page 1. A separate first-page header and footer
             ' keep the logo, the address and the grade legend off that cover.
             .ActiveDocument.PageSetup.DifferentFirstPageHeaderFooter = True
-            .ActiveWindow.ActivePane.View.SeekView = 0 'wdSeekMainDocument
-            .Selection.ParagraphFormat.Alignment = 0 'wdAlignParagraphLeft
+            .ActiveWindow.ActivePane.View.SeekView = WdSeekView.wdSeekMainDocument
+            .Selection.ParagraphFormat.Alignment = WdParagraphAlignment.wdAlignParagraphLeft
 
             ' Walking to the end and back makes RecordCount cover every row before it sizes the
             ' answer table.
@@ -658,8 +658,8 @@ Public Class frmEvaluation
             Range = oDoc.Paragraphs.Add.Range
             ' The row count comes from the review's answers, which SelectAnswers reads again below.
             oTable3 = Range.Tables.Add(.Selection.Range, rsPerformanceEvaluationText.RecordCount, 3)
-            oTable3.Borders.OutsideLineStyle = 1    ' wdLineStyleSingle = 1
-            oTable3.Borders.InsideLineStyle = 1     ' wdLineStyleSingle = 1
+            oTable3.Borders.OutsideLineStyle = WdLineStyle.wdLineStyleSingle
+            oTable3.Borders.InsideLineStyle = WdLineStyle.wdLineStyleSingle
 
             intCounter = 0
             If SelectAnswers() Then
@@ -691,8 +691,8 @@ Public Class frmEvaluation
 
             Range = oDoc.Paragraphs.Add.Range
             oTable4 = Range.Tables.Add(.Selection.Range, 2, 2)
-            oTable4.Borders.OutsideLineStyle = 1    ' wdLineStyleSingle = 1
-            oTable4.Borders.InsideLineStyle = 1     ' wdLineStyleSingle = 1
+            oTable4.Borders.OutsideLineStyle = WdLineStyle.wdLineStyleSingle
+            oTable4.Borders.InsideLineStyle = WdLineStyle.wdLineStyleSingle
 
             oTable4.Cell(1, 1).Range.Text = rsLanguage.Fields("EndLine1").Value
             oTable4.Cell(1, 2).Range.Text = rsLanguage.Fields("EndLine2").Value

@@ -31,8 +31,8 @@ Partial Public Class frmPrintEmployee
             ' Rows are one header plus one per course plus one spare, so 3 courses give a 5-row
             ' table, with rows 2 to 4 filled and row 5 left blank.
             oTable4 = Range.Tables.Add(m_wdApp.Selection.Range, rsCourses.RecordCount + 2, 6)
-            oTable4.Borders.OutsideLineStyle = 1
-            oTable4.Borders.InsideLineStyle = 1
+            oTable4.Borders.OutsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleSingle
+            oTable4.Borders.InsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleSingle
 
             .ActiveWindow.Selection.Font.Size = 8
 
@@ -95,8 +95,8 @@ Partial Public Class frmPrintEmployee
             Range = Doc.Paragraphs.Add.Range
             ' Rows are the header, one row per benefit, and one spare row.
             oTable2 = Range.Tables.Add(m_wdApp.Selection.Range, rsBenefit.RecordCount + 2, 6)
-            oTable2.Borders.OutsideLineStyle = 1
-            oTable2.Borders.InsideLineStyle = 1
+            oTable2.Borders.OutsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleSingle
+            oTable2.Borders.InsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleSingle
 
             .ActiveWindow.Selection.Font.Size = 8
 
@@ -261,8 +261,8 @@ Partial Public Class frmPrintEmployee
             ' Seven columns, with rows for the header, one per job, and one spare.
             oTable3 = Range.Tables.Add(m_wdApp.Selection.Range, _
             rsJobHistory.RecordCount + 2, 7)
-            oTable3.Borders.OutsideLineStyle = 1
-            oTable3.Borders.InsideLineStyle = 1
+            oTable3.Borders.OutsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleSingle
+            oTable3.Borders.InsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleSingle
 
             .ActiveWindow.Selection.Font.Size = 8
 

@@ -764,7 +764,7 @@ Public Class frmUpcomingCourses
             With .ActiveWindow.ActivePane.View
                 .Type = Word.WdViewType.wdPrintView
             End With
-            .ActiveDocument.PageSetup.Orientation = 1
+            .ActiveDocument.PageSetup.Orientation = Word.WdOrientation.wdOrientLandscape
             With .ActiveWindow.ActivePane.View
                 .SeekView = Word.WdSeekView.wdSeekCurrentPageHeader
             End With

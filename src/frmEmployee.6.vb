@@ -520,7 +520,7 @@ Partial Public Class frmEmployee
 
             curPicture = New System.Drawing.Bitmap(Cmd1.FileName)
 
-            picEmployee.Image = CType(curPicture, System.Drawing.Image)
+            picEmployee.Image = curPicture
 
             ' The image is shown before the record is saved. A failure in the stream or Update
             ' steps is skipped under Resume Next, so the form can show a picture that was not
@@ -627,7 +627,7 @@ Partial Public Class frmEmployee
 
             curPicture = New System.Drawing.Bitmap(Cmd1.FileName)
 
-            picSignature.Image = CType(curPicture, System.Drawing.Image)
+            picSignature.Image = curPicture
             StretchSourcePictureFromPicture(curPicture, picSignature)
 
             m_myStm = New ADODB.Stream

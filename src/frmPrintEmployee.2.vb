@@ -145,15 +145,11 @@ Partial Public Class frmPrintEmployee
     Private Sub LoadDepartment()
         On Error Resume Next
 
-        Dim rsLoad As ADODB.Recordset
-
         cboDepartment.Items.Clear()
         lstDepartment.Items.Clear()
 
-        ' rsLoad refers to the same recordset object, so after this loop rsDepartment itself is
-        ' left at EOF.
-        rsLoad = rsDepartment
-        With rsLoad
+        ' After this loop rsDepartment is left at EOF.
+        With rsDepartment
             .MoveLast()
             .MoveFirst()
             Do While Not .EOF
@@ -162,12 +158,10 @@ Partial Public Class frmPrintEmployee
                 .MoveNext()
             Loop
         End With
-        rsLoad = Nothing
 
     End Sub
     Private Sub PrintAllNext()
         Dim sngYPos As Double
-        Dim rsLoad As ADODB.Recordset
 
 
         If Not blnPagesPending AndAlso RadioButton2.Checked = True Then
@@ -214,8 +208,7 @@ Partial Public Class frmPrintEmployee
         cPrint.pPrint("", -1, False)
         cPrint.pPrint("", -1, False)
 
-        rsLoad = rsEmployee
-        With rsLoad
+        With rsEmployee
 
             Do While Not .EOF
 
@@ -244,7 +237,6 @@ Partial Public Class frmPrintEmployee
                 .MoveNext()
             Loop
         End With
-        rsLoad = Nothing
 
         ' If more pages remain, the cursor moves to the first employee not yet printed. Otherwise
         ' the document is finished and the recordset is rewound.

@@ -73,7 +73,7 @@ Public Class frmAbsent
 
             End With
         Catch eR As Exception
-            If Not (rsDepartment.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsDepartment.BOF AndAlso rsDepartment.EOF) Then MsgBox(eR.Message, MsgBoxStyle.Information, "")
+            If Not NoRecords(rsDepartment) Then MsgBox(eR.Message, MsgBoxStyle.Information, "")
             Err.Clear()
 
         End Try

@@ -77,7 +77,7 @@ Public Class frmBirthdays
                 Me.Picture1.Image = curPicture
                 'anupologistos tropos gia na stopothetithoun kala oi eikones
                 StretchSourcePictureFromPicture(curPicture, Me.Picture1)
-                If oldPicture IsNot Nothing AndAlso oldPicture IsNot curPicture Then oldPicture.Dispose()
+                If oldPicture IsNot Nothing Then oldPicture.Dispose()
             End If
 
         End With

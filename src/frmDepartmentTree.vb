@@ -83,7 +83,7 @@ Public Class frmDepartmentTree
                 Loop
             End With
         Catch ex As Exception
-            If rsDepartmentStructure.State = ADODB.ObjectStateEnum.adStateClosed OrElse Not rsDepartmentStructure.EOF Then MsgBox(ex.Message, vbInformation)
+            If Not NoRecords(rsDepartmentStructure) Then MsgBox(ex.Message, vbInformation)
             Err.Clear()
         End Try
     End Sub

@@ -141,7 +141,7 @@ Partial Public Class frmEmployee
             ' Rows already added before a failure are removed, so the grid never shows a partial
             ' list.
             GridBenefits.Rows.Clear()
-            If Not (rsBenefit.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsBenefit.BOF AndAlso rsBenefit.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not NoRecords(rsBenefit) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -191,7 +191,7 @@ Partial Public Class frmEmployee
             ' load.
             Err.Clear()
             GridGrievance.Rows.Clear()
-            If Not (rsGrievance.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsGrievance.BOF AndAlso rsGrievance.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not NoRecords(rsGrievance) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -282,7 +282,7 @@ Partial Public Class frmEmployee
             GridJobbHistory.Refresh()
         Catch ex As Exception
             GridJobbHistory.Rows.Clear()
-            If Not (rsJobHistory.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsJobHistory.BOF AndAlso rsJobHistory.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not NoRecords(rsJobHistory) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -335,7 +335,7 @@ Partial Public Class frmEmployee
             GridTraining.Refresh()
         Catch ex As Exception
             GridTraining.Rows.Clear()
-            If Not (rsCourses.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsCourses.BOF AndAlso rsCourses.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not NoRecords(rsCourses) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -372,7 +372,7 @@ Partial Public Class frmEmployee
             GridEducation.Refresh()
         Catch ex As Exception
             GridEducation.Rows.Clear()
-            If Not (rsEducation.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsEducation.BOF AndAlso rsEducation.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not NoRecords(rsEducation) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -417,7 +417,7 @@ Partial Public Class frmEmployee
             ' The grid is cleared on any failure, so stale rows from an earlier employee are never
             ' left showing.
             GridMedical.Rows.Clear()
-            If Not (rsMedical.State <> ADODB.ObjectStateEnum.adStateClosed AndAlso rsMedical.BOF AndAlso rsMedical.EOF) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            If Not NoRecords(rsMedical) Then MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 

@@ -98,7 +98,6 @@ Public Class frmTimeBalanceScreen
         Status = SelectEmployeeLogInOut()
         If Status = True Then
             j = 0
-            Grid1.Rows.Clear()
             rsEmployee.MoveFirst()
             ' Combo items were added in recordset order, so SelectedIndex equals this row's offset
             ' from the first record; changing either order breaks that match.

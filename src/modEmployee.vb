@@ -422,6 +422,17 @@ Here:
     End Sub
 
     '********************************************************
+    'Purpose: Does an open recordset hold no rows?
+    '
+    'Inputs:  rs = Recordset
+    '
+    'Returns: True when rs is open and empty, so a failed MoveFirst only means 'no records'
+    '********************************************************
+    Public Function NoRecords(ByVal rs As Recordset) As Boolean
+        Return rs.State <> ObjectStateEnum.adStateClosed AndAlso rs.BOF AndAlso rs.EOF
+    End Function
+
+    '********************************************************
     'Purpose: Procedure to create new recordset
     '
     'Inputs:  rs = Recordset

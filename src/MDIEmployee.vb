@@ -323,7 +323,7 @@ Public Class MDIEmployee
 
         ' Recordsets are closed before the connections they use.
         rsMyRec.Close()
-        rsIn.Close()
+        If rsIn.State Then rsIn.Close()
         rsOut.Close()
         rsLanguage.Close()
         m_ConLanguage.Close()

@@ -95,8 +95,7 @@ Public Class frmBenefit
             If IsDate(.Fields("StartDate").Value) Then dateFrom.Value = Format(.Fields("StartDate").Value, m_strDateFormat)
             If IsDate(.Fields("EndDate").Value) Then dateTo.Value = Format(.Fields("EndDate").Value, m_strDateFormat)
             txtQuantity.Text = CInt(.Fields("Number").Value)
-            ' CLng stores whole numbers only, e.g. an annual value of 1234.5 shows as 1234.
-            txtValue.Text = CLng(.Fields("AnualValue").Value)
+            txtValue.Text = .Fields("AnualValue").Value
             cboCurrency.Text = .Fields("ValueCurrency").Value & ""
             txtNote.Text = .Fields("Notes").Value & ""
         End With

@@ -90,6 +90,8 @@ Public Class frmCountry
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         ' Deletes the current row of rsCountry, which is the country last loaded by SelectCountry.
+        ' With no country loaded, rsCountry is at its end and nothing is deleted.
+        On Error Resume Next
         rsCountry.Delete(AffectEnum.adAffectCurrent)
         ClearFields()
         LoadList1()

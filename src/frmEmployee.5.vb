@@ -91,8 +91,7 @@ Partial Class frmEmployee
                 Me.txtStarted.Text = Format$(.Fields("DateCommenced").Value, m_strDateFormat)
             End If
             Me.txtRecruit.Text = .Fields("HowRecruited").Value & ""
-            ' CLng rounds to even on a half, so 1234.5 shows as 1234 and 1235.5 as 1236.
-            Me.txtRecruitCost.Text = CLng(.Fields("RecruitmentCost").Value)
+            Me.txtRecruitCost.Text = .Fields("RecruitmentCost").Value
             Me.cboEmpType.Text = .Fields("EmploymentType").Value & ""
             ' Department and location are shown as their numeric values in the combo text.
             Me.cboDep.Text = CLng(.Fields("Department").Value)

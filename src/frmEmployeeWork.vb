@@ -166,11 +166,11 @@ Public Class frmEmployeeWork
             strSql = "SELECT * FROM WorkPlan WHERE CLng(UserDepartment) ="
             strSql = strSql & Chr(34) & CLng(lstDepartment.SelectedItem) & Chr(34)
 
-            strSql = strSql & " AND CInt(PlanYear) ="
+            strSql = strSql & " AND (CInt(PlanYear) ="
             strSql = strSql & Chr(34) & CInt(txtFromYear.Text) & Chr(34)
 
             strSql = strSql & " OR CInt(PlanYear) <="
-            strSql = strSql & Chr(34) & CInt(txtToYear.Text) & Chr(34)
+            strSql = strSql & Chr(34) & CInt(txtToYear.Text) & Chr(34) & ")"
 
             ' The ORDER BY keeps all rows of one user next to each other. cmdCalc_Click counts a
             ' user only on the first of those rows, so if they were split the same person would be

@@ -1,11 +1,16 @@
 Public Class frmHelp
     Dim rsLanguage As ADODB.Recordset
     Dim rsLanguage2 As ADODB.Recordset
+    Dim strHelpTable As String
 
     Private Sub frmHelp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         On Error Resume Next
         Dim rs1 As ADODB.Recordset
 
+        ' The help is read again only for another form's help, so returning to this window keeps
+        ' the edits made in it.
+        If Label1.Text = strHelpTable Then Exit Sub
+        strHelpTable = Label1.Text
         rsLanguage = New ADODB.Recordset
         ' Label1.Text names the record source to open, so the caller must set it before the form
         ' is first activated.

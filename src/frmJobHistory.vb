@@ -75,7 +75,7 @@ Partial Public Class frmJobHistory
             If IsDate(.Fields("PeriodTo").Value) Then datePeriodTo.Value = Format(.Fields("PeriodTo").Value, m_strDateFormat)
             txtCompany.Text = .Fields("Company").Value & ""
             txtPosition.Text = .Fields("Position").Value & ""
-            txtYearlyPay.Text = CLng(.Fields("Pay").Value)
+            txtYearlyPay.Text = .Fields("Pay").Value
             txtPayPeriod.Text = .Fields("Period").Value & ""
             txtReferance.Text = .Fields("ReferanseName").Value & ""
             cboEvaluation.Text = CInt(.Fields("JoblEvaluationKey").Value)

@@ -54,8 +54,8 @@ Public Class frmShowWeekToNow
                 IIf(Weekday(StartDay, vbSunday) = 1 Or _
                                Weekday(EndDay, vbSunday) = 7, 1, 0)
 
-        ' Only the first GetWorkDays - 1 calendar days from StartDay are checked for holidays.
-        For I = 0 To GetWorkDays - 2
+        ' Every calendar day from StartDay to EndDay is checked for holidays.
+        For I = 0 To RunToMonth - SaveMonth
             RunToDay = DateAdd("d", I, StartDay)
             Select Case RunToDay
                 Case DateSerial(Year(RunToDay), 1, 1) '            New Years Day

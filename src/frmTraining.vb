@@ -216,11 +216,10 @@ Public Class frmTraining
             txtCourseText.Text = .Fields("CourseText").Value & ""
             txtDuration.Text = .Fields("CourseDuration").Value
             cboDurationDim.Text = .Fields("CourseDurationDim").Value & ""
-            ' CLng rounds half to even, so a stored 12.5 shows as 12 and 13.5 as 14. A Null value
-            ' skips this line under On Error Resume Next.
-            txtCost.Text = CLng(.Fields("CourseCost").Value)
+            ' A Null cost or expense skips its line under On Error Resume Next.
+            txtCost.Text = .Fields("CourseCost").Value
             cboCostDim.Text = .Fields("CourseCostDim").Value & ""
-            txtExpense.Text = CLng(.Fields("CourseExpense").Value)
+            txtExpense.Text = .Fields("CourseExpense").Value
             cboExpenseDim.Text = .Fields("CourseExpenseDim").Value & ""
 
             If .Fields("Internal").Value = True Then

@@ -32,13 +32,16 @@ Public Class frmUser
     Private Sub frmUser_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' With Resume Next, an error inside any loader ends that loader and the next one still
         ' runs. The lookup lists are filled before LoadRecordset so that the record's values can
-        ' match items already in the combos.
+        ' match items already in the combos. They run on the first activation only, so returning
+        ' to the form keeps the edits made in it.
         On Error Resume Next
+        If Not boolFirst Then Exit Sub
         ReadText()
         LoadCountry()
         LoadDepartment()
         LoadEmployee()
         LoadRecordset()
+        boolFirst = False
     End Sub
 
     Private Sub LoadRecordset()

@@ -199,6 +199,7 @@ Public Class AdminTests
                 Activate(f)
                 f.TabControl1.SelectedTab = f.TabPage2
                 Pump()
+                f.btnDelete.PerformClick()
                 Assert.Equal({"Deutschland", "United Kingdom"}, f.List2.Items.Cast(Of Object)().Select(Function(i) CStr(i)))
                 f.List2.SelectedItem = "United Kingdom"
                 Assert.Equal("GBP", f.Text2.Text)
@@ -311,6 +312,8 @@ Public Class AdminTests
                 Assert.Equal("frmUpdate", h.Label1.Text)
                 Assert.Equal("Old help", h.Text1.Text.Trim())
                 h.Text1.Text = "Press Download to fetch the new version."
+                Activate(h)
+                Assert.Equal("Press Download to fetch the new version.", h.Text1.Text.Trim())
                 h.Close()
                 Pump()
                 OpenForm(Of frmUpdate)().cmdHelp.PerformClick()
@@ -341,6 +344,7 @@ Public Class AdminTests
                 f.txtTown.Text = "York"
                 f.txtHoursWeek.Text = "40"
                 f.chkLogIn.Checked = True
+                Activate(f)
                 f.Close()
             End Sub)
         Assert.Equal("Acme Staffing Ltd", Scalar("SELECT Company FROM MyRec"))

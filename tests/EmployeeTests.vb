@@ -144,6 +144,7 @@ Public Class EmployeeTests
 
     <Fact>
     Public Sub EditsOnEveryTabAreSavedOnSelectingAnotherAndOnClose()
+        Scalar("UPDATE Employee SET RecruitmentCost = 1234.5 WHERE UserCounter = 2")
         Dim f = OpenEmployees()
         Run(Sub()
                 Pick(f, "Bob Baker")
@@ -189,7 +190,7 @@ Public Class EmployeeTests
                 f.Close()
                 Pump()
             End Sub)
-        Assert.Equal("1|1|07700 900123", Scalar("SELECT CONCAT_WS('|', PartTimeWork, SexMale, MobilePhoneNo) FROM Employee WHERE UserCounter = 2"))
+        Assert.Equal("1|1|07700 900123|1234.5", Scalar("SELECT CONCAT_WS('|', PartTimeWork, SexMale, MobilePhoneNo, RecruitmentCost) FROM Employee WHERE UserCounter = 2"))
     End Sub
 
     <Fact>
@@ -248,11 +249,11 @@ Public Class EmployeeTests
                 b.txtBenefit.Text = "Pension"
                 b.txtQuantity.Focus()
                 b.dateFrom.Value = New Date(2024, 1, 1)
-                b.txtValue.Text = "1200"
+                b.txtValue.Text = "1200.5"
                 b.txtNote.Text = "Employer pays 5%"
                 b.Close()
             End Sub)
-        Assert.Equal("Company phone|360;Pension|2024-01-01|1200|Employer pays 5%",
+        Assert.Equal("Company phone|360;Pension|2024-01-01|1200.5|Employer pays 5%",
                      Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', Benefit, IF(Benefit = 'Pension', DATE(StartDate), NULL), AnualValue, NULLIF(Notes, '')) ORDER BY Benefit SEPARATOR ';') FROM Benefits WHERE UserCounter = 2"))
         Run(Sub()
                 Dim b = Editor(Of frmBenefit)(f, f.TabPage8, f.cmdUpdateBenefits)
@@ -268,6 +269,7 @@ Public Class EmployeeTests
             End Sub)
         Assert.Contains("Do you really want to delete this Benefit Record ?", Messages)
         Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM Benefits"))
+        Assert.Equal(1200.5, Scalar("SELECT AnualValue FROM Benefits"))
     End Sub
 
     <Fact>
@@ -320,10 +322,10 @@ Public Class EmployeeTests
                 Assert.Equal("?????????????", j.txtCompany.Text)
                 j.txtCompany.Text = "New Works"
                 j.datePeriodTo.Value = New Date(2020, 3, 31)
-                j.txtYearlyPay.Text = "21000"
+                j.txtYearlyPay.Text = "21000.5"
                 j.Close()
             End Sub)
-        Assert.Equal("Old Works|Senior clerk|2019-12-31;New Works|2020-03-31|21000",
+        Assert.Equal("Old Works|Senior clerk|2019-12-31;New Works|2020-03-31|21000.5",
                      Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', Company, IF(Company = 'Old Works', Position, NULL), DATE(PeriodTo), IF(Company = 'New Works', Pay, NULL)) ORDER BY PeriodFrom SEPARATOR ';') FROM JobHistory WHERE UserCounter = 2"))
         Run(Sub()
                 Dim j = Editor(Of frmJobHistory)(f, f.TabPage10, f.cmdEditJobHistory)
@@ -336,11 +338,13 @@ Public Class EmployeeTests
                 Assert.Equal("New Works", f.GridJobbHistory.Rows(0).Cells(2).Value)
             End Sub)
         Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM JobHistory"))
+        Assert.Equal(21000.5, Scalar("SELECT Pay FROM JobHistory"))
     End Sub
 
     <Fact>
     Public Sub TrainingIsEditedAddedAndDeletedForTheSelectedEmployee()
         Scalar("INSERT INTO Courses (UserCounter, UserName, CourseDate, CourseText, Internal, CourseInstructor, CourseGrade, CourseNotes) VALUES (2, 'Bob Baker', '2021-03-04', 'First aid', 1, '', '', '')")
+        Scalar("UPDATE Courses SET CourseCost = 12.5, CourseExpense = 7.25")
         Dim f = OpenEmployees()
         Run(Sub()
                 Pick(f, "Bob Baker")
@@ -356,6 +360,7 @@ Public Class EmployeeTests
                 t.txtCost.Text = "450"
                 t.Close()
             End Sub)
+        Assert.Equal("12.5|7.25", Scalar("SELECT CONCAT_WS('|', CourseCost, CourseExpense) FROM Courses WHERE CourseText = 'First aid'"))
         Assert.Equal("First aid|Red Cross;Forklift|2024-02-05|450|bob@work.test",
                      Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', CourseText, NULLIF(CourseInstructor, ''), IF(CourseText = 'Forklift', DATE(CourseDate), NULL), IF(CourseText = 'Forklift', CourseCost, NULL), UserEmail) ORDER BY CourseDate SEPARATOR ';') FROM Courses WHERE UserCounter = 2"))
         Run(Sub()

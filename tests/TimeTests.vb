@@ -107,6 +107,8 @@ Public Class TimeTests
                 f.cmdShowWeek.PerformClick()
                 Pump()
                 Dim w = Shown(Of frmShowWeekToNow)()
+                ' December 2026 has 23 weekdays; Christmas Day and the one day always taken off.
+                Assert.Equal(21, w.GetWorkDays(#12/1/2026#, #12/31/2026#))
                 ' The week lists take the lunch off every row; the month lists only off a row
                 ' spanning the lunch start.
                 Assert.Equal({Format(Today, "dd.MM.yyyy"), Format(Today, "dd.MM.yyyy")}, w.List1_0.Items.Cast(Of String)())
@@ -535,6 +537,8 @@ Public Class TimeTests
         AddWorkPlan(2, 2026, 10, 0, 1, 2, 3, 4)
         AddWorkPlan(3, 2026, 10, 0, 1, 2)
         AddWorkPlan(2, 2026, 11, 0, 1, 2, 3, 4)
+        ' Cora's week 11 in department 2 does not count for department 1.
+        Scalar("INSERT INTO WorkPlan (UserCounter, UserNameLong, UserDepartment, PlanYear, WeekNo, SumWeekHours) VALUES (3, 'Cora Cook', 2, 2026, 11, 7.5)")
         Scalar("INSERT INTO Holiday (UserCounter, StartDate) VALUES (2, '2026-03-04')")
         Scalar("INSERT INTO Absent (UserCounter, StartDate) VALUES (3, '2026-03-03')")
         Dim folder = WordFolder()

@@ -26,14 +26,13 @@ Public Class frmUser
     Private rsLanguage As Recordset
 
     ''' <summary>
-    ''' Runs on every activation, not only the first, so returning to this form reloads every field
-    ''' from rsMyRec and replaces any on-screen edits that have not yet been written back.
+    ''' Runs on the first activation only, so returning to this form keeps any on-screen edits that
+    ''' have not yet been written back.
     ''' </summary>
     Private Sub frmUser_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' With Resume Next, an error inside any loader ends that loader and the next one still
         ' runs. The lookup lists are filled before LoadRecordset so that the record's values can
-        ' match items already in the combos. They run on the first activation only, so returning
-        ' to the form keeps the edits made in it.
+        ' match items already in the combos.
         On Error Resume Next
         If Not boolFirst Then Exit Sub
         ReadText()

@@ -570,7 +570,7 @@ Public Class frmEvaluationLanguage
         If ReadRecordset() Then ConnectFields()
     End Sub
 
-    Private Sub Grid1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid1.CellContentClick
+    Private Sub Grid1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid1.CellContentClick, Grid1.CellValueChanged
         boolDirty = True
 
     End Sub

@@ -655,8 +655,11 @@ Public Class frmHolidayPlace
         intWeekDay = Weekday(CDate("01." & Convert.ToInt32(txtMonthNo.Value) & "." & txtYear.Text), FirstDayOfWeek.Monday) - 1
 
         Dim CurrentDate As Date = CDate("01." & Convert.ToInt32(txtMonthNo.Value) & "." & txtYear.Text)
-        Dim CurrentWeekNumber As Integer = DatePart("ww", CurrentDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-        ' When the first row falls in week 53, the following rows are numbered 1 to 5.
+        ' A row runs from Monday to Sunday and takes the week of its Monday to Saturday, so the
+        ' first row is numbered by its Saturday, the day before the 1st when the 1st is a Sunday.
+        Dim CurrentWeekNumber As Integer = DatePart("ww", DateAdd("d", 5 - intWeekDay, CurrentDate), FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+        ' When the first row falls in week 53 of the year before, the following rows are numbered 1
+        ' to 5.
         If CurrentWeekNumber = 53 Then
             Label1.Text = CurrentWeekNumber
             Label2.Text = 1
@@ -665,9 +668,8 @@ Public Class frmHolidayPlace
             Label5.Text = 4
             Label6.Text = 5
         Else
-            ' Otherwise rows run consecutively from one below DatePart's week. For example,
-            ' DatePart 10 gives labels 9 to 14.
-            CurrentWeekNumber = CurrentWeekNumber - 1
+            ' Otherwise rows run consecutively from that week. For example, week 10 gives labels 10
+            ' to 15.
             Label1.Text = CurrentWeekNumber
             Label2.Text = CurrentWeekNumber + 1
             Label3.Text = CurrentWeekNumber + 2

@@ -108,9 +108,8 @@ Public Class frmShowWeekToNow
             End Select
         Next I
 
-        ' One day is always taken off besides the holidays, so 21 weekdays with one holiday
-        ' returns 19.
-        GetWorkDays = GetWorkDays - (1 + TempOne)
+        ' The holidays are taken off, so 21 weekdays with one holiday returns 20.
+        GetWorkDays = GetWorkDays - TempOne
     End Function
 
     Private Function SelectEmployee() As Boolean

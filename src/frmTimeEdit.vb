@@ -239,6 +239,8 @@ Public Class frmTimeEdit
             Next n
 
         Catch
+            ' A value that cannot be written back, such as a time that is no time, is reported.
+            MsgBox(Err.Description)
             Err.Clear()
         End Try
 

@@ -137,6 +137,8 @@ Public Class frmTraining
             .Fields("CourseNotes").Value = txtNote.Text
 
             .Update()
+            ' A value the field or the update refused is reported, not skipped in silence.
+            If Err.Number <> 0 Then MsgBox(Err.Description)
 
         End With
     End Sub

@@ -852,6 +852,8 @@ Public Class frmUpcomingCourses
                 WriteCourse()
             End If
         End If
+        ' Back on the shown course, so that SaveCourse writes it into its own row.
+        SelectCourse()
         Frame5.Visible = False
     End Sub
     Private Sub PrintPreview()

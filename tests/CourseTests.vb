@@ -291,9 +291,13 @@ Public Class CourseTests
                 OpenForm(Of MDIEmployee)().ToolStripButton4.PerformClick()
                 Dim f = Active(Of frmUpcomingCourses)()
                 f.cboGroup0.SelectedIndex = 0
+                f.List1.SelectedIndex = 1
                 f.cmdPrint.PerformClick()
             End Sub)
         Assert.Equal({2, 2}, PreviewPages(Sub() OpenForm(Of frmUpcomingCourses)().cmdStartPrint.PerformClick()))
+        ' The course shown during the preview is saved into its own row on choosing another.
+        Run(Sub() OpenForm(Of frmUpcomingCourses)().List1.SelectedIndex = 2)
+        Assert.Equal(60L, Scalar("SELECT COUNT(DISTINCT CourseName) FROM CoursesUpcoming"))
     End Sub
 
     <Fact>
@@ -561,7 +565,11 @@ Public Class CourseTests
                 f.List1.SelectedIndex = 0
                 f.cmdDelete.PerformClick()
                 Assert.Equal({"1 - Team work"}, f.List1.Items.Cast(Of String)())
+                ' A type's description typed into the grid, as the keyboard commits it.
+                f.Grid1.Rows(0).Cells(1).Value = "Yearly review"
+                f.Close()
             End Sub)
+        Assert.Equal("Yearly review", Scalar("SELECT PerformanceDescription FROM PerformanceType WHERE PerformanceTypeNo = 1"))
         Dim word = OfficeText(office)
         Assert.Contains("1 - Team work:  How does the employee work in a team?" & vbTab & vbTab, word)
         Assert.Contains("2 - Punctuality:  Is the employee on time?" & vbTab & vbTab, word)

@@ -358,7 +358,11 @@ Public Class EmployeeTests
                 t.txtCourseText.Text = "Forklift"
                 t.dateCource.Value = New Date(2024, 2, 5)
                 t.txtCost.Text = "450"
+                ' A duration that is no number is reported; the rest is saved.
+                t.txtDuration.Text = "two days"
+                Dim before = Messages.Count
                 t.Close()
+                Assert.Equal(before + 1, Messages.Count)
             End Sub)
         Assert.Equal("12.5|7.25", Scalar("SELECT CONCAT_WS('|', CourseCost, CourseExpense) FROM Courses WHERE CourseText = 'First aid'"))
         Assert.Equal("First aid|Red Cross;Forklift|2024-02-05|450|bob@work.test",

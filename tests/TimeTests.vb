@@ -107,8 +107,8 @@ Public Class TimeTests
                 f.cmdShowWeek.PerformClick()
                 Pump()
                 Dim w = Shown(Of frmShowWeekToNow)()
-                ' December 2026 has 23 weekdays; Christmas Day and the one day always taken off.
-                Assert.Equal(21, w.GetWorkDays(#12/1/2026#, #12/31/2026#))
+                ' December 2026 has 23 weekdays; Christmas Day is taken off.
+                Assert.Equal(22, w.GetWorkDays(#12/1/2026#, #12/31/2026#))
                 ' The week lists take the lunch off every row; the month lists only off a row
                 ' spanning the lunch start.
                 Assert.Equal({Format(Today, "dd.MM.yyyy"), Format(Today, "dd.MM.yyyy")}, w.List1_0.Items.Cast(Of String)())
@@ -167,6 +167,14 @@ Public Class TimeTests
         Assert.Equal("16:45", Scalar("SELECT DATE_FORMAT(TimeOut, '%H:%i') FROM EmployeeLogInOut WHERE UserCounter = 2 AND DateIn = '2026-03-02'"))
         Assert.Equal("Training day", Scalar("SELECT DateNote FROM EmployeeLogInOut WHERE UserCounter = 2 AND DateIn = '2026-03-03'"))
         Assert.Equal(1L, Scalar("SELECT COUNT(*) FROM EmployeeLogInOut WHERE UserCounter = 3"))
+        ' A time that is no time is reported when the grid is saved.
+        Run(Sub()
+                Dim f = OpenForm(Of frmTimeEdit)()
+                f.Grid1.Rows(1).Cells(4).Value = "late"
+                Dim before = Messages.Count
+                f.cmdShow.PerformClick()
+                Assert.Equal(before + 1, Messages.Count)
+            End Sub)
     End Sub
 
     ' The standard week: Monday to Friday 7.5 hours, 08:00 to 15:30.
@@ -759,6 +767,15 @@ Public Class TimeTests
                 If month > 1 Then Assert.Equal(month, CInt(f.txtMonthNo.Value))
                 f.txtMonthNo.Value = month
                 Assert.Equal("15. " & name & vbCrLf & vbCrLf & "Holiday: Bob Baker" & vbCrLf, DayBox(f, 15).Text)
+                ' A row takes the week of its Monday to Saturday: March 2026 starts on a Sunday, after
+                ' Saturday 28 February in week 9; January 2027 starts in week 1.
+                f.txtYear.Text = "2026"
+                f.txtMonthNo.Value = 2
+                f.txtMonthNo.Value = 3
+                Assert.Equal({"9", "10"}, {f.Label1.Text, f.Label2.Text})
+                f.txtYear.Text = "2027"
+                f.txtMonthNo.Value = 1
+                Assert.Equal({"1", "2"}, {f.Label1.Text, f.Label2.Text})
                 f.cmdNewHoliday.PerformClick()
                 Pump()
                 Assert.True(OpenForm(Of frmHolidays)().Visible)

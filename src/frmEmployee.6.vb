@@ -120,6 +120,8 @@ Partial Public Class frmEmployee
             .Fields("DaysFromPrevYear").Value = txtHolidaysPrev.Text
             .Fields("HolidayHad").Value = txtHolidaysHad.Text
 
+            ' An edited yearly payment is carried into txtSumWageYear, which is written below.
+            If txtPayments.Text <> CStr(CLng(.Fields("GrossWageYear").Value)) Then txtSumWageYear.Text = txtPayments.Text
             .Fields("GrossWageYear").Value = txtPayments.Text
             .Fields("PaymentPeriod").Value = txtPaymentPer.Text
             ' An empty wage code is stored as 0. Any other text must convert to Long, or the
@@ -198,7 +200,7 @@ Partial Public Class frmEmployee
 
 
             ' GrossWageYear was already assigned from txtPayments above. This later assignment
-            ' is the value that reaches Update.
+            ' is the value that reaches Update: the unrounded sum, or the edited yearly payment.
             .Fields("GrossWageYear").Value = txtSumWageYear.Text
             .Fields("AdvanceTaxYear").Value = txtSumTaxYear.Text
             .Fields("ExtraDeductionYear").Value = txtSumDeductYear.Text
@@ -661,7 +663,7 @@ Partial Public Class frmEmployee
             '' Delete the actual Employee picture
             With rsEmployee
                 ' Only EmployeePicture is changed here. The signature image is kept.
-                .Fields("EmployeePicture").Value = ""
+                .Fields("EmployeePicture").Value = DBNull.Value
                 .Update()
             End With
 

@@ -24,9 +24,9 @@ Partial Public Class frmEmployee
 
             Err.Clear()
             With rsEmployee
-                ' The signature is blanked to an empty string rather than Null, and Update writes
-                ' that change to the current employee row.
-                .Fields("SignaturePic").Value = ""
+                ' The signature is set to Null, and Update writes that change to the current
+                ' employee row.
+                .Fields("SignaturePic").Value = DBNull.Value
                 .Update()
                 If Err.Number <> 0 Then
                     MsgBox(Err.Description, MsgBoxStyle.Exclamation, strCaption)

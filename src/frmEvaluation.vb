@@ -33,6 +33,8 @@ Public Class frmEvaluation
     Private Sub CalculatePoints()
         Dim intVal As Integer
         Try
+            ' Only the questions of the review's type count.
+            SelectQuestions()
             With rsEvaluationQuestions
 
                 ' On an empty recordset MoveFirst raises. The Catch then shows 0 points and leaves

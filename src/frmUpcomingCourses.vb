@@ -985,7 +985,8 @@ Public Class frmUpcomingCourses
     Private Sub cmdAddEmployee_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddEmployee.Click
         ' The course ID comes from the List1_1 selection and the employee ID from lstEmployee.
         ' Nothing checks for an existing enrolment, so adding the same employee twice stores two
-        ' rows.
+        ' rows. With no employee chosen nothing is added.
+        If Len(lstEmployee.Text) = 0 Then Exit Sub
         With rsCoursesUpcomingParticipants
             .AddNew()
             .Fields("CoursesUpcomingID").Value = CLng(List1_1.SelectedItem)

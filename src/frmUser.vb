@@ -372,7 +372,7 @@ Public Class frmUser
         iAnswer = MsgBox("Do you really want to delete this Company Logo ?", vbYesNo + vbQuestion + vbDefaultButton2, "DELETE Picture")
         If iAnswer = vbYes Then
             With rsMyRec
-                .Fields("Picture").Value = ""
+                .Fields("Picture").Value = DBNull.Value
                 .Update()
             End With
             picLogo.Image = Nothing

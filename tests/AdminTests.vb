@@ -387,7 +387,7 @@ Public Class AdminTests
             End Sub)
         Assert.Contains("Do you really want to delete this Company Logo ?", Messages)
         Assert.Contains("The Clipbord does not contain any valid image!", Messages)
-        Assert.Equal(0L, Scalar("SELECT COALESCE(LENGTH(Picture), 0) FROM MyRec"))
+        Assert.Equal(1L, Scalar("SELECT Picture IS NULL FROM MyRec"))
     End Sub
 
     <Fact>

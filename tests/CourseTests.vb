@@ -221,6 +221,7 @@ Public Class CourseTests
                 Assert.Equal("Red Cross", f.txtSupplier.Text)
                 f.txtLocation.Text = "Hall B"
                 f.TabControl1.SelectedTab = f.TabPage3
+                f.cmdAddEmployee.PerformClick()
                 f.cboEmployee.SelectedIndex = f.cboEmployee.Items.IndexOf("Bob Baker")
                 f.cmdAddEmployee.PerformClick()
                 f.cboEmployee.SelectedIndex = f.cboEmployee.Items.IndexOf("Ada Admin")
@@ -437,11 +438,11 @@ Public Class CourseTests
                                            "Sum 01/01/2022 - 31/12/2023:|5|||||", "Sum 01/01/2024 - 31/12/2024:|6|||||", ""}).Replace("|", vbTab), word)
     End Sub
 
-    ' Two questions of evaluation type 1 in English and one in German.
+    ' Two questions of evaluation type 1 in English, one in German, and one of type 2.
     Private Shared Sub AddQuestions()
         Scalar("INSERT INTO EvaluationQuestions (Language, EvaluationType, EvaluationNo, EvaluationHead, EvaluationText) VALUES " &
                "('English', 1, 1, 'Teamwork', 'How does the employee work in a team?'), ('English', 1, 2, 'Punctuality', 'Is the employee on time?'), " &
-               "('German', 1, 1, 'Teamarbeit', 'Wie arbeitet der Mitarbeiter im Team?')")
+               "('German', 1, 1, 'Teamarbeit', 'Wie arbeitet der Mitarbeiter im Team?'), ('English', 2, 1, 'Leadership', 'Does the employee lead?')")
     End Sub
 
     Private Shared Function AnswerRows() As String
@@ -484,7 +485,12 @@ Public Class CourseTests
         Assert.Contains("2 - Punctuality: Is the employee on time?" & vbTab & "5" & vbTab & "Always on time", word)
         Assert.Contains("Employee Signature:" & vbTab & "Manager Signature:", word)
         Run(Sub()
-                Dim f = OpenForm(Of frmEvaluation)()
+                OpenForm(Of frmEvaluation)().Close()
+                OpenForm(Of MDIEmployee)().ToolStripButton9.PerformClick()
+                Dim f = Active(Of frmEvaluation)()
+                f.cboEmployee0.SelectedIndex = f.cboEmployee0.Items.IndexOf("Bob Baker")
+                f.List1.SelectedIndex = 0
+                Assert.Equal({"9", "10"}, {f.txtPoints.Text, f.txtPointsPos.Text})
                 f.cmdDelete.PerformClick()
                 Assert.Equal(0, f.List1.Items.Count)
             End Sub)

@@ -163,6 +163,7 @@ Public Class EmployeeTests
                 Assert.Equal("17/05/2021", f.txtStarted.Text)
                 f.txtWageHour.Text = "15.50"
                 f.txtHoursPer.Text = "160"
+                f.txtPayments.Text = "32000"
                 f.txtSickWDays.Text = "4"
                 f.txtSickWNumb.Text = "2"
                 f.txtUnionNo.Text = "U-77"
@@ -175,9 +176,9 @@ Public Class EmployeeTests
                 f.txtNotes.Text = "Likes tea"
                 Pick(f, "Ada Admin")
             End Sub)
-        Assert.Equal("Robert|1990-03-12|0|0|2|5 Low Road|Lowtown|Buyer|2021-05-17|15.5|160|4|2|U-77|Example Union|1|2024-08-31|Retired|Likes tea",
+        Assert.Equal("Robert|1990-03-12|0|0|2|5 Low Road|Lowtown|Buyer|2021-05-17|15.5|160|32000|4|2|U-77|Example Union|1|2024-08-31|Retired|Likes tea",
                      Scalar("SELECT CONCAT_WS('|', FirstName, DATE(DateOfBirth), PartTimeWork, SexMale, Dependants, Address1, Town, PositionInCompany, DATE(DateCommenced), " &
-                            "WagesAnHour, HoursAPeriod, SickDaysWDocu, SickDaysWDocuNo, UnionNumber, UnionName, LeftCompany, DATE(DateLeftCompany), ReasonWhy, Notes) FROM Employee WHERE UserCounter = 2"))
+                            "WagesAnHour, HoursAPeriod, GrossWageYear, SickDaysWDocu, SickDaysWDocuNo, UnionNumber, UnionName, LeftCompany, DATE(DateLeftCompany), ReasonWhy, Notes) FROM Employee WHERE UserCounter = 2"))
         Run(Sub()
                 Pick(f, "Bob Baker")
                 Assert.Equal({"Robert", "5 Low Road", "17/05/2021", "15.50", "U-77", "Example Union", "31/08/2024", "Retired"},
@@ -490,7 +491,7 @@ Public Class EmployeeTests
                 Assert.Null(f.picSignature.Image)
             End Sub)
         Assert.Contains("Do you really want to delete this Employee Signature ?", Messages)
-        Assert.Equal(0L, Scalar("SELECT LENGTH(IFNULL(EmployeePicture, '')) + LENGTH(IFNULL(SignaturePic, '')) FROM Employee WHERE UserCounter = 2"))
+        Assert.Equal(2L, Scalar("SELECT (EmployeePicture IS NULL) + (SignaturePic IS NULL) FROM Employee WHERE UserCounter = 2"))
     End Sub
 
     <Fact>
